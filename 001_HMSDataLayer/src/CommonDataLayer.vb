@@ -1,0 +1,110 @@
+Imports HMSLibrary
+Imports System.Data
+
+''' <summary>
+''' Supplies the monthly chart figures for one year. Each point's Key comes from the SMonth column,
+''' and the list is empty when the procedure returns no rows.
+''' </summary>
+Public Class CommonDataLayer
+
+    Dim SQLQuery As String
+
+    ''' <summary>
+    ''' Values are the sale amounts per month.
+    ''' </summary>
+    Public Function GetSaleChartData(ByVal ChartYear As Integer) As System.Collections.Generic.List(Of HMSLibrary.ChartData)
+        Dim ItemList As New List(Of ChartData)
+        Dim dr As IDataReader
+
+        Try
+
+            SQLQuery = "EXEC Proc_GetSalesChartData " & ChartYear
+            dr = DataCommon.db.ExecuteReader(CommandType.Text, SQLQuery)
+
+            While dr.Read()
+
+                Dim ObjChartData As New ChartData
+
+                ObjChartData.Key = dr("SMonth")
+                ObjChartData.Value = dr("SaleAmt")
+
+                ItemList.Add(ObjChartData)
+
+            End While
+
+            dr.Close()
+
+        Catch ex As Exception
+            Throw ex
+        End Try
+
+        Return ItemList
+
+    End Function
+
+
+    ''' <summary>
+    ''' Values are the amounts collected per month.
+    ''' </summary>
+    Public Function GetCollectionChartData(ByVal ChartYear As Integer) As System.Collections.Generic.List(Of HMSLibrary.ChartData)
+        Dim List As New List(Of ChartData)
+        Dim dr As IDataReader
+
+        Try
+
+            SQLQuery = "EXEC Proc_GetCollectionChartData " & ChartYear
+            dr = DataCommon.db.ExecuteReader(CommandType.Text, SQLQuery)
+
+            While dr.Read()
+
+                Dim ObjChartData As New ChartData
+
+                ObjChartData.Key = dr("SMonth")
+                ObjChartData.Value = dr("Amount")
+                List.Add(ObjChartData)
+
+            End While
+
+            dr.Close()
+
+        Catch ex As Exception
+            Throw ex
+        End Try
+
+        Return List
+
+    End Function
+
+    ''' <summary>
+    ''' Values are the patient counts per month.
+    ''' </summary>
+    Public Function GetPatientInflowChartData(ByVal ChartYear As Integer) As System.Collections.Generic.List(Of HMSLibrary.ChartData)
+        Dim List As New List(Of ChartData)
+        Dim dr As IDataReader
+
+        Try
+
+            SQLQuery = "EXEC Proc_GetPatientInflowChartData " & ChartYear
+            dr = DataCommon.db.ExecuteReader(CommandType.Text, SQLQuery)
+
+            While dr.Read()
+
+                Dim ObjChartData As New ChartData
+
+                ObjChartData.Key = dr("SMonth")
+                ObjChartData.Value = dr("PatientCount")
+                List.Add(ObjChartData)
+
+            End While
+
+            dr.Close()
+
+        Catch ex As Exception
+            Throw ex
+        End Try
+
+        Return List
+
+    End Function
+
+End Class

@@ -1,0 +1,146 @@
+Imports System.Collections.ObjectModel
+Imports HMSLibrary
+Public Class PurchaseDataLayer
+    Inherits PurchaseDataProvider
+    Dim SQLQuery As String = String.Empty
+    Public Overrides Function GetSavePOPI(ByVal PType As PurchaseEnum) As List(Of Purchase)
+
+    End Function
+    ''' <summary>
+    ''' The seven shared values are passed by position, so their order must match the stored
+    ''' procedure's parameter list. An invoice adds PIPONo as an eighth value.
+    ''' </summary>
+    Public Overrides Function SavePOPI(ByVal bill As Purchase, ByVal Mode As FormAction, ByVal PType As PurchaseEnum) As Integer
+        Try
+            Dim parames(6) As Object
+            Dim cnt As Object
+            parames(0) = bill.VendorID
+            parames(1) = bill.PIPODate
+            parames(2) = bill.Remarks
+            parames(3) = bill.SubTotal
+            parames(4) = bill.OtherCharges
+            parames(5) = bill.NetAmt
+            parames(6) = bill.CreatedBy
+            If Mode = FormAction.Add Then
+                cnt = Nothing
+                If PType = PurchaseEnum.PurchaseInvoice Then
+                    ReDim Preserve parames(7)
+                    parames(7) = bill.PIPONo
+                    cnt = DataCommon.db.ExecuteScalar("Proc_InsertPurchaseMaster", parames)
+                End If
+                If PType = PurchaseEnum.PurchaseOrder Then
+                    cnt = DataCommon.db.ExecuteScalar("Proc_InsertPurchaseOrder", parames)
+                End If
+                ' If the insert returns no ID, return 0 and save no item or charge lines.
+                If cnt Is Nothing Then
+                    Return 0
+                Else
+                    bill.PIPOID = CType(cnt, Integer)
+                    MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
+                End If
+
+            ElseIf Mode = FormAction.Modify Then
+                DataCommon.db.ExecuteNonQuery("update_tbl_MyBill", parames)
+                MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
+            End If
+            ' Lines are saved after the header because they are keyed by PIPOID, which an add sets
+            ' from the insert result.
+            SaveItemDetails(bill.PIPOID, Mode, bill.PIPOItems, PType)
+            ' Tax and discount lines exist only for invoices.
+            If PType = PurchaseEnum.PurchaseInvoice Then
+                SaveChargesDetails(bill.PIPOID, Mode, bill.PIPODisTax)
+            End If
+        Catch ex As Exception
+            Throw ex
+        End Try
+        Return (bill.PIPOID)
+    End Function
+    Private Sub SaveItemDetails(ByVal BillID As Integer, ByVal FormMode As FormAction, ByVal billItems As ObservableCollection(Of BillItems), ByVal PType As PurchaseEnum)
+        Dim parames(0) As Object
+        Dim sno As Integer
+        parames(0) = BillID
+        ' On modify, all existing lines are deleted and the current set is reinserted, so lines
+        ' are replaced rather than merged.
+        If FormMode = FormAction.Modify Then
+            If PType = PurchaseEnum.PurchaseInvoice Then DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseDetails", parames)
+            If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseOrderDtl", parames)
+        End If
+        ReDim Preserve parames(7)
+        sno = 1
+        For Each itm As BillItems In billItems
+            ' Blank item names are skipped and do not consume a serial number. For example, items
+            ' A, blank, B get sno 1 and 2.
+            If itm.ItemName.Trim = "" Then Continue For
+            parames(1) = itm.ItemID
+            parames(2) = itm.Qty
+            parames(3) = itm.UOMID
+            parames(4) = itm.Rate
+            parames(5) = itm.Amount
+            parames(6) = itm.Description
+            parames(7) = sno
+            If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseOrderDtl", parames)
+            If PType = PurchaseEnum.PurchaseInvoice Then
+                ' Invoice details take two extra values, so sno moves from slot 7 to slot 9. Slot
+                ' 7 becomes "" and slot 8 becomes 0.
+                ReDim Preserve parames(9)
+                parames(7) = ""
+                parames(8) = 0
+                parames(9) = sno
+                DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseDetails", parames)
+            End If
+            sno += 1
+
+        Next
+    End Sub
+    Private Sub SaveChargesDetails(ByVal BillID As Integer, ByVal FormMode As FormAction, ByVal DisTax As ObservableCollection(Of BillDiscountTax))
+        Dim parames(0) As Object
+        parames(0) = BillID
+        If FormMode = FormAction.Modify Then
+            ' On modify, nothing is inserted when the delete removed no rows.
+            If DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseTaxDiscDtl", parames) = 0 Then
+                Exit Sub
+            End If
+        End If
+        ReDim Preserve parames(3)
+        For Each itm As BillDiscountTax In DisTax
+            If itm.TaxDiscName.Trim = "" Then Continue For
+            parames(1) = itm.TaxDiscID
+            parames(2) = itm.Rate
+            parames(3) = itm.Amount
+            ' An insert affecting no rows stops the remaining lines from being saved.
+            If DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseTaxDiscDtl", parames) = 0 Then
+                Exit Sub
+            End If
+        Next
+    End Sub
+    Public Overrides Function GetPurchaseInvoice() As List(Of Purchase)
+        Dim BIList As New List(Of Purchase)
+        Try
+            SQLQuery = "Proc_GetPurchaseMaster"
+            Dim rows As IDataReader
+            Dim bill As Purchase
+            rows = DataCommon.db.ExecuteReader(CommandType.StoredProcedure, SQLQuery)
+            Do While rows.Read()
+                bill = New Purchase
+                bill.PIPOID = rows("InvoiceID")
+                bill.PIPONo = rows("InvoiceNo")
+                bill.VendorID = rows("VendorID")
+                bill.VendorName = rows("Name")
+                bill.PIPODate = rows("InvDate")
+                ' Only Remarks and GrossAmt go through DBNullCheck. The other columns are assigned
+                ' as read.
+                bill.Remarks = CType(DataCommon.DBNullCheck(rows("Remarks")), String)
+                bill.SubTotal = CType(DataCommon.DBNullCheck(rows("GrossAmt")), Double)
+                bill.OtherCharges = rows("TaxDisc")
+                bill.NetAmt = rows("NetAmt")
+                BIList.Add(bill)
+            Loop
+            rows.Close()
+        Catch ex As Exception
+            Throw ex
+        End Try
+        Return BIList
+    End Function
+
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class EmpRegisterDataSrc
+End Class

@@ -1,0 +1,4 @@
+Imports HMS.Library
+Partial Public Class SupplierPresenter
+
+End Class

@@ -1,0 +1,4 @@
+Imports System.Data.Common
+Partial Public Class SupplierRepository
+
+End Class

@@ -1,0 +1,133 @@
+Imports HMSLibrary
+Imports HMSDataLayer
+Imports System.ComponentModel
+Imports System.Windows.Markup
+Imports Microsoft.Windows.Controls
+Imports System.Data
+Imports System.Data.Common
+
+Public Class WardsControl
+    Implements IHMSData
+    Public Property ID As Integer Implements IHMSData.ID
+    Public Function DataValidation() As Boolean Implements IHMSData.DataValidation
+        Dim val As Boolean = False
+        Dim sqlS As String
+        Dim cnt
+        Try
+            ' Whitespace-only input counts as empty.
+            If Trim(WardNoTextBox.Text) = "" Then
+                CommonMessages.ShowValidationMsg("Please enter ward no!")
+                Exit Try
+            End If
+            ' The per-department uniqueness check runs only when adding; edits skip it.
+            If ActionMode = FormAction.ADD Then
+                sqlS = "SELECT  [WardID] " & _
+                "FROM dbo.WardMaster " & _
+                "WHERE  ([WardNo] = @WardNo) and DeptID = @DeptID"
+                Dim cmd As DbCommand = db.GetSqlStringCommand(sqlS)
+                ' The trimmed number is compared, so "12 " and "12" match the same existing ward.
+                db.AddInParameter(cmd, "@WardNo", DbType.String, WardNoTextBox.Text.Trim)
+                db.AddInParameter(cmd, "@DeptID", DbType.Int32, DepartmentComboBox.SelectedValue)
+                cnt = Nothing
+                cnt = db.ExecuteScalar(cmd)
+                ' ExecuteScalar returns Nothing when no ward matches and DBNull when the first
+                ' column is null, so only a real WardID counts as a duplicate.
+                If cnt IsNot Nothing Then
+                    If Not IsDBNull(cnt) Then
+                        CommonMessages.ShowValidationMsg("Ward already exist!")
+                        Exit Try
+                    End If
+                End If
+            End If
+            val = True
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+        Return val
+    End Function
+
+    Public Sub LoadData(ID As Integer) Implements IHMSData.LoadData
+        ActionMode = FormAction.EDIT
+    End Sub
+
+    Public Function SaveData() As Boolean Implements IHMSData.SaveData
+        Dim db As New MasterDataLayer
+        Dim wd As Wards
+        If DataValidation() = False Then
+            ' Nothing converts to False in a Boolean function, so callers see a failed save.
+            Return Nothing
+        End If
+        wd = New Wards
+        wd.WardNo = WardNoTextBox.Text
+        wd.DeptID = DepartmentComboBox.SelectedValue
+        wd.Description = RemarksTextBox.Text
+        If db.SaveWards(wd, ActionMode) Then
+            Return True
+        Else
+            Return Nothing
+        End If
+    End Function
+
+    Public Property ActionMode As FormAction Implements IHMSData.ActionMode
+
+    ''' <summary>
+    ''' The control opens ready for a new ward.
+    ''' </summary>
+    Private Sub ClientEntryUserControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+        AddNew()
+    End Sub
+
+    Public Sub AddNew() Implements IHMSData.AddNew
+        ActionMode = FormAction.ADD
+        WardNoTextBox.Text = String.Empty
+        DepartmentComboBox.SelectedIndex = -1
+
+        RemarksTextBox.Text = String.Empty
+        ' Departments are reloaded on every reset so the list reflects current data.
+        Dim db As New MasterDataLayer
+        Dim lst As List(Of Departments)
+        lst = db.GetDepartmentsList
+        DepartmentComboBox.ItemsSource = lst
+
+    End Sub
+
+    Public Sub FindData() Implements IHMSData.FindData
+        Dim db As New MasterDataLayer
+        Dim lst As Object
+        MainGrid.Visibility = Windows.Visibility.Collapsed
+        FindStackPanel.Visibility = Windows.Visibility.Visible
+        lst = db.GetWardsList
+        SearchDataGrid.ItemsSource = lst
+    End Sub
+
+    Public Sub BackView() Implements IHMSData.BackView
+        MainGrid.Visibility = Windows.Visibility.Visible
+        FindStackPanel.Visibility = Windows.Visibility.Collapsed
+    End Sub
+
+    Private Sub DeleteButton_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs)
+
+    End Sub
+End Class
+Public Enum ReportsList
+    None
+    AdvPayReceipt
+    BillCumReceipt
+    SalesSummary
+    InwordStockSummary
+    PurchaseSummary
+    ExpenseSummary
+    MonthlyShopStock
+    MonthlySalesChart
+    DailyJournals
+    PaymentDues
+    RegisterPatient
+    RegisterBill
+    RegisterEmp
+    RegisterItems
+    RegisterDoctors
+    RegisterServices
+    RegisterVendors
+    RegisterComplaints
+    PrescriptionReport
+End Enum
