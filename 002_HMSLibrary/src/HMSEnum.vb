@@ -9,6 +9,27 @@ Public Enum FormAction
     DELETE
     CANCEL
     SEARCH
+    ' The forms and data layers name the same two modes by other words; each is an alias.
+    AddNew = ADD
+    NewRecord = ADD
+    Create = ADD
+    CreateNew = ADD
+    NewDataMode = ADD
+    NewMode = ADD
+    Saving = ADD
+    SaveNew = ADD
+    Save = ADD
+    INSERT = ADD
+    InsertAction = ADD
+    Modify = EDIT
+    Update = EDIT
+    EditMode = EDIT
+    EditData = EDIT
+    Updating = EDIT
+    UpdateMode = EDIT
+    UpdateAction = EDIT
+    View = EDIT
+    ViewData = EDIT
 End Enum
 
 ''' <summary>
@@ -17,6 +38,8 @@ End Enum
 Public Enum PurchaseEnum
     Order
     Invoice
+    PurchaseOrder = Order
+    PurchaseInvoice = Invoice
 End Enum
 
 ''' <summary>
