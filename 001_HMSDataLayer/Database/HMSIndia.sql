@@ -577,13 +577,18 @@ BEGIN
     SELECT v_BillID AS BillID;
 END//
 
--- Called with the same values as Proc_Insert_Bill but without the bill's key, so it cannot tell
--- which bill to change: it changes nothing (the bill's lines are replaced by the procedures below).
+-- Called with the same values as Proc_Insert_Bill and then the bill's key. The bill keeps its
+-- creator and creation time (the bill's lines are replaced by the procedures below).
 CREATE PROCEDURE update_tbl_MyBill(
     p_BillDate DATETIME, p_PatientID INT, p_Remarks VARCHAR(200), p_GrAmt DECIMAL(18,2),
     p_OtherCharges DECIMAL(18,2), p_NetAmt DECIMAL(18,2), p_CreatedBy INT, p_BillCategory INT,
-    p_AdvAmt DECIMAL(18,2), p_IsDischargedBill TINYINT(1), p_DischargeDate DATETIME)
+    p_AdvAmt DECIMAL(18,2), p_IsDischargedBill TINYINT(1), p_DischargeDate DATETIME, p_BillID BIGINT)
 BEGIN
+    UPDATE BillingMaster
+    SET BillDate = p_BillDate, PatientID = p_PatientID, Remarks = p_Remarks, GrAmt = p_GrAmt,
+        OtherCharges = p_OtherCharges, NetAmt = p_NetAmt, BillCategory = p_BillCategory,
+        AdvAmt = p_AdvAmt, IsDischargedBill = p_IsDischargedBill, DischargeDate = p_DischargeDate
+    WHERE BillID = p_BillID;
 END//
 
 -- The closing UPDATE changes nothing; it makes the call report the bill's row, so a bill that
@@ -752,6 +757,26 @@ BEGIN
     SELECT CAST(LAST_INSERT_ID() AS SIGNED) AS POID;
 END//
 
+CREATE PROCEDURE Proc_UpdatePurchaseMaster(
+    p_VendorID INT, p_InvDate DATETIME, p_Remarks VARCHAR(200), p_GrossAmt DECIMAL(18,2),
+    p_TaxDisc DECIMAL(18,2), p_NetAmt DECIMAL(18,2), p_CreatedBy INT, p_InvoiceID INT)
+BEGIN
+    UPDATE PurchaseMaster
+    SET VendorID = p_VendorID, InvDate = p_InvDate, Remarks = p_Remarks, GrossAmt = p_GrossAmt,
+        TaxDisc = p_TaxDisc, NetAmt = p_NetAmt
+    WHERE InvoiceID = p_InvoiceID;
+END//
+
+CREATE PROCEDURE Proc_UpdatePurchaseOrder(
+    p_VendorID INT, p_PODate DATETIME, p_Remarks VARCHAR(200), p_GrossAmt DECIMAL(18,2),
+    p_TaxDisc DECIMAL(18,2), p_NetAmt DECIMAL(18,2), p_CreatedBy INT, p_POID INT)
+BEGIN
+    UPDATE PurchaseOrder
+    SET VendorID = p_VendorID, PODate = p_PODate, Remarks = p_Remarks, GrossAmt = p_GrossAmt,
+        TaxDisc = p_TaxDisc, NetAmt = p_NetAmt
+    WHERE POID = p_POID;
+END//
+
 CREATE PROCEDURE Proc_Delete_PurchaseDetails(p_InvoiceID INT)
 BEGIN
     DELETE FROM PurchaseDetails WHERE InvoiceID = p_InvoiceID;
@@ -800,6 +825,15 @@ BEGIN
     FROM PurchaseMaster m
     INNER JOIN SupplierMaster s ON m.VendorID = s.SupplierID
     ORDER BY m.InvoiceID;
+END//
+
+CREATE PROCEDURE Proc_GetPurchaseOrder()
+BEGIN
+    SELECT o.POID, o.VendorID, s.Name, o.PODate, o.Remarks, o.GrossAmt,
+           IFNULL(o.TaxDisc, 0) AS TaxDisc, IFNULL(o.NetAmt, 0) AS NetAmt
+    FROM PurchaseOrder o
+    INNER JOIN SupplierMaster s ON o.VendorID = s.SupplierID
+    ORDER BY o.POID;
 END//
 
 -- Patients (PatientDataLayer) ------------------------------------------------------------------
@@ -1012,6 +1046,20 @@ BEGIN
     WHERE PatientID = p_PatientID
     ORDER BY PatientAdmissionID DESC
     LIMIT 1;
+END//
+
+-- The payment history of an admitted patient: the payments SavePaymentDetails linked to the
+-- patient (none when the patient has no admission).
+CREATE PROCEDURE Proc_GetPatientPayDetails(p_PatientID BIGINT)
+BEGIN
+    SELECT b.BillPayID, b.Amount, k.BankName, b.Cheque_CC_No, b.ChequeDate, m.Name AS Paymode
+    FROM PatientPayDetails pp
+    INNER JOIN BillPayDetails b ON pp.BillPayID = b.BillPayID
+    LEFT JOIN BankMaster k ON b.BankID = k.BankID
+    LEFT JOIN LookupsMaster m ON b.PayMode = m.ID
+    WHERE pp.PatientID = p_PatientID
+      AND EXISTS (SELECT 1 FROM PatientAddmissionInfo a WHERE a.PatientID = p_PatientID)
+    ORDER BY b.BillPayID;
 END//
 
 CREATE PROCEDURE Proc_InsertPatientGeneralExminations(

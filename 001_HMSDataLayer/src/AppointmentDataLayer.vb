@@ -23,8 +23,15 @@ Public Class AppointmentDataLayer
         Return objList
     End Function
 
+    ''' <summary>
+    ''' Today's appointments of the doctor: ID is the patient's id, Name the patient's name.
+    ''' </summary>
     Public Overrides Function GetTodayAppointmentList(ByVal drID As Integer) As List(Of Lookups)
-        Return Nothing
+        Dim objList As New List(Of Lookups)
+        For Each appDt In GetAppointments(drID, Today, Today)
+            objList.Add(New Lookups With {.ID = appDt.patientId, .Name = appDt.PatientName})
+        Next
+        Return objList
     End Function
 
     Public Overrides Function SaveAppointment(ByVal sender As PatientAppointment, ByVal Mode As FormAction) As Integer

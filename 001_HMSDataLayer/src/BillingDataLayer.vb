@@ -22,7 +22,7 @@ Public Class BillingDataLayer
 
         ' The Enterprise Library assigns these values to the procedure's parameters by position,
         ' so this order must match the parameter order of both Proc_Insert_Bill and
-        ' update_tbl_MyBill.
+        ' update_tbl_MyBill (which takes the bill's ID as a twelfth value).
         Dim ParamArr(10) As Object
         Dim key As Object
 
@@ -55,6 +55,8 @@ Public Class BillingDataLayer
                 End If
 
             ElseIf Mode = HMSLibrary.FormAction.Edit Then
+                ReDim Preserve ParamArr(11)
+                ParamArr(11) = bill.BillID
                 DataCommon.db.ExecuteNonQuery("update_tbl_MyBill", ParamArr)
                 MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
             End If

@@ -563,8 +563,8 @@ Public Class PatientDataLayer
                 objPatientDetails.PatientId = idr("PatientID")
             End If
             If Not (idr.IsClosed) Then idr.Close()
-            SQLQuery = "Exec Proc_GetPatienVisitInfo " & ID
-            idr = db.ExecuteReader(CommandType.Text, SQLQuery)
+            ' The payment history: the patient's payments that SavePaymentDetails recorded.
+            idr = db.ExecuteReader("Proc_GetPatientPayDetails", ID)
 
             While idr.Read
                 Dim objpatientinfo As New BillPayDetails

@@ -3,8 +3,27 @@ Imports HMSLibrary
 Public Class PurchaseDataLayer
     Inherits PurchaseDataProvider
     Dim SQLQuery As String = String.Empty
+    ''' <summary>
+    ''' The saved invoices (as GetPurchaseInvoice gives them) or the saved purchase orders.
+    ''' </summary>
     Public Overrides Function GetSavePOPI(ByVal PType As PurchaseEnum) As List(Of Purchase)
-
+        If PType = PurchaseEnum.PurchaseInvoice Then Return GetPurchaseInvoice()
+        Dim POList As New List(Of Purchase)
+        Dim rows As IDataReader = DataCommon.db.ExecuteReader(CommandType.StoredProcedure, "Proc_GetPurchaseOrder")
+        Do While rows.Read()
+            Dim bill As New Purchase
+            bill.PIPOID = rows("POID")
+            bill.VendorID = rows("VendorID")
+            bill.VendorName = rows("Name")
+            bill.PIPODate = rows("PODate")
+            bill.Remarks = CType(DataCommon.DBNullCheck(rows("Remarks")), String)
+            bill.SubTotal = CType(DataCommon.DBNullCheck(rows("GrossAmt")), Double)
+            bill.OtherCharges = rows("TaxDisc")
+            bill.NetAmt = rows("NetAmt")
+            POList.Add(bill)
+        Loop
+        rows.Close()
+        Return POList
     End Function
     ''' <summary>
     ''' The seven shared values are passed by position, so their order must match the stored
@@ -40,7 +59,10 @@ Public Class PurchaseDataLayer
                 End If
 
             ElseIf Mode = FormAction.Modify Then
-                DataCommon.db.ExecuteNonQuery("update_tbl_MyBill", parames)
+                ReDim Preserve parames(7)
+                parames(7) = bill.PIPOID
+                If PType = PurchaseEnum.PurchaseInvoice Then DataCommon.db.ExecuteNonQuery("Proc_UpdatePurchaseMaster", parames)
+                If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_UpdatePurchaseOrder", parames)
                 MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
             End If
             ' Lines are saved after the header because they are keyed by PIPOID, which an add sets
