@@ -312,7 +312,7 @@ CREATE TABLE PatientAddmissionInfo (
     Remarks VARCHAR(200) NULL,
     IsDischarged TINYINT(1) NOT NULL DEFAULT 0,
     DischargeDate DATETIME NULL,
-    DischargeBill BIGINT NULL
+    DischargeBill INT NULL
 );
 
 CREATE TABLE PatientPayDetails (
