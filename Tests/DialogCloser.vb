@@ -1,5 +1,8 @@
 Imports System.Windows.Forms
 
+' Message boxes from two tests at once crash Mono's WinForms, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Closes the message boxes that the data layer opens, as they open, and keeps their captions.
 ''' Use it around a call: Using closer As New DialogCloser ... End Using.
