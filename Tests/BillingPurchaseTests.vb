@@ -10,7 +10,7 @@ Public Class BillingPurchaseTests
         For Each name In itemNames
             bill.billItems.Add(New BillItems With {.ItemName = name, .ItemID = If(name = "", 0, NewItem(name)), .Qty = 1, .Rate = 10, .Amount = 10, .Description = name & " d"})
         Next
-        bill.billDisTax.Add(New BillDiscountTax With {.TaxDiscName = "VAT", .TaxDiscID = NewLookup(LookupTypes.BillCharges, 10), .Rate = 10, .Amount = 3})
+        bill.billDisTax.Add(New BillDiscountTax With {.TaxDiscName = "VAT", .TaxDiscID = NewLookup(LookupTypes.BillCharges, rate:=10), .Rate = 10, .Amount = 3})
         Return bill
     End Function
 

@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 
-' Message boxes from two tests at once crash Mono's WinForms, so the tests run one at a time.
+' The data layer's message boxes are WinForms windows, which Mono does not open safely from
+' several threads at once, and DialogCloser closes every open dialog: so tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -6,7 +6,7 @@ Public Class LoginAndCompanyTests
     Private ReadOnly dl As New MasterDataLayer
 
     Private Function NewUser(password As String, superUser As Boolean, profileID As Integer) As String
-        Dim name = Uniq("login")
+        Dim name = Unique("login")
         Dim user As New Users With {.Name = name, .Password = New HMS_Security().setEncrypt(password), .IsSuperUser = superUser, .ProfileID = profileID}
         Quietly(Function() dl.SaveUsers(user, FormAction.Add))
         Return name
@@ -23,7 +23,7 @@ Public Class LoginAndCompanyTests
 
     <Fact>
     Public Sub ProfileUserLogsInWithItsModuleRights()
-        Dim profile As New UserProfile With {.Name = Uniq("Desk"), .ModulesList = dl.GetModuleList(0)}
+        Dim profile As New UserProfile With {.Name = Unique("Desk"), .ModulesList = dl.GetModuleList(0)}
         profile.ModulesList.Single(Function(m) m.Name = HMSFormName.Banks).View = True
         Quietly(Function() dl.SaveUserProfile(profile, FormAction.Saving))
         Dim name = NewUser("s3cret", False, profile.ID)
@@ -46,20 +46,20 @@ Public Class LoginAndCompanyTests
         End Using
         Assert.Equal(0, login.UserID)
         Assert.Contains("Login failed!", captions)
-        Assert.Equal(0, dl.ValidateUser(Uniq("nobody"), "right").UserID)
+        Assert.Equal(0, dl.ValidateUser(Unique("nobody"), "right").UserID)
     End Sub
 
     <Fact>
     Public Sub LockedUserGetsNothing()
         Dim name = NewUser("pw", True, 0)
-        Sql("UPDATE SecurityMaster SET IsLocked = 1 WHERE UserName = @p0", name)
+        Scalar("UPDATE SecurityMaster SET IsLocked = 1 WHERE UserName = @v0", name)
         Assert.Null(Quietly(Function() dl.ValidateUser(name, "pw")))
     End Sub
 
     <Fact>
     Public Sub CompanyInfoIsUpdatedAndLoginSeesItsNameAndItemNumberFlag()
         Dim original = dl.GetCompanyInfo()
-        Dim changed As New CompanyInfo With {.Name = Uniq("Clinic"), .Address = "Baner, Pune", .TelNo = "020-555", .Description = "24x7",
+        Dim changed As New CompanyInfo With {.Name = Unique("Clinic"), .Address = "Baner, Pune", .TelNo = "020-555", .Description = "24x7",
             .VATNo = "VAT1", .CSTNo = "CST2", .InvoiceTerm = "Net 30", .ItemNoAuto = Not original.ItemNoAuto,
             .SalesBillPrefix = "INV/", .SalesCurrentNo = 41, .SalesSufix = "/26"}
         Try
@@ -84,9 +84,9 @@ Public Class ChartTests
     <Fact>
     Public Sub MonthlySalesCollectionsAndPatientInflowOfAYear()
         Dim year = New Random().Next(1901, 1990)
-        Dim patient = Function(day As Date) Sql("INSERT INTO PatientRegistration (FirstName, Gender, PatientType, RegistrationDate, Age) VALUES (@p0, 0, 1, @p1, 30); SELECT LAST_INSERT_ID()", Uniq("P"), day)
-        Dim bill = Function(day As Date, amount As Decimal) Sql("INSERT INTO BillingMaster (BillDate, PatientID, NetAmt, CreatedBy) VALUES (@p0, 1, @p1, 1); SELECT LAST_INSERT_ID()", day, amount)
-        Dim pay = Sub(billID As Object, amount As Decimal) Sql("INSERT INTO BillPayDetails (BillID, Amount, PayMode) VALUES (@p0, @p1, 1)", billID, amount)
+        Dim patient = Function(day As Date) Scalar("INSERT INTO PatientRegistration (FirstName, Gender, PatientType, RegistrationDate, Age) VALUES (@v0, 0, 1, @v1, 30); SELECT LAST_INSERT_ID()", Unique("P"), day)
+        Dim bill = Function(day As Date, amount As Decimal) Scalar("INSERT INTO BillingMaster (BillDate, PatientID, GrAmt, OtherCharges, NetAmt, CreatedBy) VALUES (@v0, 1, @v1, 0, @v1, 1); SELECT LAST_INSERT_ID()", day, amount)
+        Dim pay = Sub(billID As Object, amount As Decimal) Scalar("INSERT INTO BillPayDetails (BillID, Amount, PayMode) VALUES (@v0, @v1, 1)", billID, amount)
         patient(New Date(year, 3, 2))
         patient(New Date(year, 3, 28))
         patient(New Date(year, 7, 15))

@@ -1,48 +1,11 @@
 Imports System.Collections.ObjectModel
 
-' The data layer's message boxes are WinForms windows, which Mono does not open safely from
-' several threads at once, and DialogCloser closes every open dialog: so tests run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
-''' <summary>
-''' Small helpers of the data-layer tests: unique names, saves with their message boxes closed, and
-''' rows written straight into the test database.
-''' </summary>
-Friend Module TestData
-    Public Function Uniq(prefix As String) As String
-        Return prefix & Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
-
-    Public Function Quietly(Of T)(call_ As Func(Of T)) As T
-        Using closer As New DialogCloser
-            Return call_()
-        End Using
-    End Function
-
-    ''' <summary>Runs SQL with the values as @p0, @p1, … and gives the first column of the first row.</summary>
-    Public Function Sql(text As String, ParamArray values As Object()) As Object
-        Dim command = DataCommon.db.GetSqlStringCommand(text)
-        For i = 0 To values.Length - 1
-            DataCommon.db.AddInParameter(command, "@p" & i, DbType.Object, values(i))
-        Next
-        Return DataCommon.db.ExecuteScalar(command)
-    End Function
-
-    ''' <summary>Adds a look-up of the type as LookupsControl does and gives its id.</summary>
-    Public Function NewLookup(type As LookupTypes, Optional name As String = Nothing) As Integer
-        name = If(name, Uniq("L"))
-        Dim dl As New MasterDataLayer
-        Quietly(Function() dl.SaveLookup(New Lookups With {.Name = name, .LookupType = type}, FormAction.Save))
-        Return dl.GetLookupList(type).Single(Function(l) l.Name = name).ID
-    End Function
-End Module
-
 Public Class MasterDataTests
     Private ReadOnly dl As New MasterDataLayer
 
     <Fact>
     Public Sub BankIsAddedAndListed()
-        Dim name = Uniq("Bank")
+        Dim name = Unique("Bank")
         Assert.True(Quietly(Function() dl.SaveBanks(New Banks With {.Name = name, .BranchName = "Fort", .Address = "MG Road", .TelNo = "022-1"}, FormAction.AddNew)))
         Dim bank = dl.GetBanksList().Single(Function(b) b.Name = name)
         Assert.Equal({"Fort", "MG Road", "022-1"}, {bank.BranchName, bank.Address, bank.TelNo})
@@ -50,7 +13,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub DepartmentIsAddedWithItsInchargeAndListed()
-        Dim name = Uniq("Dept")
+        Dim name = Unique("Dept")
         Assert.True(Quietly(Function() dl.SaveDepartments(New Departments With {.Name = name, .Charges = 0, .Incharge = 7, .Description = "first floor"}, FormAction.Add)))
         Dim dept = dl.GetDepartmentsList().Single(Function(d) d.Name = name)
         Assert.Equal(7, dept.Incharge)
@@ -59,14 +22,14 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub ComplaintIsAddedAndListed()
-        Dim name = Uniq("Cough")
+        Dim name = Unique("Cough")
         Assert.True(Quietly(Function() dl.SaveComplaints(New Complaints With {.Name = name}, FormAction.NewDataMode)))
         Assert.Contains(dl.GetComplaintsList(), Function(c) c.Name = name AndAlso c.ID > 0)
     End Sub
 
     <Fact>
     Public Sub DoctorIsAddedAndListedInBothLists()
-        Dim first = Uniq("Dr")
+        Dim first = Unique("Dr")
         Dim doctor As New Doctors With {.FirstName = first, .LastName = "Rao", .SurName = "K", .Gender = CType(CInt(True), Genders),
             .Age = 45, .LicenseNo = "LIC-" & first, .ConsultationCharge = 300, .Specialization = NewLookup(LookupTypes.Specialization),
             .DrType = NewLookup(LookupTypes.DoctorType), .MobileNo = "98200"}
@@ -80,7 +43,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub EmployeeIsAddedAndListedInBothLists()
-        Dim empNo = Uniq("E")
+        Dim empNo = Unique("E")
         Dim emp As New Employees With {.EmpNo = empNo, .FirstName = "Asha", .LastName = "Nair", .SurName = "P", .TelephoneNo = "0484",
             .MobileNo = "9447", .Age = 31, .Gender = Genders.Female, .EmpType = NewLookup(LookupTypes.EmployeeType)}
         Assert.True(Quietly(Function() dl.SaveEmployees(emp, FormAction.AddNew)))
@@ -92,13 +55,13 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub RoomIsAddedListedAndUpdated()
-        Dim roomNo = Uniq("R")
+        Dim roomNo = Unique("R")
         Dim room As New Rooms With {.RoomNo = roomNo, .DeptID = 1, .WardID = 1, .RoomCost = 1500, .DrVisit = 200, .NurseCharges = 100,
             .IVCharges = 50, .RoomType = NewLookup(LookupTypes.RoomType), .Description = "AC"}
         Assert.True(Quietly(Function() dl.SaveRooms(room, FormAction.Add)))
         room.ID = dl.GetRoomsList().Single(Function(r) r.RoomNo = roomNo).ID
         Assert.Contains(dl.GetRoomsLookupList(), Function(l) l.ID = room.ID AndAlso l.Name = roomNo)
-        room.RoomNo = Uniq("R")
+        room.RoomNo = Unique("R")
         room.Description = "non-AC"
         Assert.True(Quietly(Function() dl.SaveRooms(room, FormAction.Update)))
         Dim saved = dl.GetRoomsList().Single(Function(r) r.ID = room.ID)
@@ -107,14 +70,14 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub WardIsAddedAndListed()
-        Dim wardNo = Uniq("W")
+        Dim wardNo = Unique("W")
         Assert.True(Quietly(Function() dl.SaveWards(New Wards With {.WardNo = wardNo, .DeptID = 1, .Description = "general"}, FormAction.Add)))
         Assert.Contains(dl.GetWardsList(), Function(w) w.WardNo = wardNo AndAlso w.Description = "general")
     End Sub
 
     <Fact>
     Public Sub VendorIsAddedAndListed()
-        Dim name = Uniq("Vendor")
+        Dim name = Unique("Vendor")
         Dim vendor As New Vendor With {.Name = name & "  ", .Address = " Pune ", .Description = "Bldg 4", .TelNo = "020", .MobileNo = "98",
             .ContactPerson = "Ravi", .Email = "v@x.in", .Creditlimit = 5000}
         Assert.True(Quietly(Function() dl.SaveVendor(vendor, FormAction.Add)))
@@ -125,7 +88,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub LookupIsAddedListedByTypeAndUpdated()
-        Dim name = Uniq("GST")
+        Dim name = Unique("GST")
         Dim lookup As New Lookups With {.Name = name, .LookupType = LookupTypes.BillCharges, .Rate = 18, .Description = "tax"}
         Assert.True(Quietly(Function() dl.SaveLookup(lookup, FormAction.Save)))
         Dim byType = dl.GetLookupList(LookupTypes.BillCharges).Single(Function(l) l.Name = name)
@@ -135,7 +98,7 @@ Public Class MasterDataTests
         Assert.Equal("tax", all.Description)
 
         lookup.ID = byType.ID
-        lookup.Name = Uniq("CGST")
+        lookup.Name = Unique("CGST")
         lookup.Rate = 9
         Assert.True(Quietly(Function() dl.SaveLookup(lookup, FormAction.Update)))
         Dim updated = dl.GetLookupList(LookupTypes.BillCharges).Single(Function(l) l.ID = lookup.ID)
@@ -152,9 +115,9 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub ItemKeepsItsTypedCodeOrGetsANumberWhenTheCompanySaysSo()
-        Dim unit = NewLookup(LookupTypes.UOM, Uniq("Box"))
-        Dim category = NewLookup(LookupTypes.ItemCategory, Uniq("Cat"))
-        Dim typed As New ItemsService With {.ItemCode = Uniq("C"), .Name = Uniq("Gauze"), .Rate = 12.5, .UOM = unit, .Category = category,
+        Dim unit = NewLookup(LookupTypes.UOM, Unique("Box"))
+        Dim category = NewLookup(LookupTypes.ItemCategory, Unique("Cat"))
+        Dim typed As New ItemsService With {.ItemCode = Unique("C"), .Name = Unique("Gauze"), .Rate = 12.5, .UOM = unit, .Category = category,
             .IsInventoryItem = True, .Description = "roll", .ROL = 10}
         Dim typedID = Quietly(Function() dl.SaveItem(typed, FormAction.NewMode))
         Assert.True(typedID > 0)
@@ -165,7 +128,7 @@ Public Class MasterDataTests
         Assert.Equal(12.5, saved.Rate)
         Assert.True(saved.IsInventoryItem)
 
-        Dim auto As New ItemsService With {.ItemCode = "typed", .Name = Uniq("X-Ray"), .Rate = 400, .isItemNoAuto = True}
+        Dim auto As New ItemsService With {.ItemCode = "typed", .Name = Unique("X-Ray"), .Rate = 400, .isItemNoAuto = True}
         Dim autoID = Quietly(Function() dl.SaveItem(auto, FormAction.NewMode))
         Dim service = dl.GetItemServiceList().Single(Function(i) i.ID = autoID)
         Assert.InRange(CInt(service.ItemCode), typedID + 1, autoID)
@@ -175,9 +138,9 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub MedicineIsAddedWithItsDetailsAndPlaces()
-        Dim shelf = Uniq("S"), rack = Uniq("K"), box = Uniq("B")
+        Dim shelf = Unique("S"), rack = Unique("K"), box = Unique("B")
         Dim generic = NewLookup(LookupTypes.GenericDrug), maker = NewLookup(LookupTypes.MedicineManufacturer), kind = NewLookup(LookupTypes.MedicineType)
-        Dim medicine As New MedicineItemsDtl With {.ItemCode = Uniq("M"), .Name = Uniq("Paracetamol"), .IsInventoryItem = True,
+        Dim medicine As New MedicineItemsDtl With {.ItemCode = Unique("M"), .Name = Unique("Paracetamol"), .IsInventoryItem = True,
             .strenght = "500 mg", .composition = "paracetamol", .genericDrug = generic, .mfg = maker, .medicineType = kind,
             .shelfNo = shelf, .rackNo = rack, .boxNo = box}
         Assert.True(Quietly(Function() dl.SaveMedicine(medicine, FormAction.INSERT)))
@@ -194,7 +157,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub AlertIsAddedAndListed()
-        Dim subject = Uniq("Call lab")
+        Dim subject = Unique("Call lab")
         Dim alert As New Alerts With {.Subject = subject, .Note = "reports", .AlertDate = New Date(2030, 5, 6, 10, 30, 0), .CreatedBy = 1}
         Assert.True(Quietly(Function() dl.SaveAlert(alert, FormAction.AddNew)))
         Dim saved = dl.GetAlertsList().Single(Function(a) a.Subject = subject)
@@ -205,7 +168,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub UserProfileIsSavedWithItsModuleRights()
-        Dim profile As New UserProfile With {.Name = Uniq("Nurses"), .ModulesList = dl.GetModuleList(0)}
+        Dim profile As New UserProfile With {.Name = Unique("Nurses"), .ModulesList = dl.GetModuleList(0)}
         Assert.All(profile.ModulesList, Sub(m) Assert.False(m.View Or m.Add))
         Dim billing = profile.ModulesList.Single(Function(m) m.Name = HMSFormName.Billing)
         billing.View = True
@@ -221,7 +184,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub UserIsAddedWithEncryptedPasswordAndListed()
-        Dim name = Uniq("user")
+        Dim name = Unique("user")
         Dim user As New Users With {.Name = name, .Password = New HMS_Security().setEncrypt("pw"), .IsSuperUser = True}
         Assert.True(Quietly(Function() dl.SaveUsers(user, FormAction.Add)))
         Dim saved = dl.GetUsersList().Single(Function(u) u.Name = name)
@@ -232,9 +195,9 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub BillTemplateIsSavedWithItsItemsInOrder()
-        Dim first = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Uniq("T"), .Name = Uniq("Dressing"), .Rate = 50}, FormAction.Add))
-        Dim second = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Uniq("T"), .Name = Uniq("Injection"), .Rate = 80}, FormAction.Add))
-        Dim template As New BillTemplate With {.Name = Uniq("OPD"), .Description = "opd visit", .CreatedBy = 1,
+        Dim first = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Unique("T"), .Name = Unique("Dressing"), .Rate = 50}, FormAction.Add))
+        Dim second = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Unique("T"), .Name = Unique("Injection"), .Rate = 80}, FormAction.Add))
+        Dim template As New BillTemplate With {.Name = Unique("OPD"), .Description = "opd visit", .CreatedBy = 1,
             .ItemsList = New List(Of BillTemplateItems) From {New BillTemplateItems With {.ItemID = second, .ItemOrder = 1},
                                                                New BillTemplateItems With {.ItemID = first, .ItemOrder = 2}}}
         Assert.True(Quietly(Function() dl.SaveBillTemplate(template, FormAction.NewRecord)))
@@ -246,23 +209,23 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub FindingIsAddedListedByCategoryAndUpdated()
-        Dim categoryName = Uniq("Eye")
+        Dim categoryName = Unique("Eye")
         Dim category = NewLookup(LookupTypes.FindingCategory, categoryName)
-        Dim finding As New Finding With {.Name = Uniq("Redness"), .findingCategory = category}
+        Dim finding As New Finding With {.Name = Unique("Redness"), .findingCategory = category}
         Assert.True(Quietly(Function() dl.SaveFinding(finding, FormAction.Create)))
         Dim saved = dl.GetFindingsList().Single(Function(f) f.Name = finding.Name)
         Assert.Equal(categoryName, saved.findingCategoryName)
         Assert.Equal({saved.ID}, dl.GetFindingsCategoryList(category).Select(Function(f) f.ID))
         finding.ID = saved.ID
-        finding.Name = Uniq("Swelling")
+        finding.Name = Unique("Swelling")
         Assert.True(Quietly(Function() dl.SaveFinding(finding, FormAction.Update)))
         Assert.Equal(finding.Name, dl.GetFindingsCategoryList(category).Single().Name)
     End Sub
 
     <Fact>
     Public Sub InvestigationIsAddedListedAndUpdated()
-        Dim categoryName = Uniq("Blood")
-        Dim investigation As New Investigation With {.Name = Uniq("CBC"), .investigationCategory = NewLookup(LookupTypes.InvestigationCategory, categoryName), .Description = "fasting"}
+        Dim categoryName = Unique("Blood")
+        Dim investigation As New Investigation With {.Name = Unique("CBC"), .investigationCategory = NewLookup(LookupTypes.InvestigationCategory, categoryName), .Description = "fasting"}
         Assert.True(Quietly(Function() dl.SaveInvestigation(investigation, FormAction.Create)))
         Dim saved = dl.GetInvestigationList().Single(Function(i) i.Name = investigation.Name)
         Assert.Equal({categoryName, "fasting"}, {saved.investigationCategoryName, saved.Description})
@@ -274,10 +237,10 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub ProblemIsAddedListedByCategoryAsChiefComplaintAndUpdated()
-        Dim categoryName = Uniq("Chest")
+        Dim categoryName = Unique("Chest")
         Dim category = NewLookup(LookupTypes.ProblemCategory, categoryName)
-        Dim chief As New Problems With {.Name = Uniq("Chest pain"), .problemCategory = category, .ChiefComplaint = True, .Description = "acute"}
-        Dim other As New Problems With {.Name = Uniq("Wheeze"), .problemCategory = category}
+        Dim chief As New Problems With {.Name = Unique("Chest pain"), .problemCategory = category, .ChiefComplaint = True, .Description = "acute"}
+        Dim other As New Problems With {.Name = Unique("Wheeze"), .problemCategory = category}
         Assert.True(Quietly(Function() dl.SaveProblem(chief, FormAction.Add)))
         Assert.True(Quietly(Function() dl.SaveProblem(other, FormAction.Add)))
         Dim saved = dl.GetProblemsList().Single(Function(p) p.Name = chief.Name)
@@ -296,25 +259,25 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub TreatmentProcedureIsAddedListedAndUpdated()
-        Dim categoryName = Uniq("Dental")
-        Dim procedure As New TreatmentProcedure With {.Name = Uniq("Scaling"), .procedureCategory = NewLookup(LookupTypes.ProcedureCategory, categoryName), .Description = "30 min"}
+        Dim categoryName = Unique("Dental")
+        Dim procedure As New TreatmentProcedure With {.Name = Unique("Scaling"), .procedureCategory = NewLookup(LookupTypes.ProcedureCategory, categoryName), .Description = "30 min"}
         Assert.True(Quietly(Function() dl.SaveTreatmentProcedures(procedure, FormAction.Create)))
         Dim saved = dl.GetTreatmentProceduresList().Single(Function(p) p.Name = procedure.Name)
         Assert.Equal({categoryName, "30 min"}, {saved.procedureCategoryName, saved.Description})
         procedure.ID = saved.ID
-        procedure.Name = Uniq("Polishing")
+        procedure.Name = Unique("Polishing")
         Assert.True(Quietly(Function() dl.SaveTreatmentProcedures(procedure, FormAction.Update)))
         Assert.Equal(procedure.Name, dl.GetTreatmentProceduresList().Single(Function(p) p.ID = saved.ID).Name)
     End Sub
 
     <Fact>
     Public Sub DiagnosisTreeHoldsChildrenUnderTheirParentAndIsUpdated()
-        Dim root As New Diagnosis With {.Name = Uniq("fever"), .Description = "root"}
+        Dim root As New Diagnosis With {.Name = Unique("fever"), .Description = "root"}
         Assert.True(Quietly(Function() dl.SaveDiagnosis(root, FormAction.NewDataMode)))
         root.ID = dl.GetDiagnosisList().Single(Function(d) d.Name = root.Name).ID
-        Dim child As New Diagnosis With {.Name = Uniq("malaria"), .parentID = root.ID}
+        Dim child As New Diagnosis With {.Name = Unique("malaria"), .parentID = root.ID}
         Assert.True(Quietly(Function() dl.SaveDiagnosis(child, FormAction.NewDataMode)))
-        Dim grandChild As New Diagnosis With {.Name = Uniq("vivax")}
+        Dim grandChild As New Diagnosis With {.Name = Unique("vivax")}
         Dim tree = dl.GetDiagnosisList()
         Dim savedChild = tree.Single(Function(d) d.ID = root.ID).subItems.Single()
         Assert.Equal({child.Name, root.Name}, {savedChild.Name, savedChild.parentName})
@@ -334,12 +297,12 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub PrescriptionTemplateIsSavedWithItsItems()
-        Dim medicine As New MedicineItemsDtl With {.ItemCode = Uniq("P"), .Name = Uniq("Amoxicillin"), .IsInventoryItem = True}
+        Dim medicine As New MedicineItemsDtl With {.ItemCode = Unique("P"), .Name = Unique("Amoxicillin"), .IsInventoryItem = True}
         Quietly(Function() dl.SaveMedicine(medicine, FormAction.INSERT))
         Dim medicineID = dl.GetMedicineLookupItems().Single(Function(m) m.Name = medicine.Name).ID
-        Dim frequencyName = Uniq("TDS")
+        Dim frequencyName = Unique("TDS")
         Dim frequency = NewLookup(LookupTypes.MedicineFrequency, frequencyName)
-        Dim template As New PrescriptionTemplate With {.prescription = Uniq("Throat"), .remarks = "adult",
+        Dim template As New PrescriptionTemplate With {.prescription = Unique("Throat"), .remarks = "adult",
             .ItemsList = New ObservableCollection(Of PatientPrescription) From {
                 New PatientPrescription With {.medicineItemID = medicineID, .dosage = 1, .frequency = frequency, .duaration = 5, .periods = "Days"}}}
         Assert.True(Quietly(Function() dl.SavePrescriptionTemplate(template, FormAction.Create)))

@@ -19,12 +19,18 @@ Friend Module TestRows
         Return DataCommon.db.ExecuteScalar(command)
     End Function
 
+    Function Quietly(Of T)(call_ As Func(Of T)) As T
+        Using closer As New DialogCloser
+            Return call_()
+        End Using
+    End Function
+
     Function Insert(sql As String, ParamArray values() As Object) As Integer
         Return CInt(Scalar(sql & "; SELECT LAST_INSERT_ID()", values))
     End Function
 
-    Function NewLookup(type As LookupTypes, Optional rate As Double = 0) As Integer
-        Return Insert("INSERT INTO LookupsMaster (Name, Type, Rate) VALUES (@v0, @v1, @v2)", Unique("L"), CInt(type), rate)
+    Function NewLookup(type As LookupTypes, Optional name As String = Nothing, Optional rate As Double = 0) As Integer
+        Return Insert("INSERT INTO LookupsMaster (Name, Type, Rate) VALUES (@v0, @v1, @v2)", If(name, Unique("L")), CInt(type), rate)
     End Function
 
     Function NewDoctor() As Integer
