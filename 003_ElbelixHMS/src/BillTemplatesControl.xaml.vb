@@ -7,7 +7,7 @@ Imports System.Windows.Controls
 Imports System.Windows.Input
 Partial Public Class BillTemplatesControl
     Implements IHMSData
-    Public Property ID As Integer
+    Public Property ID As Integer Implements IHMSData.ID
 
 
     Dim BillTemp As HMSLibrary.BillTemplate
@@ -63,7 +63,7 @@ Partial Public Class BillTemplatesControl
         ' BillTemp exists only after AddNew has run from Loaded.
         BillTemp.Name = NameTextBox.Text
         BillTemp.Description = DescriptionTextBox.Text
-        BillTemp.CreatedBy = loginInfo.UserID
+        BillTemp.CreatedBy = AppCommon.loginInfo.UserID
         If DL.SaveBillTemplate(BillTemp, ActionMode) = True Then
             Return True
         Else
@@ -113,7 +113,7 @@ Partial Public Class BillTemplatesControl
 
     Private Sub ItemNameTextBox_KeyUp(sender As Object, e As System.Windows.Input.KeyEventArgs)
         If e.Key = Key.F1 Then
-            Dim lkp As New LookupsWindow(LookupsList.ItemsList)
+            Dim lkp As New LookupsWindow(LookupsList.ItemsServicesList)
             lkp.ShowDialog()
             Dim selItem As ItemsService = CType(lkp.SelectedObject, ItemsService)
             If lkp.SelectedObject Is Nothing Then

@@ -102,7 +102,7 @@ Partial Public Class DoctorsControl
         Dim lookup As List(Of Lookups) = md.GetLookupList(LookUpTypes.DoctorType)
         DrTypeComboBox.ItemsSource = lookup
 
-        lookup = md.GetLookupList(LookUpTypes.Specializations)
+        lookup = md.GetLookupList(HMSDataLayer.LookupTypes.Specialization)
         SpecializationComboBox.ItemsSource = lookup
 
     End Sub
@@ -137,7 +137,7 @@ Partial Public Class DoctorsControl
 
     End Sub
 
-    Sub BackView()
+    Sub BackView() Implements IHMSData.BackView
         MainGrid.Visibility = Windows.Visibility.Visible
         FindStackPanel.Visibility = Windows.Visibility.Collapsed
     End Sub

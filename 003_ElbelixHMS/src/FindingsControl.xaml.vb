@@ -79,7 +79,7 @@ Public Class FindingsControl
         ' Loaded can fire again when the control is re-attached, so the form resets each time.
         AddNew()
         Dim ds As HMSDataLayer.MasterDataLayer = New HMSDataLayer.MasterDataLayer
-        Dim list As List(Of Lookups) = ds.GetLookupList(MasterlistType.FindingCategories)
+        Dim list As List(Of Lookups) = ds.GetLookupList(HMSDataLayer.LookupTypes.FindingCategory)
         findingCategoryComboBox.ItemsSource = list
     End Sub
 

@@ -16,7 +16,7 @@ Public Class InvestigationControl
         ' clearing the fields.
         ActionMode = FormAction.Create
         Dim ds As HMSDataLayer.MasterDataLayer = New HMSDataLayer.MasterDataLayer
-        Dim list As List(Of Lookups) = ds.GetLookupList(MasterlistType.InvestigationCategory)
+        Dim list As List(Of Lookups) = ds.GetLookupList(HMSDataLayer.LookupTypes.InvestigationCategory)
         investigationCategoryComboBox.ItemsSource = list
     End Sub
 

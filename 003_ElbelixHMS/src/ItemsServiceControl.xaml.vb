@@ -71,11 +71,11 @@ Partial Public Class ItemsServiceControl
     Private Sub ItemsUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         Dim dbLayer As New MasterDataLayer()
 
-        Dim categories As List(Of Lookups) = dbLayer.GetLookupList(Enumerations.LookupTypes.Category)
+        Dim categories As List(Of Lookups) = dbLayer.GetLookupList(HMSDataLayer.LookupTypes.ItemCategory)
         Me.CategoryComboBox.ItemsSource = categories
         Me.SubCategoryComboBox.ItemsSource = categories
 
-        Dim uoms As List(Of Lookups) = dbLayer.GetLookupList(Enumerations.LookupTypes.UOM)
+        Dim uoms As List(Of Lookups) = dbLayer.GetLookupList(HMSDataLayer.LookupTypes.UOM)
         Me.UOMComboBox.ItemsSource = uoms
         ActionMode = FormAction.NewMode
         If AppCommon.loginInfo.isItemNoAuto = True Then
@@ -83,7 +83,7 @@ Partial Public Class ItemsServiceControl
         End If
     End Sub
 
-    Public Sub AddNew()
+    Public Sub AddNew() Implements IHMSData.AddNew
         Me.ActionMode = FormAction.NewMode
         Me.ItemCodeTextBox.Text = String.Empty
         Me.ItemNameTextBox.Text = String.Empty

@@ -7,8 +7,8 @@ Imports HMSDataLayer
 
 Public Class LookupsControl
     Implements IHMSData
-    Public Property ID As Integer
-    Public Property ActionMode As FormAction
+    Public Property ID As Integer Implements IHMSData.ID
+    Public Property ActionMode As FormAction Implements IHMSData.ActionMode
 
 
     Public Sub New()
@@ -23,7 +23,7 @@ Public Class LookupsControl
         TypeComboBox.ItemsSource = dt
     End Sub
 
-    Public Function DataValidation() As Boolean
+    Public Function DataValidation() As Boolean Implements IHMSData.DataValidation
         Dim isValidate As Boolean = False
         Try
             If Trim(NameTextBox.Text) = "" Then
@@ -110,7 +110,7 @@ Public Class LookupsControl
         SearchDataGrid.ItemsSource = dt
     End Sub
 
-    Public Sub BackView()
+    Public Sub BackView() Implements IHMSData.BackView
         MainGrid.Visibility = Windows.Visibility.Visible
         FindStackPanel.Visibility = Windows.Visibility.Hidden
     End Sub

@@ -94,16 +94,16 @@ Public Class MedicinesControl
 
     Private Sub ItemsUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         Dim dl As New HMSDataLayer.MasterDataLayer
-        Dim list As List(Of Lookups) = dl.GetLookupList(LookupTypes.ItemCategory)
+        Dim list As List(Of Lookups) = dl.GetLookupList(HMSDataLayer.LookupTypes.ItemCategory)
         CategoryComboBox.ItemsSource = list
         ' Category and sub category share one lookup list.
         SubCategoryComboBox.ItemsSource = list
-        list = dl.GetLookupList(LookupTypes.genericDrug)
+        list = dl.GetLookupList(HMSDataLayer.LookupTypes.GenericDrug)
         GenericDrugComboBox.ItemsSource = list
 
-        list = dl.GetLookupList(LookupTypes.mfg)
+        list = dl.GetLookupList(HMSDataLayer.LookupTypes.MedicineManufacturer)
         ManufacturerComboBox.ItemsSource = list
-        list = dl.GetLookupList(LookupTypes.medicineType)
+        list = dl.GetLookupList(HMSDataLayer.LookupTypes.MedicineType)
         MedicineTypeComboBox.ItemsSource = list
 
         list = dl.GetBoxNos()

@@ -81,7 +81,7 @@ Partial Public Class NextContactControl
 
         AppointmentTime.Value = Date.Now
         Dim controller As New MasterDataLayer
-        Dim _alertTypes As List(Of Lookups) = controller.GetLookupList(LookUpTypes.AlertType)
+        Dim _alertTypes As List(Of Lookups) = controller.GetLookupList(HMSDataLayer.LookupTypes.ContactType)
         ContactTypeComboBox.ItemsSource = _alertTypes
     End Sub
 

@@ -63,10 +63,10 @@ Partial Public Class NextRecallControl
 
         Dim mdl As New MasterDataLayer
 
-        Dim l As List(Of Lookups) = mdl.GetLookupList(LookupType.RecallType)
+        Dim l As List(Of Lookups) = mdl.GetLookupList(HMSDataLayer.LookupTypes.RecallType)
         RecallTypeComboBox.ItemsSource = l
 
-        l = mdl.GetLookupList(LookupType.RecallStatus)
+        l = mdl.GetLookupList(HMSDataLayer.LookupTypes.RecallStatus)
 
         RecallStatusComboBox.ItemsSource = l
 

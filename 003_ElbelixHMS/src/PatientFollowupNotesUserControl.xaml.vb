@@ -22,7 +22,7 @@ Partial Public Class PatientFollowupNotesUserControl
         VisitDateDatePicker.DisplayDateEnd = Date.Now
         ActionMode = FormAction.AddNew
         Dim mas As New MasterDataLayer
-        Dim items As List(Of Lookups) = mas.GetLookupList(LookupType.VisitStatus)
+        Dim items As List(Of Lookups) = mas.GetLookupList(HMSDataLayer.LookupTypes.VisitStatus)
         VisitStatusComboBox.ItemsSource = items
         items = mas.GetDoctorsLookList()
         ConsultingDocComboBox.ItemsSource = items
@@ -62,7 +62,7 @@ Partial Public Class PatientFollowupNotesUserControl
         End If
         ' The dialog is modal, and FormType picks which kind of booking it handles.
         Dim window As New AppointmentWindow(ID)
-        window.FormType = FormsList.Appointment
+        window.FormType = FormsList.NextAppointment
         window.ShowDialog()
     End Sub
 
@@ -71,7 +71,7 @@ Partial Public Class PatientFollowupNotesUserControl
             Return
         End If
         Dim window As New AppointmentWindow(ID)
-        window.FormType = FormsList.PhoneAppointment
+        window.FormType = FormsList.NextContact
         window.ShowDialog()
 
     End Sub
@@ -81,7 +81,7 @@ Partial Public Class PatientFollowupNotesUserControl
             Return
         End If
         Dim window As New AppointmentWindow(ID)
-        window.FormType = FormsList.Recall
+        window.FormType = FormsList.NextRecall
         window.ShowDialog()
 
     End Sub

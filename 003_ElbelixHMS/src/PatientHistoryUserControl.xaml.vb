@@ -14,7 +14,7 @@ Partial Public Class PatientHistoryUserControl
         _patientHistory = New PatientHistory
         ActionMode = FormAction.AddNew
         Dim mas As New MasterDataLayer
-        Dim items As List(Of Lookups) = mas.GetLookupList(LookupType.Immunizations)
+        Dim items As List(Of Lookups) = mas.GetLookupList(HMSDataLayer.LookupTypes.Immunization)
         For Each item As Lookups In items
             ' Every immunization starts unchecked, and its lookup ID is kept as a string on the
             ' list item.
@@ -22,7 +22,7 @@ Partial Public Class PatientHistoryUserControl
         Next
         ImmunizationCheckedListBox.ListBox.ItemsSource = _patientHistory.immunizationItems
 
-        items = mas.GetLookupList(LookupType.Habits)
+        items = mas.GetLookupList(HMSDataLayer.LookupTypes.Habits)
         For Each item As Lookups In items
             ' Habits are built the same way as immunizations: unchecked, with the lookup ID as a
             ' string.

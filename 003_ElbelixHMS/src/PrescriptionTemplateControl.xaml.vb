@@ -11,8 +11,8 @@ Imports HMSDataLayer
 Partial Public Class PrescriptionTemplateControl
     Implements IHMSData
 
-    Public Property ID As Integer
-    Public Property ActionMode As FormAction
+    Public Property ID As Integer Implements IHMSData.ID
+    Public Property ActionMode As FormAction Implements IHMSData.ActionMode
 
     Dim lstMed As New List(Of MedicineItemsDtl)
     Dim PresTemp As PrescriptionTemplate
@@ -21,7 +21,7 @@ Partial Public Class PrescriptionTemplateControl
     ''' Returns True only when the name is not blank and, in Create mode, no row with that name is
     ''' found. Any exception is logged and gives False.
     ''' </summary>
-    Public Function DataValidation() As Boolean
+    Public Function DataValidation() As Boolean Implements IHMSData.DataValidation
         Dim IsValid As Boolean = False
         Try
             If Trim(NameTextBox.Text) = "" Then
@@ -133,7 +133,7 @@ Partial Public Class PrescriptionTemplateControl
         SearchDataGrid.ItemsSource = lst
     End Sub
 
-    Sub BackView()
+    Sub BackView() Implements IHMSData.BackView
         MainGrid.Visibility = Windows.Visibility.Visible
         FindStackPanel.Visibility = Windows.Visibility.Collapsed
     End Sub

@@ -17,7 +17,7 @@ Public Class ProblemsControl
         ActionMode = FormAction.Add
 
         Dim DL As New MasterDataLayer
-        Dim probs = DL.GetLookupList(LookupType.ProblemCategory)
+        Dim probs = DL.GetLookupList(HMSDataLayer.LookupTypes.ProblemCategory)
 
         problemCategoryComboBox.ItemsSource = probs
 

@@ -70,25 +70,25 @@ Public Class ReportViewerUserControl
 
             Case ReportsList.BillCumReceipt
                 LoadBillCumReceipt()
-            Case ReportsList.AdvanceReceipt
+            Case ReportsList.AdvPayReceipt
                 LoadAdvPayReceipt()
-            Case ReportsList.BillRegister
+            Case ReportsList.RegisterBill
                 LoadBillRegister()
-            Case ReportsList.PatientRegsiter
+            Case ReportsList.RegisterPatient
                 LoadPatientRegister()
-            Case ReportsList.DiseaseRegister
+            Case ReportsList.RegisterComplaints
                 LoadRegisterDiseases()
-            Case ReportsList.DoctorRegister
+            Case ReportsList.RegisterDoctors
                 LoadRegisterDoctors()
-            Case ReportsList.EmpRegister
+            Case ReportsList.RegisterEmp
                 LoadRegisterEmp()
-            Case ReportsList.ItemsRegister
+            Case ReportsList.RegisterItems
                 LoadRegisterItems(False)
-            Case ReportsList.ServicesRegister
+            Case ReportsList.RegisterServices
                 LoadRegisterItems(True)
-            Case ReportsList.VendorRegister
+            Case ReportsList.RegisterVendors
                 LoadRegisterVendors()
-            Case ReportsList.PescriptionReport
+            Case ReportsList.PrescriptionReport
                 LoadPrescriptionReport()
 
         End Select

@@ -3,6 +3,8 @@ Option Explicit On
 
 
 
+Namespace My
+
 <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -65,8 +67,6 @@ End Sub
         End Get
     End Property
 End Class
-
-Namespace My
     
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -74,9 +74,9 @@ Namespace My
     Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-        Friend ReadOnly Property Settings() As Global.Elbelix.HMS.MySettings
+        Friend ReadOnly Property Settings() As Global.Elbelix.HMS.My.MySettings
             Get
-                Return Global.Elbelix.HMS.MySettings.Default
+                Return Global.Elbelix.HMS.My.MySettings.Default
             End Get
         End Property
     End Module

@@ -24,7 +24,7 @@ Public Class TreatmentProceduresControl
 
         Dim db As New HMSDataLayer.MasterDataLayer
 
-        Dim Lookups As List(Of HMSLibrary.Lookups) = db.GetLookupList(LookupList.ProcedureCategory)
+        Dim Lookups As List(Of HMSLibrary.Lookups) = db.GetLookupList(HMSDataLayer.LookupTypes.ProcedureCategory)
 
         Me.procedureCategoryComboBox.ItemsSource = Lookups
 

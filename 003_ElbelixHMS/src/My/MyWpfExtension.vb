@@ -78,10 +78,9 @@ Namespace My
         End Property
 
         ''' <summary>
-        ''' This attribute links every Window type to Create__Instance__ and Dispose__Instance__ by
-        ''' name. Renaming either method breaks that link.
+        ''' One property per window, each built on Create__Instance__ and Dispose__Instance__.
         ''' </summary>
-        <Global.Microsoft.VisualBasic.MyGroupCollection("System.Windows.Window", "Create__Instance__", "Dispose__Instance__", "My.MyWpfExtenstionModule.Windows"), Global.System.Runtime.CompilerServices.CompilerGenerated(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)> _
+        <Global.System.Runtime.CompilerServices.CompilerGenerated(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)> _
         Friend NotInheritable Class MyWindows
             Public m_AboutUsWindow As AboutUsWindow
             Public m_BillingWindow As BillingWindow
@@ -478,3 +477,17 @@ Namespace My
     End Module
 
 End Namespace
+
+Partial Class Application
+    Inherits Global.System.Windows.Application
+
+    ''' <summary>
+    ''' Version, company and product of this assembly (My.Application.Info).
+    ''' </summary>
+    Friend ReadOnly Property Info() As Global.Microsoft.VisualBasic.ApplicationServices.AssemblyInfo
+        <Global.System.Diagnostics.DebuggerHidden()> _
+        Get
+            Return New Global.Microsoft.VisualBasic.ApplicationServices.AssemblyInfo(Global.System.Reflection.Assembly.GetExecutingAssembly())
+        End Get
+    End Property
+End Class

@@ -1,0 +1,45 @@
+Imports HMSLibrary
+Imports HMSDataLayer
+
+''' <summary>
+''' Lists the items of one look-up list; OK (or a double click) puts the chosen item in
+''' SelectedObject, which stays Nothing when nothing is chosen.
+''' </summary>
+Public Class LookupsWindow
+
+    Private ReadOnly _list As LookupsList
+
+    Public Property SelectedObject As Object
+
+    Public Sub New()
+        Me.New(LookupsList.None)
+    End Sub
+
+    Public Sub New(ByVal list As LookupsList)
+        InitializeComponent()
+        _list = list
+    End Sub
+
+    Private Sub LookupsWindow_Loaded(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles Me.Loaded
+        Select Case _list
+            Case LookupsList.ItemsServicesList
+                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetItemServiceList()
+            Case LookupsList.PatientList
+                ItemsDataGrid.ItemsSource = New PatientDataLayer().GetPatientNameIDList()
+            Case LookupsList.VendorList
+                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetVendorList()
+        End Select
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles OKButton.Click
+        SelectedObject = ItemsDataGrid.SelectedItem
+        Close()
+    End Sub
+
+    Private Sub ItemsDataGrid_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseButtonEventArgs) Handles ItemsDataGrid.MouseDoubleClick
+        If ItemsDataGrid.SelectedItem Is Nothing Then Return
+        SelectedObject = ItemsDataGrid.SelectedItem
+        Close()
+    End Sub
+
+End Class
