@@ -99,7 +99,7 @@ Partial Public Class BillTemplatesControl
         Dim dt As Object
 
         Dim DL As New MasterDataLayer
-        dt = DL.GetUserProfile()
+        dt = DL.GetBillTemplate()
         Me.SearchDataGrid.ItemsSource = dt
 
     End Sub
@@ -126,6 +126,7 @@ Partial Public Class BillTemplatesControl
             End If
             ItemData.ItemName = selItem.Name
             ItemData.ItemID = selItem.ID
+            ItemData.ItemOrder = BillTemp.ItemsList.IndexOf(ItemData) + 1
         Else
             ' Any key other than F1 wipes the typed text, so ItemName can only be filled from the
             ' lookup and stays matched to ItemID.

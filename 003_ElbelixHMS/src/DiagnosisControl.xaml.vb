@@ -97,7 +97,7 @@ Partial Public Class DiagnosisControl
         MainGrid.Visibility = Visibility.Collapsed
         FindStackPanel.Visibility = Visibility.Visible
         Dim dataAcesslayer As New HMSDataLayer.MasterDataLayer
-        Dim dataList = dataAcesslayer.GetTreatmentProceduresList
+        Dim dataList = dataAcesslayer.GetDiagnosisList
         SearchDataGrid.ItemsSource = dataList
     End Sub
 

@@ -38,7 +38,7 @@ Public Class LookupsControl
             If ActionMode = FormAction.Save Then
                 Dim sSql As String
                 ' Single quotes are doubled so a name like O'Neil stays inside the literal; N
-                ' keeps Unicode names intact. Type is matched by the selected LookupID.
+                ' keeps Unicode names intact. Type is matched by the selected type ID.
                 sSql = "SELECT  ID FROM dbo.LookupsMaster WHERE  ([Name] = N'" + NameTextBox.Text.Trim.Replace("'", "''") + "') AND [Type] = " & TypeComboBox.SelectedValue
                 Dim result = Nothing
                 result = AppCommon.db.ExecuteScalar(CommandType.Text, sSql)

@@ -53,7 +53,8 @@ Partial Public Class NextContactControl
         End If
 
         Dim controller As New MasterDataLayer
-        Dim _alert As New Alerts
+        Dim _alert As New Alerts With {.Subject = ContactTypeComboBox.Text, .Note = RemarksTextBox.Text, .CreatedBy = AppCommon.loginInfo.UserID,
+            .AlertDate = AppointDateDatePicker.SelectedDate.Value.Date + AppointmentTime.Value.GetValueOrDefault.TimeOfDay}
         ' Counts as saved only when SaveAlert returns True. Otherwise the default False is
         ' returned.
         If controller.SaveAlert(_alert, ActionMode) = True Then

@@ -39,7 +39,9 @@ Partial Public Class NextRecallControl
 
         If DataValidation() = False Then Return False
         Dim mdl As New MasterDataLayer
-        Dim l As New Alerts
+        Dim l As New Alerts With {.Subject = RecallTypeComboBox.Text, .CreatedBy = AppCommon.loginInfo.UserID,
+            .Note = String.Join(", ", AssignedDrComboBox.Text, If(ProcedureRadioButton.IsChecked, ProcedureComboBox.Text, InvestigationComboBox.Text), RecallStatusComboBox.Text),
+            .AlertDate = RecallDateDatePicker.SelectedDate.Value.Date + RecallTime.Value.GetValueOrDefault.TimeOfDay}
         If mdl.SaveAlert(l, ActionMode) Then
             Return True
         Else
@@ -73,6 +75,8 @@ Partial Public Class NextRecallControl
 
         l = mdl.GetDoctorsLookList()
         AssignedDrComboBox.ItemsSource = l
+        ProcedureComboBox.ItemsSource = mdl.GetTreatmentProceduresList()
+        InvestigationComboBox.ItemsSource = mdl.GetInvestigationList()
     End Sub
 
     Public Sub FindData() Implements IHMSData.FindData

@@ -27,9 +27,9 @@ Partial Public Class PatientFollowupNotesUserControl
         items = mas.GetDoctorsLookList()
         ConsultingDocComboBox.ItemsSource = items
 
-        ' The room combo sets no DisplayMemberPath, so each room shows as its ToString text.
         Dim rooms As List(Of Rooms) = mas.GetRoomsList()
         RoomComboBox.ItemsSource = rooms
+        CompalinedComplaintsComboBox.ItemsSource = mas.GetComplaintLookList()
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView

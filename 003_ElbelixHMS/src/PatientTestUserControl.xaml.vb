@@ -60,6 +60,8 @@ Public Class PatientTestUserControl
             .temperature = Me.TemperatureTextBox.Text
             .weight = Me.WeightTextBox.Text
         End With
+        dl.SavePatientExam(gEx, ActionMode)
+        Return True
     End Function
 
 End Class

@@ -29,8 +29,8 @@ Partial Public Class PrescriptionTemplateControl
                 Exit Function
             End If
             If Me.ActionMode = FormAction.Create Then
-                Dim str As String = "SELECT  [BillTemplateID] FROM dbo.BillTemplates WHERE  " & _
-                                    "([TemplateName] = @TemplateName) "
+                Dim str As String = "SELECT  [PrescriptionTempID] FROM dbo.PrescriptionTemplate WHERE  " & _
+                                    "([Prescription] = @TemplateName) "
                 Dim cmd As DbCommand = db.GetSqlStringCommand(str)
                 db.AddInParameter(cmd, "@TemplateName", DbType.String, NameTextBox.Text.Trim)
                 Dim obj As Object = Nothing
@@ -129,7 +129,7 @@ Partial Public Class PrescriptionTemplateControl
         FindStackPanel.Visibility = Windows.Visibility.Visible
         Dim obj As New HMSDataLayer.MasterDataLayer
         Dim lst
-        lst = obj.GetUserProfile()
+        lst = obj.GetPrescriptionTemplate()
         SearchDataGrid.ItemsSource = lst
     End Sub
 
