@@ -22,6 +22,8 @@ Public Class PatientVisitUserControl
         ' The calendar cannot show dates after today, and a new visit defaults to today.
         VisitDateDatePicker.DisplayDateEnd = DateTime.Now
         ActionMode = FormAction.AddNew
+        ' A new visit takes the number after the patient's last visit (1 for the first).
+        IDTextBlock.Text = New PatientDataLayer().GetPatientLastVisitInfo(ID).VisitID + 1
 
         ' New collections keep rows from an earlier visit out of this one.
         ProblemList = New ObservableCollection(Of PatientProblem)
