@@ -71,7 +71,7 @@ Public Class MainWindow
             Case FormsList.PatientRegistration : screen = New PatientRegistrationWindow
             Case FormsList.PatientAdmission : screen = New PatientAdmissionWindow
             Case FormsList.PatientDischarge : screen = New PatientDischargeWindow
-            Case FormsList.Billing, FormsList.Purchase, FormsList.PurchaseOrder : screen = New BillingWindow
+            Case FormsList.Billing, FormsList.Purchase, FormsList.PurchaseOrder : screen = New BillingWindow With {.FormType = FormOfTitle(title)}
             Case FormsList.NextAppointment : screen = New AppointmentWindow With {.FormType = FormsList.NextAppointment}
             Case Else : screen = New MasterWindow(title)
         End Select
