@@ -644,7 +644,6 @@ Public Class PatientRegisterDataSrc
             Me.columnPatientType.AllowDBNull = false
             Me.columnRegistrationDate.AllowDBNull = false
             Me.columnRefByDoc.MaxLength = 50
-            Me.columnDOB.AllowDBNull = false
             Me.columnAge.AllowDBNull = false
             Me.columnOccupation.MaxLength = 50
             Me.columnMaritalStatus.AllowDBNull = false
