@@ -79,6 +79,12 @@ Public Class MainWindow
         screen.Show()
     End Sub
 
+    Private Sub ReportsButton_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles ReportsButton.Click
+        Dim reports As New ReportWindow
+        reports.Owner = Me
+        reports.Show()
+    End Sub
+
     Private Sub AboutButton_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles AboutButton.Click
         Dim about As New AboutUsWindow
         about.Owner = Me
