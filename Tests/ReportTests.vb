@@ -56,7 +56,7 @@ Public Class ReportTests
     Public Sub BillRegisterListsTheBillWithItsPatient()
         Dim name = Unique("P")
         Dim patientID = NewPatient(name)
-        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, NetAmt, CreatedBy) VALUES ('2026-04-10', @v0, 55, 1)", patientID)
+        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, GrAmt, OtherCharges, NetAmt, CreatedBy) VALUES ('2026-04-10', @v0, 55, 0, 55, 1)", patientID)
         Dim row = RowOf(Report(ReportsList.RegisterBill)("BillRegisterDataSet"), "BillID", billID)
         Assert.Equal(name, row("FirstName"))
         Assert.Equal(55D, CDec(row("NetAmt")))
@@ -115,7 +115,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub BillCumReceiptLinesAndChargesFillForTheBill()
-        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, NetAmt, CreatedBy) VALUES ('2026-04-10', @v0, 33, 1)", NewPatient())
+        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, GrAmt, OtherCharges, NetAmt, CreatedBy) VALUES ('2026-04-10', @v0, 33, 0, 33, 1)", NewPatient())
         Scalar("INSERT INTO BillServiceDetails (BillID, ItemID, Qty, Rate, TotalAmt, ItemNo) VALUES (@v0, @v1, 2, 10, 20, 1)", billID, NewItem("Bed"))
         Scalar("INSERT INTO BillChargesDetails (BillID, Charges, Rate, TotalAmt) VALUES (@v0, @v1, 10, 3)", billID, NewLookup(LookupTypes.BillCharges))
         Dim ds As New BillCumRecieptDataSet
@@ -137,7 +137,7 @@ Public Class ReportTests
         Dim before = {sales(), inflow(), collected()}
         Dim patientID = NewPatient()
         Scalar("UPDATE PatientRegistration SET RegistrationDate = '2031-03-05' WHERE PatientId = @v0", patientID)
-        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, NetAmt, CreatedBy) VALUES ('2031-03-05', @v0, 40, 1)", patientID)
+        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, GrAmt, OtherCharges, NetAmt, CreatedBy) VALUES ('2031-03-05', @v0, 40, 0, 40, 1)", patientID)
         Insert("INSERT INTO BillPayDetails (BillID, Amount, PayMode) VALUES (@v0, 25, 1)", billID)
         Assert.Equal({before(0) + 40, before(1) + 1, before(2) + 25}, {sales(), inflow(), collected()})
     End Sub
