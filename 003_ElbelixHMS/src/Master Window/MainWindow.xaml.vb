@@ -56,6 +56,8 @@ Public Class MainWindow
             Case HMSFormName.UsersList : Return FormsList.Users
             Case HMSFormName.UserProfile : Return FormsList.UserProfile
             Case HMSFormName.CompanyInfo : Return FormsList.CompanyInfo
+            Case FormsList.Complaints.ToString : Return FormsList.Complaints
+            Case FormsList.TreatmentProcedures.ToString : Return FormsList.TreatmentProcedures
             Case Else : Return FormsList.None
         End Select
     End Function
@@ -77,6 +79,14 @@ Public Class MainWindow
         End Select
         screen.Owner = Me
         screen.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Complaints and treatment procedures have no tile: they open from their own buttons, titled
+    ''' by their FormsList names.
+    ''' </summary>
+    Private Sub MasterListButton_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles ComplaintsButton.Click, TreatmentProceduresButton.Click
+        OpenScreen(If(sender Is ComplaintsButton, FormsList.Complaints, FormsList.TreatmentProcedures).ToString)
     End Sub
 
     Private Sub ReportsButton_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles ReportsButton.Click
