@@ -27,7 +27,9 @@ Public Class LoginWindow
         Dim info As LoginInfo = New MasterDataLayer().ValidateUser(Trim(UserNameTextBox.Text), UserPasswordBox.Password)
         If info Is Nothing Then Exit Sub
         If info.UserID = 0 Then
-            CommonMessages.ShowValidationMsg("Invalid user name or password!")
+            ' A wrong password has had the data layer's message already (the stored password was
+            ' read); only an unknown user name needs one here.
+            If info.Password = "" Then CommonMessages.ShowValidationMsg("Invalid user name or password!")
             Exit Sub
         End If
 
