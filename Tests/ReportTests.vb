@@ -5,13 +5,14 @@ Imports Microsoft.Reporting.WinForms
 
 ''' <summary>
 ''' Each report as ReportViewerWindow runs it: the values set on ReportViewerUserControl, then
-''' SetReport; what reaches the viewer's data sources is checked. The vendor register, the advance
-''' receipt's patient and the bill-cum-receipt's bill and payment go through the first commit's
-''' SqlClient adapters (SQL Server only), so those reports are not run here; their new adapters are
-''' filled as their loaders fill them.
+''' SetReport; what reaches the viewer's data sources is checked.
 ''' </summary>
 <Collection("Database")>
 Public Class ReportTests
+
+    Public Sub New()
+        Elbelix.HMS.My.Settings("HMSIndiaConnectionString") = AppCommon.db.ConnectionString
+    End Sub
 
     Private Function Report(type As ReportsList, Optional id As Integer = 0, Optional patientID As Integer = 0,
                             Optional visitID As Integer = 0, Optional drID As Integer = 0) As Dictionary(Of String, List(Of DataRowView))
@@ -101,31 +102,37 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub AdvanceReceiptTablesFillFromThePayment()
-        Dim patientID = NewPatient()
-        Dim payID = Insert("INSERT INTO BillPayDetails (Amount, PayMode, PatientID) VALUES (500, @v0, @v1)", NewLookup(LookupTypes.PaymentMode), patientID)
-        Scalar("INSERT INTO PatientPayDetails (PatientID, BillPayID, ReceivedID) VALUES (@v0, @v1, 1)", patientID, payID)
-        Dim ds As New AdvReceiptDataSrc
-        Assert.Equal(1, New AdvReceiptDataSrcTableAdapters.BillPayDetailsTableAdapter().Fill(ds.BillPayDetails, payID))
-        Assert.Equal(500D, CDec(ds.BillPayDetails.Rows(0)("Amount")))
-        Assert.Equal(1, New AdvReceiptDataSrcTableAdapters.CompanyMasterTableAdapter().Fill(ds.CompanyMaster))
-        Assert.Equal(1, New AdvReceiptDataSrcTableAdapters.PatientPayDetailsTableAdapter().Fill(ds.PatientPayDetails, payID, patientID))
-        Assert.Equal(0, New AdvReceiptDataSrcTableAdapters.PatientPayDetailsTableAdapter().Fill(ds.PatientPayDetails, payID, patientID + 1))
+    Public Sub VendorRegisterListsTheSavedVendor()
+        Dim name = Unique("V")
+        Quietly(Function() New MasterDataLayer().SaveVendor(New Vendor With {.Name = name, .Address = "Pune", .TelNo = "020"}, FormAction.Add))
+        Assert.Equal("020", RowOf(Report(ReportsList.RegisterVendors)("VendorDataSet"), "Name", name)("TelephoneNo"))
     End Sub
 
     <Fact>
-    Public Sub BillCumReceiptLinesAndChargesFillForTheBill()
-        Dim billID = Insert("INSERT INTO BillingMaster (BillDate, PatientID, GrAmt, OtherCharges, NetAmt, CreatedBy) VALUES ('2026-04-10', @v0, 33, 0, 33, 1)", NewPatient())
-        Scalar("INSERT INTO BillServiceDetails (BillID, ItemID, Qty, Rate, TotalAmt, ItemNo) VALUES (@v0, @v1, 2, 10, 20, 1)", billID, NewItem("Bed"))
-        Scalar("INSERT INTO BillChargesDetails (BillID, Charges, Rate, TotalAmt) VALUES (@v0, @v1, 10, 3)", billID, NewLookup(LookupTypes.BillCharges))
-        Dim ds As New BillCumRecieptDataSet
-        Call New BillCumRecieptDataSetTableAdapters.BillServiceDetailsTableAdapter().Fill(ds.BillServiceDetails, billID, 0)
-        Call New BillCumRecieptDataSetTableAdapters.BillChargesDetailsTableAdapter().Fill(ds.BillChargesDetails, billID)
-        Call New BillCumRecieptDataSetTableAdapters.CompanyMasterTableAdapter().Fill(ds.CompanyMaster)
-        Assert.Equal("Bed", ds.BillServiceDetails.Single()("Name"))
-        Assert.Equal(20.0, ds.BillServiceDetails.Single()("TotalAmt"))
-        Assert.Equal(3.0, ds.BillChargesDetails.Single()("TotalAmt"))
-        Assert.Single(ds.CompanyMaster)
+    Public Sub AdvanceReceiptShowsThePatientAndTheAdvance()
+        Dim patientID = NewPatient()
+        Dim payID = Quietly(Function() New PatientDataLayer().SavePaymentDetails(patientID, 1, FormAction.NewRecord,
+            New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode), .Amount = 500}))
+        Dim sources = Report(ReportsList.AdvPayReceipt, id:=payID, patientID:=patientID)
+        Assert.All(sources.Values, Sub(rows) Assert.Single(rows))
+        Assert.Equal("Roy", sources("PatientPRegDS").Single()("LastName"))
+        Assert.Equal(500D, CDec(sources("AdvReceiptDS").Single()("Amount")))
+    End Sub
+
+    <Fact>
+    Public Sub BillCumReceiptShowsTheBillItsPaymentLinesAndCharges()
+        Dim name = Unique("P")
+        Dim bill As New Billing With {.BillDate = New Date(2026, 4, 10), .PatientID = NewPatient(name), .SubTotal = 20, .OtherCharges = 3, .NetAmt = 23, .CreatedBy = 1,
+            .BillPaymentDetails = New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode), .Amount = 23}}
+        bill.billItems.Add(New BillItems With {.ItemName = "Bed", .ItemID = NewItem("Bed"), .Qty = 2, .Rate = 10, .Amount = 20})
+        bill.billDisTax.Add(New BillDiscountTax With {.TaxDiscName = "VAT", .TaxDiscID = NewLookup(LookupTypes.BillCharges), .Rate = 15, .Amount = 3})
+        Dim billID = Quietly(Function() New BillingDataLayer().PatientBill(bill, FormAction.Add))
+        Dim sources = Report(ReportsList.BillCumReceipt, id:=billID)
+        Assert.All(sources.Values, Sub(rows) Assert.Single(rows))
+        Assert.Equal(name, sources("DSBillingMaster").Single()("FirstName"))
+        Assert.Equal(23D, CDec(sources("DSBillPay").Single()("Amount")))
+        Assert.Equal("Bed", sources("DSBillSrvDtl").Single()("Name"))
+        Assert.Equal(3.0, sources("DSBillCharges").Single()("TotalAmt"))
     End Sub
 
     <Fact>

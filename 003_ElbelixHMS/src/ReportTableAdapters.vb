@@ -1,19 +1,22 @@
 Option Strict Off
 Option Explicit On
 
+Imports System.Text.RegularExpressions
+
 ''' <summary>
-''' Fills a report table from the program's database (AppCommon.db): the SELECT's values are
-''' passed as parameters @p0, @p1, ... in order.
+''' Fills a report table from the program's database (AppCommon.db): the values are bound, in
+''' order, to the SELECT's parameters (@p0, @BillID, ...) in the order they first appear.
 ''' </summary>
 Public MustInherit Class ReportTableAdapter
     Inherits System.ComponentModel.Component
 
-    Public Property ClearBeforeFill As Boolean = True
+    Public Overridable Property ClearBeforeFill As Boolean = True
 
     Protected Function FillFrom(ByVal table As DataTable, ByVal sql As String, ByVal ParamArray values() As Object) As Integer
         Dim command = AppCommon.db.GetSqlStringCommand(sql)
+        Dim names = (From m As Match In Regex.Matches(sql, "@\w+") Select m.Value).Distinct().ToList()
         For i As Integer = 0 To values.Length - 1
-            AppCommon.db.AddInParameter(command, "@p" & i, DbType.Int64, values(i))
+            AppCommon.db.AddInParameter(command, names(i), DbType.Int64, values(i))
         Next
         If ClearBeforeFill Then table.Clear()
         Dim before As Integer = table.Rows.Count

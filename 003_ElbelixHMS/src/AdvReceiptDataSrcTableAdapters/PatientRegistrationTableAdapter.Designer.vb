@@ -9,7 +9,7 @@ Namespace AdvReceiptDataSrcTableAdapters
      Designer("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner, Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"), _
      Design.HelpKeyword("vs.data.TableAdapter")> _
     Public Class PatientRegistrationTableAdapter
-        Inherits Component
+        Inherits ReportTableAdapter
 
         Private WithEvents _adapter As SqlDataAdapter
 
@@ -80,7 +80,7 @@ Namespace AdvReceiptDataSrcTableAdapters
 
         <DebuggerNonUserCode(), _
          System.CodeDom.Compiler.GeneratedCode("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Property ClearBeforeFill() As Boolean
+        Public Overrides Property ClearBeforeFill() As Boolean
             Get
                 Return Me._clearBeforeFill
             End Get
@@ -152,23 +152,19 @@ Namespace AdvReceiptDataSrcTableAdapters
             Me._commandCollection = New SqlCommand(0) {}
             Me._commandCollection(0) = New SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
-            Me._commandCollection(0).CommandText = "SELECT        PatientId, FirstName, LastName, SurName, Gender, Address, Age" & vbCrLf & "FROM            PatientRegistration" & vbCrLf & "WHERE        (PatientId = @PatientId)"
+            Me._commandCollection(0).CommandText = SelectSql
             Me._commandCollection(0).CommandType = CommandType.Text
             Me._commandCollection(0).Parameters.Add(New SqlParameter("@PatientId", SqlDbType.BigInt, 8, ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "PatientId", DataRowVersion.Current, False, Nothing, "", "", ""))
         End Sub
+
+        Private Const SelectSql As String = "SELECT        PatientId, FirstName, LastName, SurName, Gender, Address, Age" & vbCrLf & "FROM            PatientRegistration" & vbCrLf & "WHERE        (PatientId = @PatientId)"
 
         <DebuggerNonUserCode(), _
          System.CodeDom.Compiler.GeneratedCode("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"), _
          Design.HelpKeyword("vs.data.TableAdapter"), _
          DataObjectMethod(DataObjectMethodType.Fill, True)> _
         Public Overridable Overloads Function Fill(ByVal dataTable As AdvReceiptDataSrc.PatientRegistrationDataTable, ByVal PatientId As Long) As Integer
-            Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Me.Adapter.SelectCommand.Parameters(0).Value = PatientId
-            If (Me.ClearBeforeFill = True) Then
-                dataTable.Clear()
-            End If
-            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
-            Return returnValue
+            Return Me.FillFrom(dataTable, SelectSql, PatientId)
         End Function
 
         <Design.HelpKeyword("vs.data.TableAdapter"), _

@@ -13,7 +13,7 @@ Namespace BillCumRecieptDataSetTableAdapters
         ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
     Public Class BillingMasterTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits ReportTableAdapter
         
         Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
         
@@ -114,7 +114,7 @@ Namespace BillCumRecieptDataSetTableAdapters
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ClearBeforeFill() As Boolean
+        Public Overrides Property ClearBeforeFill() As Boolean
             Get
                 Return Me._clearBeforeFill
             End Get
@@ -162,7 +162,12 @@ Namespace BillCumRecieptDataSetTableAdapters
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
-            Me._commandCollection(0).CommandText = "SELECT        BillingMaster.BillID, BillingMaster.BillDate, BillingMaster.Patie"& _ 
+            Me._commandCollection(0).CommandText = SelectSql
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BillID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "BillID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+        End Sub
+
+        Private Const SelectSql As String = "SELECT        BillingMaster.BillID, BillingMaster.BillDate, BillingMaster.Patie"& _ 
                 "ntID, BillingMaster.Remarks, BillingMaster.GrAmt, BillingMaster.OtherCharges, "& _ 
                 vbCrLf &"                         BillingMaster.NetAmt, BillingMaster.CreatedBy, LookupsMaster.Name A"& _ 
                 "S BillCategory, PatientRegistration.FirstName, PatientRegistration.LastName, "& _ 
@@ -172,22 +177,13 @@ Namespace BillCumRecieptDataSetTableAdapters
                 "N BillingMaster.PatientID = PatientRegistration.PatientId LEFT OUTER JOIN"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"               "& _ 
                 "          LookupsMaster ON BillingMaster.BillCategory = LookupsMaster.ID"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE      "& _ 
                 "  (BillingMaster.BillID = @BillID)"
-            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
-            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BillID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "BillID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
-        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
         Public Overloads Overridable Function Fill(ByVal dataTable As BillCumRecieptDataSet.BillingMasterDataTable, ByVal BillID As Long) As Integer
-            Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(BillID,Long)
-            If (Me.ClearBeforeFill = true) Then
-                dataTable.Clear
-            End If
-            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
-            Return returnValue
+            Return Me.FillFrom(dataTable, SelectSql, BillID)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -213,7 +209,7 @@ Namespace BillCumRecieptDataSetTableAdapters
         ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
     Public Class BillPayDetailsTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits ReportTableAdapter
         
         Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
         
@@ -314,7 +310,7 @@ Namespace BillCumRecieptDataSetTableAdapters
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ClearBeforeFill() As Boolean
+        Public Overrides Property ClearBeforeFill() As Boolean
             Get
                 Return Me._clearBeforeFill
             End Get
@@ -353,28 +349,24 @@ Namespace BillCumRecieptDataSetTableAdapters
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
-            Me._commandCollection(0).CommandText = "SELECT        BillPayDetails.BillPayID, BillPayDetails.BillID, BillPayDetai"& _ 
+            Me._commandCollection(0).CommandText = SelectSql
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BillID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "BillID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+        End Sub
+
+        Private Const SelectSql As String = "SELECT        BillPayDetails.BillPayID, BillPayDetails.BillID, BillPayDetai"& _ 
                 "ls.Cheque_CC_No, BillPayDetails.ChequeDate, BillPayDetails.Amount, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                     "& _ 
                 "    LookupsMaster.Name AS PayMode, BankMaster.BankName"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM            BillPayDetail"& _ 
                 "s INNER JOIN"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                         LookupsMaster ON BillPayDetails.PayMode = Lookups"& _ 
                 "Master.ID LEFT OUTER JOIN"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                         BankMaster ON BillPayDetails.BankID = Bank"& _ 
                 "Master.BankID"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE        (BillPayDetails.BillID = @BillID)"
-            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
-            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BillID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "BillID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
-        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
         Public Overloads Overridable Function Fill(ByVal dataTable As BillCumRecieptDataSet.BillPayDetailsDataTable, ByVal BillID As Long) As Integer
-            Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(BillID,Long)
-            If (Me.ClearBeforeFill = true) Then
-                dataTable.Clear
-            End If
-            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
-            Return returnValue
+            Return Me.FillFrom(dataTable, SelectSql, BillID)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

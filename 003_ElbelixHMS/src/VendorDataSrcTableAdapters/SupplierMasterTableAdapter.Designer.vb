@@ -10,7 +10,7 @@ Namespace VendorDataSrcTableAdapters
         ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
     Public Class SupplierMasterTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits ReportTableAdapter
         
         Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
         
@@ -81,7 +81,7 @@ Namespace VendorDataSrcTableAdapters
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ClearBeforeFill() As Boolean
+        Public Overrides Property ClearBeforeFill() As Boolean
             Get
                 Return Me._clearBeforeFill
             End Get
@@ -222,23 +222,20 @@ Namespace VendorDataSrcTableAdapters
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
-            Me._commandCollection(0).CommandText = "SELECT SupplierID, Name, Address, Address1, [Telephone No] as TelephoneNo, [Mobil"& _ 
-                "e No] as MobileNo, [Contact Person] as ContactPerson, Email, CreditLimit, Credit"& _ 
-                "Period FROM dbo.SupplierMaster"
+            Me._commandCollection(0).CommandText = SelectSql
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
+
+        Private Const SelectSql As String = "SELECT SupplierID, Name, Address, Address1, [Telephone No] as TelephoneNo, [Mobil"& _ 
+                "e No] as MobileNo, [Contact Person] as ContactPerson, Email, CreditLimit, Credit"& _ 
+                "Period FROM dbo.SupplierMaster"
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
         Public Overloads Overridable Function Fill(ByVal dataTable As VendorDataSrc.SupplierMasterDataTable) As Integer
-            Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            If (Me.ClearBeforeFill = true) Then
-                dataTable.Clear
-            End If
-            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
-            Return returnValue
+            Return Me.FillFrom(dataTable, SelectSql)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
