@@ -24,6 +24,7 @@ Public Class BillingPurchaseTests
     Public Sub BillWithItemsChargesAndPaymentThenListAndReadBack()
         Dim id = NewPatient()
         Dim bill = NewBill(id, "X-Ray", "Dressing")
+        bill.billItems(0).Qty = 3
         Dim billID = Save(bill, FormAction.Add)
         Assert.True(billID > 0)
 
@@ -36,6 +37,7 @@ Public Class BillingPurchaseTests
         Assert.Equal("first", found.Remarks)
         Assert.Equal(bill.BillCategory, found.BillCategory)
         Assert.Equal({"X-Ray", "Dressing"}, found.billItems.Select(Function(i) i.ItemName))
+        Assert.Equal({3, 1}, found.billItems.Select(Function(i) i.Qty))
         Assert.Equal("Dressing d", found.billItems(1).Description)
         Assert.Equal(bill.billDisTax(0).TaxDiscID, found.billDisTax.Single().TaxDiscID)
         Assert.Equal(3.0, found.billDisTax.Single().Amount)

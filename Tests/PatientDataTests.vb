@@ -30,9 +30,16 @@ Public Class PatientDataTests
             id = patients.SavePatient(patient, FormAction.NewRecord)
         End Using
         Assert.True(id > 0)
-        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM PatientGuardians WHERE PatientID = @v0", id))
 
         Dim found = patients.GetPatientByID(id)
+        Assert.Equal({"Father", "Mother"}, found.PatientGuardians.Select(Function(g) g.GuardianName))
+        Assert.Equal({60.0, 0.0}, found.PatientGuardians.Select(Function(g) g.age))
+        Assert.Equal("99", found.PatientGuardians(1).ContactNo)
+        ' Opened and saved again, as the registration window does, it keeps them.
+        Using New DialogCloser
+            patients.SavePatient(found, FormAction.Update)
+        End Using
+        Assert.Equal(2, patients.GetPatientByID(id).PatientGuardians.Count)
         Assert.Equal(name, found.FirstName)
         Assert.Equal("98", found.MobileNo)
         Assert.Equal(New Date(1992, 1, 5), found.DOB.Value)
@@ -79,6 +86,9 @@ Public Class PatientDataTests
         Assert.True(admission.IsDischarged)
         Assert.Equal(billID, admission.DischargeBill.Value)
         Assert.Equal(New Date(2026, 4, 5, 12, 0, 0), admission.DischargeDate.Value)
+        Dim found = billing.GetPatientBillByID(billID)
+        Assert.True(found.IsDischargedBill)
+        Assert.Equal(New Date(2026, 4, 5, 12, 0, 0), found.DischargeDate.Value)
         Assert.DoesNotContain(patients.GetIPDPatientList(), Function(a) a.PatientId = id)
         Assert.Equal(0.0, billing.GetPatientAdvAmt(id))
     End Sub
@@ -150,10 +160,10 @@ Public Class PatientDataTests
         Assert.Equal(750.0, billing.GetPatientAdvAmt(id))
         Assert.Equal({500.0, 250.0}, patients.GetIPDPatientByID(id).PayHistory.Select(Function(p) p.Amount))
         Using New DialogCloser
-            billing.PatientBill(New Billing With {.BillDate = Today, .PatientID = id, .NetAmt = 100, .CreatedBy = 1, .AdvReceived = 600,
+            billing.PatientBill(New Billing With {.BillDate = Today, .PatientID = id, .SubTotal = 100, .NetAmt = 0, .CreatedBy = 1, .AdvReceived = 100,
                 .BillPaymentDetails = New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode)}}, FormAction.Add)
         End Using
-        Assert.Equal(150.0, billing.GetPatientAdvAmt(id))
+        Assert.Equal(650.0, billing.GetPatientAdvAmt(id))
     End Sub
 
     <Fact>

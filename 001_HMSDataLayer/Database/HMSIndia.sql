@@ -646,7 +646,8 @@ END//
 
 CREATE PROCEDURE Proc_GetPatientBillByID(p_BillID BIGINT)
 BEGIN
-    SELECT BillID, BillDate, PatientID, BillCategory, Remarks, GrAmt, OtherCharges, NetAmt
+    SELECT BillID, BillDate, PatientID, BillCategory, Remarks, GrAmt, OtherCharges, NetAmt,
+           IsDischargedBill, DischargeDate
     FROM BillingMaster WHERE BillID = p_BillID;
 END//
 
@@ -658,7 +659,7 @@ END//
 
 CREATE PROCEDURE Proc_GetPatientBillByIDItemDetails(p_BillID BIGINT)
 BEGIN
-    SELECT i.Name AS ItemSrv, d.ItemID, d.Rate, IFNULL(d.Unit, 0) AS Unit,
+    SELECT i.Name AS ItemSrv, d.ItemID, d.Qty, d.Rate, IFNULL(d.Unit, 0) AS Unit,
            IFNULL(u.Name, '') AS UnitName, d.TotalAmt, IFNULL(d.ItemDesc, '') AS ItemDesc
     FROM BillServiceDetails d
     INNER JOIN ItemServiceMaster i ON d.ItemID = i.ItemID

@@ -277,6 +277,8 @@ Public Class BillingDataLayer
                 BillDetails.SubTotal = dr("GrAmt")
                 BillDetails.OtherCharges = dr("OtherCharges")
                 BillDetails.NetAmt = dr("NetAmt")
+                BillDetails.IsDischargedBill = DataCommon.DBNullCheck(dr("IsDischargedBill"))
+                BillDetails.DischargeDate = DataCommon.DBNullCheck(dr("DischargeDate"))
 
             End If
             dr.Close()
@@ -306,6 +308,7 @@ Public Class BillingDataLayer
                 ObjItem = New BillItems()
                 ObjItem.ItemName = dr("ItemSrv")
                 ObjItem.ItemID = dr("ItemID")
+                ObjItem.Qty = dr("Qty")
                 ObjItem.Rate = dr("Rate")
                 ObjItem.UOMID = dr("Unit")
                 ObjItem.UOMName = dr("UnitName")

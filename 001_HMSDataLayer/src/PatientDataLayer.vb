@@ -60,6 +60,19 @@ Public Class PatientDataLayer
                 objPatientDetails.TelephoneNo = DBNullCheck(idr("Telephone No"))
             End If
             If Not (idr.IsClosed) Then idr.Close()
+            ' The guardians as AddPatientGuardianInfo stores them.
+            If objPatientDetails IsNot Nothing Then
+                Dim cmd As DbCommand = db.GetSqlStringCommand("SELECT GuardianName, RelationshipID, ContactNo, HealthStatus, Age, Complaints, Notes FROM PatientGuardians WHERE PatientID = @PatientID")
+                db.AddInParameter(cmd, "@PatientID", DbType.Int32, ID)
+                Dim gdr As IDataReader = db.ExecuteReader(cmd)
+                While gdr.Read
+                    objPatientDetails.PatientGuardians.Add(New PatientGuardian With {.GuardianName = DBNullCheck(gdr("GuardianName")),
+                        .RelationshipID = DBNullCheck(gdr("RelationshipID")), .ContactNo = DBNullCheck(gdr("ContactNo")),
+                        .healthStatus = DBNullCheck(gdr("HealthStatus")), .age = DBNullCheck(gdr("Age")),
+                        .Complaints = DBNullCheck(gdr("Complaints")), .notes = DBNullCheck(gdr("Notes"))})
+                End While
+                gdr.Close()
+            End If
         Catch ex As Exception
             Throw ex
         End Try

@@ -16,13 +16,6 @@ Public Class BillingWindow
     ''' </summary>
     Public Property FormType As FormsList = FormsList.Billing
     ''' <summary>
-    ''' For a discharge bill: set PatientID, IsDischargedBill and DischargeDate before the window is
-    ''' shown; the new bill starts with that patient and is saved with those values.
-    ''' </summary>
-    Public Property PatientID As Integer
-    Public Property IsDischargedBill As Boolean
-    Public Property DischargeDate As Date?
-    ''' <summary>
     ''' The bill (or purchase) on screen; 0 until it is saved or opened.
     ''' </summary>
     Public Property ID As Integer
@@ -30,6 +23,10 @@ Public Class BillingWindow
 
     Private bill As Billing
     Private purchase As Purchase
+    ''' <summary>
+    ''' The patient's advance that this bill may use; it applies up to the bill's total.
+    ''' </summary>
+    Private advance As Double
 
     Private ReadOnly Property IsPurchase As Boolean
         Get
@@ -116,7 +113,7 @@ Public Class BillingWindow
     End Sub
 
     ''' <summary>
-    ''' A new, empty bill or purchase dated today (for a discharge bill, with its patient).
+    ''' A new, empty bill or purchase dated today.
     ''' </summary>
     Public Sub AddNew()
         ActionMode = FormAction.Add
@@ -125,7 +122,6 @@ Public Class BillingWindow
             purchase = New Purchase With {.PIPODate = Today}
         Else
             bill = New Billing With {.BillDate = Today, .BillPaymentDetails = New BillPayDetails}
-            If PatientID <> 0 Then bill.PatientID = PatientID
         End If
         ShowRecord()
         If IsPurchase Then Recalculate() Else ShowAdvance()
@@ -189,8 +185,9 @@ Public Class BillingWindow
 
     ''' <summary>
     ''' Sub-total = sum of the lines; each bill charge is its rate (per cent) of the sub-total;
-    ''' other charges = sum of the charges; net = sub-total + other charges - advance received. The
-    ''' payment amount follows the net amount.
+    ''' other charges = sum of the charges; advance received = the advance, at most sub-total + other
+    ''' charges; net = sub-total + other charges - advance received. The payment amount follows the
+    ''' net amount.
     ''' </summary>
     Private Sub Recalculate()
         Dim subTotal As Double = Items().Sum(Function(i) i.Amount)
@@ -207,6 +204,7 @@ Public Class BillingWindow
         Else
             bill.SubTotal = subTotal
             bill.OtherCharges = other
+            bill.AdvReceived = Math.Min(advance, subTotal + other)
             bill.NetAmt = subTotal + other - bill.AdvReceived
             PayAmountTextBox.Text = Format(bill.NetAmt, "0.00")
             ShowTotals(subTotal, other, bill.AdvReceived, bill.NetAmt)
@@ -225,7 +223,7 @@ Public Class BillingWindow
     ''' The advance the patient has paid and no bill has used yet (new bills only).
     ''' </summary>
     Private Sub ShowAdvance()
-        bill.AdvReceived = If(PartyComboBox.SelectedValue Is Nothing, 0, New BillingDataLayer().GetPatientAdvAmt(CInt(PartyComboBox.SelectedValue)))
+        advance = If(PartyComboBox.SelectedValue Is Nothing, 0, New BillingDataLayer().GetPatientAdvAmt(CInt(PartyComboBox.SelectedValue)))
         Recalculate()
     End Sub
 
@@ -319,8 +317,6 @@ Public Class BillingWindow
                 bill.BillCategory = If(CategoryComboBox.SelectedValue Is Nothing, 0, CInt(CategoryComboBox.SelectedValue))
                 bill.Remarks = RemarksTextBox.Text
                 bill.CreatedBy = AppCommon.loginInfo.UserID
-                bill.IsDischargedBill = IsDischargedBill
-                bill.DischargeDate = DischargeDate
                 With bill.BillPaymentDetails
                     .PayMode = CInt(PayModeComboBox.SelectedValue)
                     .Cheque_CC_No = ChequeNoTextBox.Text
@@ -389,6 +385,7 @@ Public Class BillingWindow
                 Dim found As Billing = New BillingDataLayer().GetPatientBillByID(listed.BillID)
                 If found Is Nothing Then Exit Sub
                 found.AdvReceived = listed.AdvReceived
+                advance = listed.AdvReceived
                 If found.BillPaymentDetails Is Nothing Then found.BillPaymentDetails = New BillPayDetails
                 bill = found
                 ID = bill.BillID
