@@ -11,10 +11,6 @@ Public Class LookupsWindow
 
     Public Property SelectedObject As Object
 
-    Public Sub New()
-        Me.New(LookupsList.None)
-    End Sub
-
     Public Sub New(ByVal list As LookupsList)
         InitializeComponent()
         _list = list
@@ -24,30 +20,8 @@ Public Class LookupsWindow
         Select Case _list
             Case LookupsList.ItemsServicesList
                 ItemsDataGrid.ItemsSource = New MasterDataLayer().GetItemServiceList()
-            Case LookupsList.PatientList
-                ItemsDataGrid.ItemsSource = New PatientDataLayer().GetPatientNameIDList()
-            Case LookupsList.VendorList
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetVendorList()
             Case LookupsList.InventoryItemsList
                 ItemsDataGrid.ItemsSource = New MasterDataLayer().GetItemList()
-            Case LookupsList.EmpList
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetEmployeesLookList()
-            Case LookupsList.ComplaintsList
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetComplaintLookList()
-            Case LookupsList.UOMList
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.UOM)
-            Case LookupsList.BillCharges
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.BillCharges)
-            Case LookupsList.EmpType
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.EmployeeType)
-            Case LookupsList.MaritalStatus
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.MaritalStatus)
-            Case LookupsList.Relationship
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.Relationship)
-            Case LookupsList.Specialization
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.Specialization)
-            Case LookupsList.DoctorType
-                ItemsDataGrid.ItemsSource = New MasterDataLayer().GetLookupList(LookupTypes.DoctorType)
         End Select
     End Sub
 

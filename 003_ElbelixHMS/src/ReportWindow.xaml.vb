@@ -2,8 +2,8 @@ Imports HMSLibrary
 Imports HMSDataLayer
 
 ''' <summary>
-''' The reports screen: the registers, opened in ReportViewerWindow for the chosen date range, and
-''' the monthly sales, collection and patient-inflow charts of the chosen year. Reports of one
+''' The reports screen: the registers, opened in ReportViewerWindow, and the monthly sales,
+''' collection and patient-inflow charts of the chosen year. Reports of one
 ''' bill, payment or visit are opened by the Print buttons of their own screens.
 ''' </summary>
 Public Class ReportWindow
@@ -21,8 +21,6 @@ Public Class ReportWindow
     Private Sub ReportWindow_Loaded(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles Me.Loaded
         ReportsListBox.ItemsSource = Reports.Keys
         ReportsListBox.SelectedIndex = 0
-        StartDatePicker.SelectedDate = New Date(Now.Year, Now.Month, 1)
-        EndDatePicker.SelectedDate = Now.Date
         YearComboBox.ItemsSource = CommonFunctions.YearList()
         YearComboBox.SelectedItem = Now.Year
     End Sub
@@ -31,8 +29,6 @@ Public Class ReportWindow
         If ReportsListBox.SelectedItem Is Nothing Then Exit Sub
         Dim viewer As New ReportViewerWindow
         viewer.ReportType = Reports(CStr(ReportsListBox.SelectedItem))
-        viewer.StartDate = If(StartDatePicker.SelectedDate, viewer.StartDate)
-        viewer.EndDate = If(EndDatePicker.SelectedDate, viewer.EndDate)
         viewer.Owner = Me
         viewer.ShowDialog()
     End Sub

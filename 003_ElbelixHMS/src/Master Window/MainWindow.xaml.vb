@@ -10,6 +10,11 @@ Public Class MainWindow
         CompanyTextBlock.Text = AppCommon.loginInfo.CompanyName
         SessionTextBlock.Text = String.Format("{0} - {1}{2}", AppCommon.loginInfo.UserName, AppCommon.FinYear,
                                               If(AppCommon.IsRegsiter, " - Licensed to " & AppCommon.LicenseTo, " - Trial version"))
+        ' Complaints and treatment procedures are clinical master lists, like Problems & Complaints,
+        ' which only super users see.
+        Dim masterLists = If(AppCommon.loginInfo.IsSuperUser, Visibility.Visible, Visibility.Collapsed)
+        ComplaintsButton.Visibility = masterLists
+        TreatmentProceduresButton.Visibility = masterLists
         Dim metro As New Metrolizer
         metro.DisplayTiles(TilesStackPanel, AppCommon.loginInfo.ModulesList, AppCommon.loginInfo.IsSuperUser)
         For Each wrap As WrapPanel In TilesStackPanel.Children.OfType(Of WrapPanel)()
@@ -29,36 +34,66 @@ Public Class MainWindow
     ''' </summary>
     Public Shared Function FormOfTitle(ByVal title As String) As FormsList
         Select Case title
-            Case HMSFormName.PatientVisit : Return FormsList.PatientVisit
-            Case HMSFormName.PatientRegistration : Return FormsList.PatientRegistration
-            Case HMSFormName.NextAppointment : Return FormsList.NextAppointment
-            Case HMSFormName.PatientAdmission : Return FormsList.PatientAdmission
-            Case HMSFormName.PatientDischarge : Return FormsList.PatientDischarge
-            Case HMSFormName.Billing : Return FormsList.Billing
-            Case HMSFormName.Purchase : Return FormsList.Purchase
-            Case HMSFormName.PurchaseOrder : Return FormsList.PurchaseOrder
-            Case HMSFormName.Medicines : Return FormsList.Medicines
-            Case HMSFormName.ItemsServices : Return FormsList.ItemsServices
-            Case HMSFormName.Diagnosis : Return FormsList.Diagnosis
-            Case HMSFormName.Employee : Return FormsList.Employee
-            Case HMSFormName.Vendors : Return FormsList.Vendor
-            Case HMSFormName.Lookups : Return FormsList.Lookup
-            Case HMSFormName.Doctors : Return FormsList.Doctors
-            Case HMSFormName.Departments : Return FormsList.Departments
-            Case HMSFormName.Rooms : Return FormsList.Rooms
-            Case HMSFormName.Wards : Return FormsList.Wards
-            Case HMSFormName.Banks : Return FormsList.Banks
-            Case HMSFormName.billTemplates : Return FormsList.BillTemplate
-            Case HMSFormName.Investigations : Return FormsList.Investigations
-            Case HMSFormName.Findings : Return FormsList.Findings
-            Case HMSFormName.Problems : Return FormsList.Problems
-            Case HMSFormName.PrescriptionTemplate : Return FormsList.PrescriptionTemplate
-            Case HMSFormName.UsersList : Return FormsList.Users
-            Case HMSFormName.UserProfile : Return FormsList.UserProfile
-            Case HMSFormName.CompanyInfo : Return FormsList.CompanyInfo
-            Case FormsList.Complaints.ToString : Return FormsList.Complaints
-            Case FormsList.TreatmentProcedures.ToString : Return FormsList.TreatmentProcedures
-            Case Else : Return FormsList.None
+            Case HMSFormName.PatientVisit
+                Return FormsList.PatientVisit
+            Case HMSFormName.PatientRegistration
+                Return FormsList.PatientRegistration
+            Case HMSFormName.NextAppointment
+                Return FormsList.NextAppointment
+            Case HMSFormName.PatientAdmission
+                Return FormsList.PatientAdmission
+            Case HMSFormName.PatientDischarge
+                Return FormsList.PatientDischarge
+            Case HMSFormName.Billing
+                Return FormsList.Billing
+            Case HMSFormName.Purchase
+                Return FormsList.Purchase
+            Case HMSFormName.PurchaseOrder
+                Return FormsList.PurchaseOrder
+            Case HMSFormName.Medicines
+                Return FormsList.Medicines
+            Case HMSFormName.ItemsServices
+                Return FormsList.ItemsServices
+            Case HMSFormName.Diagnosis
+                Return FormsList.Diagnosis
+            Case HMSFormName.Employee
+                Return FormsList.Employee
+            Case HMSFormName.Vendors
+                Return FormsList.Vendor
+            Case HMSFormName.Lookups
+                Return FormsList.Lookup
+            Case HMSFormName.Doctors
+                Return FormsList.Doctors
+            Case HMSFormName.Departments
+                Return FormsList.Departments
+            Case HMSFormName.Rooms
+                Return FormsList.Rooms
+            Case HMSFormName.Wards
+                Return FormsList.Wards
+            Case HMSFormName.Banks
+                Return FormsList.Banks
+            Case HMSFormName.billTemplates
+                Return FormsList.BillTemplate
+            Case HMSFormName.Investigations
+                Return FormsList.Investigations
+            Case HMSFormName.Findings
+                Return FormsList.Findings
+            Case HMSFormName.Problems
+                Return FormsList.Problems
+            Case HMSFormName.PrescriptionTemplate
+                Return FormsList.PrescriptionTemplate
+            Case HMSFormName.UsersList
+                Return FormsList.Users
+            Case HMSFormName.UserProfile
+                Return FormsList.UserProfile
+            Case HMSFormName.CompanyInfo
+                Return FormsList.CompanyInfo
+            Case FormsList.Complaints.ToString
+                Return FormsList.Complaints
+            Case FormsList.TreatmentProcedures.ToString
+                Return FormsList.TreatmentProcedures
+            Case Else
+                Return FormsList.None
         End Select
     End Function
 
@@ -69,13 +104,20 @@ Public Class MainWindow
     Private Sub OpenScreen(ByVal title As String)
         Dim screen As Window
         Select Case FormOfTitle(title)
-            Case FormsList.PatientVisit : screen = New PatientVisitWindow
-            Case FormsList.PatientRegistration : screen = New PatientRegistrationWindow
-            Case FormsList.PatientAdmission : screen = New PatientAdmissionWindow
-            Case FormsList.PatientDischarge : screen = New PatientDischargeWindow
-            Case FormsList.Billing, FormsList.Purchase, FormsList.PurchaseOrder : screen = New BillingWindow With {.FormType = FormOfTitle(title)}
-            Case FormsList.NextAppointment : screen = New AppointmentWindow With {.FormType = FormsList.NextAppointment}
-            Case Else : screen = New MasterWindow(title)
+            Case FormsList.PatientVisit
+                screen = New PatientVisitWindow
+            Case FormsList.PatientRegistration
+                screen = New PatientRegistrationWindow
+            Case FormsList.PatientAdmission
+                screen = New PatientAdmissionWindow
+            Case FormsList.PatientDischarge
+                screen = New PatientDischargeWindow
+            Case FormsList.Billing, FormsList.Purchase, FormsList.PurchaseOrder
+                screen = New BillingWindow With {.FormType = FormOfTitle(title)}
+            Case FormsList.NextAppointment
+                screen = New AppointmentWindow With {.FormType = FormsList.NextAppointment}
+            Case Else
+                screen = New MasterWindow(title)
         End Select
         screen.Owner = Me
         screen.Show()

@@ -42,27 +42,48 @@ Public Class MasterWindow
     ''' </summary>
     Private Shared Function ControlOf(ByVal form As FormsList, ByVal title As String) As IHMSData
         Select Case form
-            Case FormsList.Medicines : Return New MedicinesControl
-            Case FormsList.ItemsServices : Return New ItemsServiceControl
-            Case FormsList.Diagnosis : Return New DiagnosisControl
-            Case FormsList.Employee : Return New EmployeesControl
-            Case FormsList.Vendor : Return New VendorsControl
-            Case FormsList.Lookup : Return New LookupsControl
-            Case FormsList.Doctors : Return New DoctorsControl
-            Case FormsList.Departments : Return New DepartmentControl
-            Case FormsList.Rooms : Return New RoomsControl
-            Case FormsList.Wards : Return New WardsControl
-            Case FormsList.Banks : Return New BanksControl
-            Case FormsList.BillTemplate : Return New BillTemplatesControl
-            Case FormsList.Investigations : Return New InvestigationControl
-            Case FormsList.Findings : Return New FindingsControl
-            Case FormsList.Problems : Return New ProblemsControl
-            Case FormsList.Complaints : Return New ComplaintsControl
-            Case FormsList.TreatmentProcedures : Return New TreatmentProceduresControl
-            Case FormsList.PrescriptionTemplate : Return New PrescriptionTemplateControl
-            Case FormsList.Users : Return New UsersControl
-            Case FormsList.UserProfile : Return New UserProfileControl
-            Case FormsList.CompanyInfo : Return New CompanyInfoControl
+            Case FormsList.Medicines
+                Return New MedicinesControl
+            Case FormsList.ItemsServices
+                Return New ItemsServiceControl
+            Case FormsList.Diagnosis
+                Return New DiagnosisControl
+            Case FormsList.Employee
+                Return New EmployeesControl
+            Case FormsList.Vendor
+                Return New VendorsControl
+            Case FormsList.Lookup
+                Return New LookupsControl
+            Case FormsList.Doctors
+                Return New DoctorsControl
+            Case FormsList.Departments
+                Return New DepartmentControl
+            Case FormsList.Rooms
+                Return New RoomsControl
+            Case FormsList.Wards
+                Return New WardsControl
+            Case FormsList.Banks
+                Return New BanksControl
+            Case FormsList.BillTemplate
+                Return New BillTemplatesControl
+            Case FormsList.Investigations
+                Return New InvestigationControl
+            Case FormsList.Findings
+                Return New FindingsControl
+            Case FormsList.Problems
+                Return New ProblemsControl
+            Case FormsList.Complaints
+                Return New ComplaintsControl
+            Case FormsList.TreatmentProcedures
+                Return New TreatmentProceduresControl
+            Case FormsList.PrescriptionTemplate
+                Return New PrescriptionTemplateControl
+            Case FormsList.Users
+                Return New UsersControl
+            Case FormsList.UserProfile
+                Return New UserProfileControl
+            Case FormsList.CompanyInfo
+                Return New CompanyInfoControl
         End Select
         If title = HMSFormName.Alerts Then Return New AlertsEntryControl
         Return Nothing
@@ -73,12 +94,18 @@ Public Class MasterWindow
     ''' </summary>
     Private Shared Function ReportOf(ByVal form As FormsList) As ReportsList
         Select Case form
-            Case FormsList.Vendor : Return ReportsList.RegisterVendors
-            Case FormsList.ItemsServices : Return ReportsList.RegisterItems
-            Case FormsList.Employee : Return ReportsList.RegisterEmp
-            Case FormsList.Doctors : Return ReportsList.RegisterDoctors
-            Case FormsList.Complaints : Return ReportsList.RegisterComplaints
-            Case Else : Return ReportsList.None
+            Case FormsList.Vendor
+                Return ReportsList.RegisterVendors
+            Case FormsList.ItemsServices
+                Return ReportsList.RegisterItems
+            Case FormsList.Employee
+                Return ReportsList.RegisterEmp
+            Case FormsList.Doctors
+                Return ReportsList.RegisterDoctors
+            Case FormsList.Complaints
+                Return ReportsList.RegisterComplaints
+            Case Else
+                Return ReportsList.None
         End Select
     End Function
 
@@ -97,7 +124,7 @@ Public Class MasterWindow
     Private Sub ShowEntryButtons()
         Dim r = Rights()
         Toolbar.AddVisibility = r.Add
-        Toolbar.SaveVisibility = r.Add OrElse r.Edit
+        Toolbar.SaveVisibility = r.Add
         Toolbar.FindVisibility = r.View
         Toolbar.PrintVisibility = r.Print AndAlso ReportOf(_form) <> ReportsList.None
         Toolbar.BackVisibility = False
