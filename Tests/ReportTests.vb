@@ -117,6 +117,7 @@ Public Class ReportTests
         Assert.All(sources.Values, Sub(rows) Assert.Single(rows))
         Assert.Equal("Roy", sources("PatientPRegDS").Single()("LastName"))
         Assert.Equal(500D, CDec(sources("AdvReceiptDS").Single()("Amount")))
+        Assert.Empty(Report(ReportsList.AdvPayReceipt, id:=payID, patientID:=patientID + 1)("PayDtlDS"))
     End Sub
 
     <Fact>

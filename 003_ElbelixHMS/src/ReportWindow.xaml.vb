@@ -3,8 +3,8 @@ Imports HMSDataLayer
 
 ''' <summary>
 ''' The reports screen: the registers, opened in ReportViewerWindow, and the monthly sales,
-''' collection and patient-inflow charts of the chosen year. Reports of one
-''' bill, payment or visit are opened by the Print buttons of their own screens.
+''' collection and patient-inflow charts of the chosen year. Reports of one bill, payment or visit
+''' are opened by the Print buttons of their own screens.
 ''' </summary>
 Public Class ReportWindow
 
