@@ -71,6 +71,17 @@ Public Class AppCommon
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The rights of the module with this title; a super user, or a module missing from the list,
+    ''' gets them all.
+    ''' </summary>
+    Public Shared Function RightsOf(ByVal title As String) As ModulePermissions
+        Dim all As New ModulePermissions With {.Add = True, .Edit = True, .View = True, .Print = True}
+        If loginInfo Is Nothing OrElse loginInfo.IsSuperUser Then Return all
+        Dim found = (From m In loginInfo.ModulesList Where m.Name = title Select m).FirstOrDefault
+        Return If(found, all)
+    End Function
+
     Public Shared Function GetAppConfigSetting(ByVal key As String)
         Dim exeLocation As String = Assembly.GetEntryAssembly.Location
         Dim configFile As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(exeLocation)

@@ -91,20 +91,8 @@ Public Class BillingWindow
         End Try
     End Sub
 
-    ''' <summary>
-    ''' The module's rights (by the window's title); a super user, or a module missing from the
-    ''' list, gets them all.
-    ''' </summary>
-    Private Function Rights() As ModulePermissions
-        Dim login = AppCommon.loginInfo
-        Dim all As New ModulePermissions With {.Add = True, .Edit = True, .View = True, .Print = True}
-        If login Is Nothing OrElse login.IsSuperUser Then Return all
-        Dim found = (From m In login.ModulesList Where m.Name = Title Select m).FirstOrDefault
-        Return If(found, all)
-    End Function
-
     Private Sub ShowEntryButtons()
-        Dim r = Rights()
+        Dim r = AppCommon.RightsOf(Title)
         Toolbar.AddVisibility = r.Add
         Toolbar.SaveVisibility = If(ActionMode = FormAction.Add, r.Add, r.Edit)
         Toolbar.FindVisibility = r.View

@@ -109,20 +109,8 @@ Public Class MasterWindow
         End Select
     End Function
 
-    ''' <summary>
-    ''' The module's rights; a super user (or a module missing from the list) gets them all.
-    ''' </summary>
-    Private Function Rights() As ModulePermissions
-        Dim login = AppCommon.loginInfo
-        Dim all As New ModulePermissions With {.Add = True, .Edit = True, .View = True, .Print = True}
-        If login Is Nothing OrElse login.IsSuperUser Then Return all
-        Dim found = (From m In login.ModulesList Where m.Name = _title Select m).FirstOrDefault
-        If found Is Nothing Then Return all
-        Return found
-    End Function
-
     Private Sub ShowEntryButtons()
-        Dim r = Rights()
+        Dim r = AppCommon.RightsOf(_title)
         Toolbar.AddVisibility = r.Add
         Toolbar.SaveVisibility = r.Add
         Toolbar.FindVisibility = r.View
