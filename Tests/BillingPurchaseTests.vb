@@ -61,6 +61,16 @@ Public Class BillingPurchaseTests
         Assert.Single(found.billDisTax)
         Assert.Equal(44.0, billing.GetPatientBill().Single(Function(b) b.BillID = billID).NetAmt)
         Assert.Equal("first", billing.GetPatientBillByID(otherID).Remarks)
+
+        ' A bill saved with no lines takes the lines it is edited to have.
+        Dim bare = NewBill(id)
+        bare.billDisTax.Clear()
+        Dim lined = NewBill(id, "Gown")
+        lined.BillID = Save(bare, FormAction.Add)
+        Save(lined, FormAction.Edit)
+        found = billing.GetPatientBillByID(lined.BillID)
+        Assert.Equal({"Gown"}, found.billItems.Select(Function(i) i.ItemName))
+        Assert.Single(found.billDisTax)
     End Sub
 
     ' Rules and error paths the bill rests on.
@@ -71,14 +81,15 @@ Public Class BillingPurchaseTests
     End Sub
 
     <Fact>
-    Public Sub BlankItemLinesAreSkippedAndThePaymentAmountIsTheNetAmount()
+    Public Sub BlankItemLinesAreSkippedAndThePaymentKeepsItsOwnAmount()
         Dim bill = NewBill(NewPatient(), "A", "", "B")
         bill.BillPaymentDetails.Amount = 20
         Dim billID = Save(bill, FormAction.Add)
         Dim found = billing.GetPatientBillByID(billID)
         Assert.Equal({"A", "B"}, found.billItems.Select(Function(i) i.ItemName))
         Assert.Equal("1,2", Scalar("SELECT GROUP_CONCAT(ItemNo ORDER BY ItemNo) FROM BillServiceDetails WHERE BillID = @v0", billID))
-        Assert.Equal(20.0, found.NetAmt)
+        Assert.Equal(33.0, found.NetAmt)
+        Assert.Equal(20.0, found.BillPaymentDetails.Amount)
     End Sub
 
     Private Function NewPurchase(vendor As Integer) As Purchase
@@ -122,13 +133,18 @@ Public Class BillingPurchaseTests
         Dim vendor = Insert("INSERT INTO SupplierMaster (Name) VALUES (@v0)", Unique("V"))
         For Each type In {PurchaseEnum.PurchaseOrder, PurchaseEnum.PurchaseInvoice}
             Dim p = NewPurchase(vendor)
+            Dim charge = p.PIPODisTax.Single()
+            p.PIPODisTax.Clear()
             Dim id = SavePurchase(p, FormAction.Add, type)
             p.Remarks = "changed"
             p.PIPOItems(0).Qty = 7
+            p.PIPODisTax.Add(charge)
             Assert.Equal(id, SavePurchase(p, FormAction.Modify, type))
             Assert.Equal("changed", purchases.GetSavePOPI(type).Single(Function(x) x.PIPOID = id).Remarks)
             Dim lines = If(type = PurchaseEnum.PurchaseOrder, "PurchaseOrderDtl WHERE POID", "PurchaseDetails WHERE InvoiceID")
             Assert.Equal("7", Scalar("SELECT GROUP_CONCAT(Qty) FROM " & lines & " = @v0", id))
+            ' The invoice saved with no tax line takes the one it is edited to have.
+            If type = PurchaseEnum.PurchaseInvoice Then Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM PurchaseTaxDiscDtl WHERE InvoiceID = @v0", id))
         Next
     End Sub
 End Class

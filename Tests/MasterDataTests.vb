@@ -12,19 +12,27 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
-    Public Sub DepartmentIsAddedWithItsInchargeAndListed()
+    Public Sub DepartmentIsAddedWithItsInchargeListedAndUpdated()
         Dim name = Unique("Dept")
         Assert.True(Quietly(Function() dl.SaveDepartments(New Departments With {.Name = name, .Charges = 0, .Incharge = 7, .Description = "first floor"}, FormAction.Add)))
         Dim dept = dl.GetDepartmentsList().Single(Function(d) d.Name = name)
         Assert.Equal(7, dept.Incharge)
         Assert.Equal("first floor", dept.Description)
+        dept.Name = Unique("Dept")
+        dept.Description = "second floor"
+        Assert.True(Quietly(Function() dl.SaveDepartments(dept, FormAction.Update)))
+        Dim saved = dl.GetDepartmentsList().Single(Function(d) d.ID = dept.ID)
+        Assert.Equal({dept.Name, "second floor"}, {saved.Name, saved.Description})
     End Sub
 
     <Fact>
-    Public Sub ComplaintIsAddedAndListed()
+    Public Sub ComplaintIsAddedListedAndUpdated()
         Dim name = Unique("Cough")
         Assert.True(Quietly(Function() dl.SaveComplaints(New Complaints With {.Name = name}, FormAction.NewDataMode)))
-        Assert.Contains(dl.GetComplaintsList(), Function(c) c.Name = name AndAlso c.ID > 0)
+        Dim complaint = dl.GetComplaintsList().Single(Function(c) c.Name = name)
+        complaint.Name = Unique("Cold")
+        Assert.True(Quietly(Function() dl.SaveComplaints(complaint, FormAction.EditMode)))
+        Assert.Equal(complaint.Name, dl.GetComplaintsList().Single(Function(c) c.ID = complaint.ID).Name)
     End Sub
 
     <Fact>

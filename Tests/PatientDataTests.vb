@@ -210,11 +210,13 @@ Public Class PatientDataTests
         Dim appointments As New AppointmentDataLayer
         Dim type = NewLookup(LookupTypes.AppointmentType)
         For Each appDay In {Today.AddHours(10), Today.AddDays(3).AddHours(9)}
+            ' The second is neither confirmed nor not: its confirmation is stored as null.
+            Dim confirmed As Boolean? = If(appDay = Today.AddHours(10), True, New Boolean?)
             ' SaveAppointment ends in a WPF message box (CommonMessages), which cannot show under Mono:
             ' the call throws after the insert, so the test checks what was stored.
             Try
                 appointments.SaveAppointment(New PatientAppointment With {.patientId = id, .consultingDoc = doctor, .appDataTime = appDay,
-                    .appointmentType = type, .appConfirm = True}, FormAction.InsertAction)
+                    .appointmentType = type, .appConfirm = confirmed}, FormAction.InsertAction)
             Catch ex As Exception When ex.Message.Contains("PresentationFramework")
             End Try
         Next
@@ -222,6 +224,7 @@ Public Class PatientDataTests
         Assert.Equal({Today.AddHours(10), Today.AddDays(3).AddHours(9)}, inRange.Select(Function(a) a.appDataTime))
         Assert.Equal(name & " Roy Das", inRange(0).PatientName)
         Assert.True(inRange(0).appConfirm)
+        Assert.Null(inRange(1).appConfirm)
         Assert.Single(appointments.GetAppointments(doctor, Today.AddDays(1), Today.AddDays(5)))
         Dim todays = appointments.GetTodayAppointmentList(doctor).Single()
         Assert.Equal(id, todays.ID)

@@ -403,7 +403,7 @@ CREATE TABLE PatientAppointment (
     AppDataTime DATETIME NOT NULL,
     AppointmentType INT NULL,
     AppointmentStatus INT NULL,
-    AppConfirm TINYINT(1) NOT NULL DEFAULT 0,
+    AppConfirm TINYINT(1) NULL,
     AppTentative TINYINT(1) NULL
 );
 
@@ -591,12 +591,9 @@ BEGIN
     WHERE BillID = p_BillID;
 END//
 
--- The closing UPDATE changes nothing; it makes the call report the bill's row, so a bill that
--- had no lines still counts as done (the caller stops when the count is 0).
 CREATE PROCEDURE Proc_Delete_BillItemsDetails(p_BillID BIGINT)
 BEGIN
     DELETE FROM BillServiceDetails WHERE BillID = p_BillID;
-    UPDATE BillingMaster SET BillID = BillID WHERE BillID = p_BillID;
 END//
 
 CREATE PROCEDURE Proc_Insert_BillItemsDetails(
@@ -607,11 +604,9 @@ BEGIN
     VALUES (p_BillID, p_ItemID, p_Qty, p_Unit, p_Rate, p_TotalAmt, p_ItemDesc, p_ItemNo);
 END//
 
--- The closing UPDATE: see Proc_Delete_BillItemsDetails.
 CREATE PROCEDURE Proc_Delete_BillChargesDetails(p_BillID BIGINT)
 BEGIN
     DELETE FROM BillChargesDetails WHERE BillID = p_BillID;
-    UPDATE BillingMaster SET BillID = BillID WHERE BillID = p_BillID;
 END//
 
 CREATE PROCEDURE Proc_Insert_BillChargesDetails(
@@ -734,7 +729,7 @@ BEGIN
     INSERT INTO PatientAppointment (PatientID, ConsultingDoc, AppDataTime, AppointmentType,
                                     AppointmentStatus, AppConfirm, AppTentative)
     VALUES (p_PatientID, p_ConsultingDoc, p_AppDataTime, p_AppointmentType,
-            p_AppointmentStatus, IFNULL(p_AppConfirm, 0), p_AppTentative);
+            p_AppointmentStatus, p_AppConfirm, p_AppTentative);
     SELECT CAST(LAST_INSERT_ID() AS SIGNED) AS AppointmentID;
 END//
 
@@ -805,11 +800,9 @@ BEGIN
     VALUES (p_InvoiceID, p_ItemID, p_Qty, p_Unit, p_Rate, p_Amount, p_Description, p_SNo);
 END//
 
--- The closing UPDATE: see Proc_Delete_BillItemsDetails.
 CREATE PROCEDURE Proc_Delete_PurchaseTaxDiscDtl(p_InvoiceID INT)
 BEGIN
     DELETE FROM PurchaseTaxDiscDtl WHERE InvoiceID = p_InvoiceID;
-    UPDATE PurchaseMaster SET InvoiceID = InvoiceID WHERE InvoiceID = p_InvoiceID;
 END//
 
 CREATE PROCEDURE Proc_InsertPurchaseTaxDiscDtl(
@@ -1049,8 +1042,7 @@ BEGIN
     LIMIT 1;
 END//
 
--- The payment history of an admitted patient: the payments SavePaymentDetails linked to the
--- patient (none when the patient has no admission).
+-- The payment history: the payments SavePaymentDetails linked to the patient.
 CREATE PROCEDURE Proc_GetPatientPayDetails(p_PatientID BIGINT)
 BEGIN
     SELECT b.BillPayID, b.Amount, k.BankName, b.Cheque_CC_No, b.ChequeDate, m.Name AS Paymode
@@ -1059,7 +1051,6 @@ BEGIN
     LEFT JOIN BankMaster k ON b.BankID = k.BankID
     LEFT JOIN LookupsMaster m ON b.PayMode = m.ID
     WHERE pp.PatientID = p_PatientID
-      AND EXISTS (SELECT 1 FROM PatientAddmissionInfo a WHERE a.PatientID = p_PatientID)
     ORDER BY b.BillPayID;
 END//
 
@@ -1189,9 +1180,23 @@ BEGIN
     VALUES (p_DeptName, p_Charges, IFNULL(p_Incharge, 0), IFNULL(p_Remarks, ''));
 END//
 
+CREATE PROCEDURE Proc_Update_DepartmentMaster(
+    p_DeptName VARCHAR(100), p_Charges DECIMAL(18,2), p_Incharge INT, p_Remarks VARCHAR(200), p_DeptID INT)
+BEGIN
+    UPDATE DepartmentMaster
+    SET DeptName = p_DeptName, Charges = p_Charges, Incharge = IFNULL(p_Incharge, 0),
+        Remarks = IFNULL(p_Remarks, '')
+    WHERE DeptID = p_DeptID;
+END//
+
 CREATE PROCEDURE Proc_Insert_DiseasesMaster(p_Diseases VARCHAR(100))
 BEGIN
     INSERT INTO DiseasesMaster (Diseases) VALUES (p_Diseases);
+END//
+
+CREATE PROCEDURE Proc_Update_DiseasesMaster(p_Diseases VARCHAR(100), p_DID INT)
+BEGIN
+    UPDATE DiseasesMaster SET Diseases = p_Diseases WHERE DID = p_DID;
 END//
 
 CREATE PROCEDURE Proc_Insert_DoctorMaster(

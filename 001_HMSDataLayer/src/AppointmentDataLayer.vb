@@ -16,7 +16,7 @@ Public Class AppointmentDataLayer
             appDt.patientId = reader("PatientId")
             appDt.PatientName = reader("PatientName")
             appDt.AppointmentTypeName = reader("AppointmentType")
-            appDt.appConfirm = CType(reader("AppConfirm"), Boolean?)
+            appDt.appConfirm = DataCommon.DBNullCheck(reader("AppConfirm"))
             objList.Add(appDt)
         Loop
         reader.Close()

@@ -81,7 +81,6 @@ Public Class BillingDataLayer
 
     ''' <summary>
     ''' In Edit mode the bill's existing item rows are deleted and the current ones inserted again.
-    ''' If the delete removes no rows, nothing is inserted.
     ''' </summary>
     Private Sub SaveItemDetails(ByVal BillID As Integer,
                                 ByVal FormMode As HMSLibrary.FormAction,
@@ -91,9 +90,7 @@ Public Class BillingDataLayer
         Dim ParamArr(0) As Object
         ParamArr(0) = BillID
         If FormMode = HMSLibrary.FormAction.Edit Then
-            If DataCommon.db.ExecuteNonQuery("Proc_Delete_BillItemsDetails", ParamArr) = 0 Then
-                Exit Sub
-            End If
+            DataCommon.db.ExecuteNonQuery("Proc_Delete_BillItemsDetails", ParamArr)
         End If
 
         ' Preserve keeps BillID in slot 0 and widens the array to the nine values the insert
@@ -140,9 +137,7 @@ Public Class BillingDataLayer
         Dim ParamArr(0) As Object
         ParamArr(0) = BillID
         If FormMode = HMSLibrary.FormAction.Edit Then
-            If DataCommon.db.ExecuteNonQuery("Proc_Delete_BillChargesDetails", ParamArr) = 0 Then
-                Exit Sub
-            End If
+            DataCommon.db.ExecuteNonQuery("Proc_Delete_BillChargesDetails", ParamArr)
         End If
 
         ' Slot 0 still holds BillID. The array is widened to the four values the insert procedure
@@ -294,9 +289,7 @@ Public Class BillingDataLayer
                 BillDetails.BillPaymentDetails.PayMode = dr("PayMode")
                 BillDetails.BillPaymentDetails.ChequeDate = DataCommon.DBNullCheck(dr("ChequeDate"))
                 BillDetails.BillPaymentDetails.Cheque_CC_No = DataCommon.DBNullCheck(dr("Cheque_CC_No"))
-                ' When a payment row exists, its Amount replaces the NetAmt read from the bill
-                ' header.
-                BillDetails.NetAmt = dr("Amount")
+                BillDetails.BillPaymentDetails.Amount = dr("Amount")
             End If
             dr.Close()
 
@@ -334,6 +327,7 @@ Public Class BillingDataLayer
             dr.Close()
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Close()
             Throw ex
         End Try
         Return BillDetails

@@ -35,6 +35,7 @@ Public Class CommonDataLayer
             dr.Close()
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Close()
             Throw ex
         End Try
 
@@ -68,6 +69,7 @@ Public Class CommonDataLayer
             dr.Close()
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Close()
             Throw ex
         End Try
 
@@ -100,6 +102,7 @@ Public Class CommonDataLayer
             dr.Close()
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Close()
             Throw ex
         End Try
 

@@ -170,7 +170,7 @@ Public Class MasterDataLayer
 
     Public Overrides Function SaveMedicine(MedicineObject As MedicineItemsDtl, Mode As FormAction) As Boolean
         Dim itemID As Object = SaveItem(MedicineObject, Mode)
-        If itemID Is Nothing Then Return False
+        If itemID = 0 Then Return False
         Dim listParams(8) As Object
         listParams(0) = itemID
         listParams(1) = MedicineObject.strenght
@@ -196,6 +196,7 @@ Public Class MasterDataLayer
             Return Val(_query)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         Finally
 
         End Try
@@ -274,6 +275,7 @@ Public Class MasterDataLayer
                         If Not IsDBNull(datareader("IsLocked")) Then
                             If datareader("IsLocked") = True Then
                                 MsgBox("Your account is locked by administrator.", , "HMS")
+                                datareader.Close()
                                 Return Nothing
                             End If
                         End If
@@ -534,8 +536,9 @@ Public Class MasterDataLayer
             If db.ExecuteNonQuery("Proc_Insert_DepartmentMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
-            ReDim Preserve listParams(3)
-            listParams(3) = listParams(2) = DepartmentObject.ID
+            ReDim Preserve listParams(4)
+            listParams(4) = DepartmentObject.ID
+            If db.ExecuteNonQuery("Proc_Update_DepartmentMaster", listParams) = 0 Then Return False
             MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
         End If
         Return True
@@ -548,8 +551,9 @@ Public Class MasterDataLayer
             If db.ExecuteNonQuery("Proc_Insert_DiseasesMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
-            ReDim Preserve listParams(3)
-            listParams(3) = ComplaintObject.ID
+            ReDim Preserve listParams(1)
+            listParams(1) = ComplaintObject.ID
+            If db.ExecuteNonQuery("Proc_Update_DiseasesMaster", listParams) = 0 Then Return False
             MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
         End If
         Return True

@@ -20,10 +20,11 @@ Public Class PatientDataLayer
     ''' </summary>
     Public Overrides Function GetPatientByID(ID As Integer) As PatientRegistration
         Dim objPatientDetails As PatientRegistration = Nothing
+        Dim idr As IDataReader = Nothing
         Try
             SQLQuery = "EXEC Proc_GetPatientbyID " & ID
             ' Get all from PatientRegistration
-            Dim idr As IDataReader = db.ExecuteReader(CommandType.Text, SQLQuery)
+            idr = db.ExecuteReader(CommandType.Text, SQLQuery)
 
             If idr.Read Then
                 objPatientDetails = New PatientRegistration
@@ -74,6 +75,7 @@ Public Class PatientDataLayer
                 gdr.Close()
             End If
         Catch ex As Exception
+            If idr IsNot Nothing Then idr.Close()
             Throw ex
         End Try
 
@@ -85,8 +87,8 @@ Public Class PatientDataLayer
     ''' and RegistrationDate are converted directly, so a NULL in any of them throws.
     ''' </summary>
     Public Overrides Function GetPatientList() As List(Of PatientRegistration)
+        Dim idr As IDataReader = Nothing
         Try
-            Dim idr As IDataReader = Nothing
             SQLQuery = "Select * From PatientRegistration order by 1"
             idr = db.ExecuteReader(CommandType.Text, SQLQuery)
             Dim plst As New List(Of PatientRegistration)
@@ -118,6 +120,7 @@ Public Class PatientDataLayer
             If Not (idr.IsClosed) Then idr.Close()
             Return plst
         Catch ex As Exception
+            If idr IsNot Nothing Then idr.Close()
             Throw ex
         End Try
     End Function
@@ -468,11 +471,12 @@ Public Class PatientDataLayer
 
     ''' <summary>
     ''' The four lists are created before any read, so the caller always gets non-null collections.
-    ''' Any exception is swallowed, so the result holds whatever was read before the failure. If no
-    ''' visit row exists, the visit fields keep their defaults.
+    ''' An exception closes the open reader and is thrown on to the caller. If no visit row exists,
+    ''' the visit fields keep their defaults.
     ''' </summary>
     Public Overrides Function GetPatientVisitCompleteInfo(PatientID As Integer, VisitID As Integer) As PatientVisit
         Dim objPatientVisit As New PatientVisit
+        Dim idr As IDataReader = Nothing
         Try
             objPatientVisit.ProblemList = New ObservableCollection(Of HMSLibrary.PatientProblem)
             objPatientVisit.findingList = New ObservableCollection(Of HMSLibrary.PatientExamFinding)
@@ -486,7 +490,7 @@ Public Class PatientDataLayer
             SQLQuery = "Proc_GetPatientVisit"
             ' Each reader is closed before the next procedure runs, so only one reader is open at
             ' a time.
-            Dim idr As IDataReader = db.ExecuteReader(SQLQuery, args)
+            idr = db.ExecuteReader(SQLQuery, args)
             If idr.Read Then
                 objPatientVisit.visitDataTime = idr("VisitDataTime")
                 objPatientVisit.compalinedComplaints = CInt(idr("CompalinedDiseases"))
@@ -545,7 +549,8 @@ Public Class PatientDataLayer
             End While
             idr.Close()
         Catch ex As Exception
-
+            If idr IsNot Nothing Then idr.Close()
+            Throw ex
         End Try
 
         Return objPatientVisit
@@ -588,7 +593,7 @@ Public Class PatientDataLayer
                 objpatientinfo.ChequeDate = DBNullCheck(idr("ChequeDate"))
                 objpatientinfo.PayModeName = DBNullCheck(idr("Paymode"))
 
-                objPatientDetails.PayHistory.Add(objpatientinfo)
+                If objPatientDetails IsNot Nothing Then objPatientDetails.PayHistory.Add(objpatientinfo)
             End While
             If Not (idr.IsClosed) Then idr.Close()
         Catch ex As Exception

@@ -118,10 +118,7 @@ Public Class PurchaseDataLayer
         Dim parames(0) As Object
         parames(0) = BillID
         If FormMode = FormAction.Modify Then
-            ' On modify, nothing is inserted when the delete removed no rows.
-            If DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseTaxDiscDtl", parames) = 0 Then
-                Exit Sub
-            End If
+            DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseTaxDiscDtl", parames)
         End If
         ReDim Preserve parames(3)
         For Each itm As BillDiscountTax In DisTax
@@ -137,9 +134,9 @@ Public Class PurchaseDataLayer
     End Sub
     Public Overrides Function GetPurchaseInvoice() As List(Of Purchase)
         Dim BIList As New List(Of Purchase)
+        Dim rows As IDataReader = Nothing
         Try
             SQLQuery = "Proc_GetPurchaseMaster"
-            Dim rows As IDataReader
             Dim bill As Purchase
             rows = DataCommon.db.ExecuteReader(CommandType.StoredProcedure, SQLQuery)
             Do While rows.Read()
@@ -159,6 +156,7 @@ Public Class PurchaseDataLayer
             Loop
             rows.Close()
         Catch ex As Exception
+            If rows IsNot Nothing Then rows.Close()
             Throw ex
         End Try
         Return BIList
