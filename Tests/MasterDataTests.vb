@@ -77,10 +77,15 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
-    Public Sub WardIsAddedAndListed()
+    Public Sub WardIsAddedListedAndUpdated()
         Dim wardNo = Unique("W")
         Assert.True(Quietly(Function() dl.SaveWards(New Wards With {.WardNo = wardNo, .DeptID = 1, .Description = "general"}, FormAction.Add)))
-        Assert.Contains(dl.GetWardsList(), Function(w) w.WardNo = wardNo AndAlso w.Description = "general")
+        Dim ward = dl.GetWardsList().Single(Function(w) w.WardNo = wardNo AndAlso w.Description = "general")
+        ward.WardNo = Unique("W")
+        ward.Description = "private"
+        Assert.True(Quietly(Function() dl.SaveWards(ward, FormAction.EDIT)))
+        Dim saved = dl.GetWardsList().Single(Function(w) w.ID = ward.ID)
+        Assert.Equal({ward.WardNo, "private"}, {saved.WardNo, saved.Description})
     End Sub
 
     <Fact>
@@ -164,7 +169,7 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
-    Public Sub AlertIsAddedAndListed()
+    Public Sub AlertIsAddedListedAndUpdated()
         Dim subject = Unique("Call lab")
         Dim alert As New Alerts With {.Subject = subject, .Note = "reports", .AlertDate = New Date(2030, 5, 6, 10, 30, 0), .CreatedBy = 1}
         Assert.True(Quietly(Function() dl.SaveAlert(alert, FormAction.AddNew)))
@@ -172,6 +177,10 @@ Public Class MasterDataTests
         Assert.Equal("reports", saved.Note)
         Assert.Equal(alert.AlertDate, saved.AlertDate)
         Assert.False(saved.AlertStatus)
+        alert.ID = CInt(Scalar("SELECT AlertID FROM AlertsReminder WHERE AlertSubject = @v0", subject))
+        alert.Note = "results"
+        Assert.True(Quietly(Function() dl.SaveAlert(alert, FormAction.EditData)))
+        Assert.Equal("results", dl.GetAlertsList().Single(Function(a) a.Subject = subject).Note)
     End Sub
 
     <Fact>

@@ -15,8 +15,9 @@ Public Class ReportTests
     End Sub
 
     Private Function Report(type As ReportsList, Optional id As Integer = 0, Optional patientID As Integer = 0,
-                            Optional visitID As Integer = 0, Optional drID As Integer = 0) As Dictionary(Of String, List(Of DataRowView))
-        Dim viewer As New ReportViewerUserControl
+                            Optional visitID As Integer = 0, Optional drID As Integer = 0,
+                            Optional viewer As ReportViewerUserControl = Nothing) As Dictionary(Of String, List(Of DataRowView))
+        viewer = If(viewer, New ReportViewerUserControl)
         viewer.ReportType = type
         viewer.ID = id
         viewer.PatientID = patientID
@@ -113,11 +114,13 @@ Public Class ReportTests
         Dim patientID = NewPatient()
         Dim payID = Quietly(Function() New PatientDataLayer().SavePaymentDetails(patientID, 1, FormAction.NewRecord,
             New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode), .Amount = 500}))
-        Dim sources = Report(ReportsList.AdvPayReceipt, id:=payID, patientID:=patientID)
+        Dim viewer As New ReportViewerUserControl
+        Dim sources = Report(ReportsList.AdvPayReceipt, id:=payID, patientID:=patientID, viewer:=viewer)
         Assert.All(sources.Values, Sub(rows) Assert.Single(rows))
         Assert.Equal("Roy", sources("PatientPRegDS").Single()("LastName"))
         Assert.Equal(500D, CDec(sources("AdvReceiptDS").Single()("Amount")))
-        Assert.Empty(Report(ReportsList.AdvPayReceipt, id:=payID, patientID:=patientID + 1)("PayDtlDS"))
+        ' The same viewer set again shows the other patient's receipt alone.
+        Assert.Empty(Report(ReportsList.AdvPayReceipt, id:=payID, patientID:=patientID + 1, viewer:=viewer)("PayDtlDS"))
     End Sub
 
     <Fact>

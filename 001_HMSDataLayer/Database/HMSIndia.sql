@@ -1257,6 +1257,11 @@ BEGIN
     INSERT INTO WardMaster (WardNo, DeptID, Remarks) VALUES (p_WardNo, p_DeptID, p_Remarks);
 END//
 
+CREATE PROCEDURE Proc_Update_WardMaster(p_WardNo VARCHAR(20), p_DeptID INT, p_Remarks VARCHAR(200), p_WardID INT)
+BEGIN
+    UPDATE WardMaster SET WardNo = p_WardNo, DeptID = p_DeptID, Remarks = p_Remarks WHERE WardID = p_WardID;
+END//
+
 -- Every module with the profile's rights (NULL rights where the profile has none).
 CREATE PROCEDURE Proc_GetModuleList(p_ProfileID INT)
 BEGIN
@@ -1321,6 +1326,15 @@ CREATE PROCEDURE Proc_Insert_AlertsReminder(
 BEGIN
     INSERT INTO AlertsReminder (AlertSubject, AlertNote, AlertDate, CreatedBy)
     VALUES (IFNULL(p_AlertSubject, ''), p_AlertNote, p_AlertDate, p_CreatedBy);
+END//
+
+-- The alert keeps the user who created it.
+CREATE PROCEDURE Proc_Update_AlertsReminder(
+    p_AlertSubject VARCHAR(200), p_AlertNote TEXT, p_AlertDate DATETIME, p_CreatedBy INT, p_AlertID INT)
+BEGIN
+    UPDATE AlertsReminder
+    SET AlertSubject = IFNULL(p_AlertSubject, ''), AlertNote = p_AlertNote, AlertDate = p_AlertDate
+    WHERE AlertID = p_AlertID;
 END//
 
 CREATE PROCEDURE Proc_GetFindingCategoryList(p_FindingCategory INT)

@@ -661,6 +661,9 @@ Public Class MasterDataLayer
             If db.ExecuteNonQuery("Proc_Insert_WardMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
+            ReDim Preserve listParams(3)
+            listParams(3) = WardObject.ID
+            If db.ExecuteNonQuery("Proc_Update_WardMaster", listParams) = 0 Then Return False
             MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
         End If
         Return True
@@ -887,7 +890,9 @@ Public Class MasterDataLayer
             If db.ExecuteNonQuery("Proc_Insert_AlertsReminder", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
-            ReDim Preserve listParams(3)
+            ReDim Preserve listParams(4)
+            listParams(4) = sender.ID
+            If db.ExecuteNonQuery("Proc_Update_AlertsReminder", listParams) = 0 Then Return False
             MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
         End If
         Return True

@@ -257,6 +257,7 @@ Public Class Employees
 End Class
 
 Public Class Alerts
+    Public Property ID As Integer
     Public Property Subject As String = String.Empty
     Public Property Note As String = String.Empty
     Public Property AlertDate As Date

@@ -36,7 +36,7 @@ Partial Public Class AlertsEntryControl
 
     Public Sub LoadData(ByVal ID As Integer) Implements HMSLibrary.IHMSData.LoadData
         Me.ActionMode = HMSLibrary.FormAction.EditData
-
+        Me.ID = ID
     End Sub
 
     ''' <summary>
@@ -52,6 +52,7 @@ Partial Public Class AlertsEntryControl
         m.AlertDate = AlertDatePicker.SelectedDate
         m.Subject = SubjectTextBox.Text.Trim
         m.Note = NoteTextBox.Text.Trim
+        m.ID = ID
         If datalayer.SaveAlert(m, Me.ActionMode) Then
             Return True
 

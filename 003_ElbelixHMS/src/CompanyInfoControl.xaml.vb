@@ -64,8 +64,8 @@ Public Class CompanyInfoControl
         obj.InvoiceTerm = Me.InvoiceTermTextBox.Text.Trim()
         obj.ItemNoAuto = CBool(Me.ItemNoToggleSwitch.IsChecked)
         obj.SalesBillPrefix = Me.SalesBillPrefixTextBox.Text.Trim()
-        ' Only the name is validated. Empty or non-numeric text here makes CInt throw.
-        obj.SalesCurrentNo = CInt(Me.SalesCurrentNoTextBox.Text.Trim())
+        ' Only the name is validated. Val reads empty or non-numeric text as 0, as GetCompanyInfo does.
+        obj.SalesCurrentNo = CInt(Val(Me.SalesCurrentNoTextBox.Text.Trim()))
         obj.SalesSufix = Me.SalesSufixTextBox.Text.Trim()
         obj.TelNo = Me.TelNo1TextBox.Text.Trim()
         obj.VATNo = Me.VATNoTextBox.Text.Trim()

@@ -53,6 +53,7 @@ Partial Public Class ComplaintsControl
         End If
         Dim dataAcesslayer As New HMSDataLayer.MasterDataLayer
         Dim complaintObj As New Complaints
+        complaintObj.ID = ID
         complaintObj.Name = NameTextBox.Text
         ' If SaveComplaints does not report True, the function ends without a Return and gives the
         ' Boolean default, False.
@@ -103,6 +104,7 @@ Partial Public Class ComplaintsControl
         End If
 
         NameTextBox.Text = selectedComp.Name
+        ID = selectedComp.ID
         Me.BackView()
 
         ' Set after BackView, so the loaded name is saved as an edit and skips the duplicate

@@ -52,10 +52,10 @@ Public Class DepartmentControl
     End Function
 
     Public Sub LoadData(ByVal ID As Integer) Implements HMSLibrary.IHMSData.LoadData
-        ' LoadData only switches to Update mode, so the next SaveData skips the duplicate-name
-        ' check.
+        ' LoadData switches to Update mode and keeps the department's ID, so the next SaveData
+        ' skips the duplicate-name check and updates that department.
         Me.ActionMode = FormAction.Update
-
+        Me.ID = ID
     End Sub
 
     Public Function SaveData() As Boolean Implements HMSLibrary.IHMSData.SaveData
@@ -66,6 +66,7 @@ Public Class DepartmentControl
         Dim dbLayer As New MasterDataLayer()
         Dim obj As New Departments
 
+        obj.ID = ID
         obj.Name = Me.NameTextBox.Text
         obj.Charges = 0
         ' SelectedValue is the chosen Lookups ID. With no selection it is Nothing and CInt gives

@@ -50,7 +50,7 @@ Public Class EmployeesControl
         Dim objLabTest As New Employees
         objLabTest.FirstName = FirstNameTextBox.Text
         objLabTest.Address = AddressTextBox.Text
-        objLabTest.Age = CDbl(AgeTextBox.Text)
+        objLabTest.Age = Val(AgeTextBox.Text)
         ' With no type selected, SelectedValue is Nothing and CInt turns it into 0.
         objLabTest.EmpType = CInt(EmpTypeComboBox.SelectedValue)
         ' Any state but checked, including unchecked, saves as female.

@@ -66,7 +66,7 @@ Public Class FindingsControl
         If DataValidation() = False Then Return False
         Dim ds As New MasterDataLayer
         Dim newFinding As New Finding
-        newFinding.Name = findingTextBox.Text
+        newFinding.Name = findingTextBox.Text.Trim
         newFinding.findingCategory = findingCategoryComboBox.SelectedValue
         If ds.SaveFinding(newFinding, Me.ActionMode) = True Then
             Return True

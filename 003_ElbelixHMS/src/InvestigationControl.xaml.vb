@@ -87,6 +87,7 @@ Public Class InvestigationControl
         ActionMode = FormAction.Create
         investigationTextBox.Text = String.Empty
         investigationCategoryComboBox.Text = String.Empty
+        RemarksTextBox.Text = String.Empty
     End Sub
 
     Public Sub FindData() Implements IHMSData.FindData

@@ -30,7 +30,7 @@ Public Class LookupsControl
                 CommonMessages.ShowValidationMsg("Please enter name!")
                 Return False
             End If
-            If Trim(TypeComboBox.Text) = "" Then
+            If TypeComboBox.SelectedValue Is Nothing Then
                 CommonMessages.ShowValidationMsg("Please select type!")
                 Return False
 

@@ -54,6 +54,9 @@ Public Class PatientVisitUserControl
         ElseIf String.IsNullOrEmpty(ChiefComplaintsComboBox.Text) Then
             CommonMessages.ShowValidationMsg("Please select Chief Complaints!")
             Return False
+        ElseIf VisitDateDatePicker.SelectedDate Is Nothing Then
+            CommonMessages.ShowValidationMsg("Please select visit date!")
+            Return False
         Else
             Return True
         End If
@@ -82,8 +85,7 @@ Public Class PatientVisitUserControl
             ' Val reads the leading digits of the shown visit ID and yields 0 when there are none.
             patientVisit.visitID = Val(Me.IDTextBlock.Text)
             patientVisit.visitNote = Me.NotesTextBox.Text.Trim
-            ' DataValidation does not check the date, so the picker must hold a value before this
-            ' conversion.
+            ' DataValidation has checked that the picker holds a date.
             patientVisit.visitDataTime = CDate(Me.VisitDateDatePicker.SelectedDate)
             patientVisit.compalinedComplaints = CInt(Me.ChiefComplaintsComboBox.SelectedValue)
             patientVisit.consultingDoc = CInt(Me.ConsultingDocComboBox.SelectedValue)

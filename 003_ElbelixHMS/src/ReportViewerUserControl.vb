@@ -65,6 +65,7 @@ Public Class ReportViewerUserControl
     ''' integer left unset reaches the queries as 0.
     ''' </summary>
     Public Sub SetReport()
+        ReportViewer1.LocalReport.DataSources.Clear()
 
         Select Case _ReportType
 
@@ -222,7 +223,7 @@ Public Class ReportViewerUserControl
         ReportViewer1.LocalReport.DataSources.Add(RVD3)
         ReportViewer1.LocalReport.DataSources.Add(RVD4)
 
-        ReportViewer1.LocalReport.ReportEmbeddedResource = "AdvanceReceipt.rdlc"
+        ReportViewer1.LocalReport.ReportEmbeddedResource = "Elbelix.HMS.AdvanceReceipt.rdlc"
 
         ds.DataSetName = "AdvReceiptDataSrc"
         ds.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema

@@ -63,6 +63,7 @@ Partial Public Class RoomsControl
     ''' </summary>
     Public Sub LoadData(ID As Integer) Implements HMSLibrary.IHMSData.LoadData
         ActionMode = FormAction.Edit
+        Me.ID = ID
     End Sub
 
     Public Property ActionMode As HMSLibrary.FormAction Implements HMSLibrary.IHMSData.ActionMode
@@ -73,6 +74,7 @@ Partial Public Class RoomsControl
         End If
         Dim DAL As New HMSDataLayer.MasterDataLayer
         Dim Rooms As New HMSLibrary.Rooms
+        Rooms.ID = ID
         Rooms.RoomNo = RoomNoTextBox.Text
         ' Val reads the leading number and ignores the rest, so "12.5abc" saves 12.5 and "abc"
         ' saves 0.

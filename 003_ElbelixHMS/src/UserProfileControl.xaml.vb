@@ -59,7 +59,7 @@ Public Class UserProfileControl
         Dim db As New HMSDataLayer.MasterDataLayer
 
 
-        Me.UPro.Name = Me.NameTextBox.Text
+        Me.UPro.Name = Me.NameTextBox.Text.Trim
         ' Passes on the data layer's result, so a failed save returns False to the caller.
         If db.SaveUserProfile(Me.UPro, Me.ActionMode) Then
             Return True

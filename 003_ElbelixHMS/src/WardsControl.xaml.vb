@@ -19,6 +19,10 @@ Public Class WardsControl
                 CommonMessages.ShowValidationMsg("Please enter ward no!")
                 Exit Try
             End If
+            If DepartmentComboBox.SelectedValue Is Nothing Then
+                CommonMessages.ShowValidationMsg("Please select department!")
+                Exit Try
+            End If
             ' The per-department uniqueness check runs only when adding; edits skip it.
             If ActionMode = FormAction.ADD Then
                 sqlS = "SELECT  [WardID] " & _
@@ -48,6 +52,7 @@ Public Class WardsControl
 
     Public Sub LoadData(ID As Integer) Implements IHMSData.LoadData
         ActionMode = FormAction.EDIT
+        Me.ID = ID
     End Sub
 
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
@@ -58,7 +63,8 @@ Public Class WardsControl
             Return Nothing
         End If
         wd = New Wards
-        wd.WardNo = WardNoTextBox.Text
+        wd.ID = ID
+        wd.WardNo = WardNoTextBox.Text.Trim
         wd.DeptID = DepartmentComboBox.SelectedValue
         wd.Description = RemarksTextBox.Text
         If db.SaveWards(wd, ActionMode) Then
