@@ -203,7 +203,7 @@ Public Class BillingDataLayer
     ''' </summary>
     Public Overrides Function GetPatientBill() As System.Collections.Generic.List(Of HMSLibrary.Billing)
 
-        Dim PatientBill As List(Of Billing) = New List(Of Billing)
+        Dim BillList As List(Of Billing) = New List(Of Billing)
 
         Dim dr As IDataReader
 
@@ -230,7 +230,7 @@ Public Class BillingDataLayer
                 objBill.AdvReceived = DataCommon.DBNullCheck(dr("AdvAmt"))
                 objBill.CreatedByName = dr("UserName")
                 objBill.CreatedDateTime = dr("CreatedDateTime")
-                PatientBill.Add(objBill)
+                BillList.Add(objBill)
 
             End While
 
@@ -239,7 +239,7 @@ Public Class BillingDataLayer
         Catch ex As Exception
             Throw ex
         End Try
-        Return PatientBill
+        Return BillList
 
     End Function
 

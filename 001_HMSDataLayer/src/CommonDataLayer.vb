@@ -48,7 +48,7 @@ Public Class CommonDataLayer
     ''' Values are the amounts collected per month.
     ''' </summary>
     Public Function GetCollectionChartData(ByVal ChartYear As Integer) As System.Collections.Generic.List(Of HMSLibrary.ChartData)
-        Dim List As New List(Of ChartData)
+        Dim ItemList As New List(Of ChartData)
         Dim dr As IDataReader
 
         Try
@@ -62,7 +62,7 @@ Public Class CommonDataLayer
 
                 ObjChartData.Key = dr("SMonth")
                 ObjChartData.Value = dr("Amount")
-                List.Add(ObjChartData)
+                ItemList.Add(ObjChartData)
 
             End While
 
@@ -73,7 +73,7 @@ Public Class CommonDataLayer
             Throw ex
         End Try
 
-        Return List
+        Return ItemList
 
     End Function
 
@@ -81,7 +81,7 @@ Public Class CommonDataLayer
     ''' Values are the patient counts per month.
     ''' </summary>
     Public Function GetPatientInflowChartData(ByVal ChartYear As Integer) As System.Collections.Generic.List(Of HMSLibrary.ChartData)
-        Dim List As New List(Of ChartData)
+        Dim ItemList As New List(Of ChartData)
         Dim dr As IDataReader
 
         Try
@@ -95,7 +95,7 @@ Public Class CommonDataLayer
 
                 ObjChartData.Key = dr("SMonth")
                 ObjChartData.Value = dr("PatientCount")
-                List.Add(ObjChartData)
+                ItemList.Add(ObjChartData)
 
             End While
 
@@ -106,7 +106,7 @@ Public Class CommonDataLayer
             Throw ex
         End Try
 
-        Return List
+        Return ItemList
 
     End Function
 

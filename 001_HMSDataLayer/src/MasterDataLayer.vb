@@ -348,10 +348,10 @@ Public Class MasterDataLayer
             DR = db.ExecuteReader(CommandType.Text, SQLQuery)
             Dim FinYearList As New List(Of FinancialYear)
             While DR.Read
-                Dim user As New FinancialYear
-                user.ID = DR("FinYearID")
-                user.Name = DR("FinYearName")
-                FinYearList.Add(user)
+                Dim finYear As New FinancialYear
+                finYear.ID = DR("FinYearID")
+                finYear.Name = DR("FinYearName")
+                FinYearList.Add(finYear)
             End While
             If DR.IsClosed = False Then
                 DR.Close()

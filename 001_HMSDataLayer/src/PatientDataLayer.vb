@@ -542,9 +542,9 @@ Public Class PatientDataLayer
             idr = db.ExecuteReader(SQLQuery, args)
             While idr.Read
                 Dim objDiagnosis As New PatientDiagnosis
-                objDiagnosis.Name = (idr("Diagnosis"))
+                objDiagnosis.Name = idr("Diagnosis")
                 objDiagnosis.diagnosisDateTime = DBNullCheck(idr("DiagnosisDate"))
-                objDiagnosis.status = DBNullCheck((idr("Status")))
+                objDiagnosis.status = DBNullCheck(idr("Status"))
                 objPatientVisit.DiagnosisList.Add(objDiagnosis)
             End While
             idr.Close()
@@ -585,15 +585,15 @@ Public Class PatientDataLayer
             idr = db.ExecuteReader("Proc_GetPatientPayDetails", ID)
 
             While idr.Read
-                Dim objpatientinfo As New BillPayDetails
-                objpatientinfo.BillID = DBNullCheck(idr("BillPayID"))
-                objpatientinfo.Amount = DBNullCheck(idr("Amount"))
-                objpatientinfo.BankName = DBNullCheck(idr("BankName"))
-                objpatientinfo.Cheque_CC_No = DBNullCheck(idr("Cheque_CC_No"))
-                objpatientinfo.ChequeDate = DBNullCheck(idr("ChequeDate"))
-                objpatientinfo.PayModeName = DBNullCheck(idr("Paymode"))
+                Dim objPayment As New BillPayDetails
+                objPayment.BillID = DBNullCheck(idr("BillPayID"))
+                objPayment.Amount = DBNullCheck(idr("Amount"))
+                objPayment.BankName = DBNullCheck(idr("BankName"))
+                objPayment.Cheque_CC_No = DBNullCheck(idr("Cheque_CC_No"))
+                objPayment.ChequeDate = DBNullCheck(idr("ChequeDate"))
+                objPayment.PayModeName = DBNullCheck(idr("Paymode"))
 
-                If objPatientDetails IsNot Nothing Then objPatientDetails.PayHistory.Add(objpatientinfo)
+                If objPatientDetails IsNot Nothing Then objPatientDetails.PayHistory.Add(objPayment)
             End While
             If Not (idr.IsClosed) Then idr.Close()
         Catch ex As Exception

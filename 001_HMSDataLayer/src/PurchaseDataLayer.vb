@@ -31,38 +31,38 @@ Public Class PurchaseDataLayer
     ''' </summary>
     Public Overrides Function SavePOPI(ByVal bill As Purchase, ByVal Mode As FormAction, ByVal PType As PurchaseEnum) As Integer
         Try
-            Dim parames(6) As Object
-            Dim cnt As Object
-            parames(0) = bill.VendorID
-            parames(1) = bill.PIPODate
-            parames(2) = bill.Remarks
-            parames(3) = bill.SubTotal
-            parames(4) = bill.OtherCharges
-            parames(5) = bill.NetAmt
-            parames(6) = bill.CreatedBy
+            Dim params(6) As Object
+            Dim key As Object
+            params(0) = bill.VendorID
+            params(1) = bill.PIPODate
+            params(2) = bill.Remarks
+            params(3) = bill.SubTotal
+            params(4) = bill.OtherCharges
+            params(5) = bill.NetAmt
+            params(6) = bill.CreatedBy
             If Mode = FormAction.Add Then
-                cnt = Nothing
+                key = Nothing
                 If PType = PurchaseEnum.PurchaseInvoice Then
-                    ReDim Preserve parames(7)
-                    parames(7) = bill.PIPONo
-                    cnt = DataCommon.db.ExecuteScalar("Proc_InsertPurchaseMaster", parames)
+                    ReDim Preserve params(7)
+                    params(7) = bill.PIPONo
+                    key = DataCommon.db.ExecuteScalar("Proc_InsertPurchaseMaster", params)
                 End If
                 If PType = PurchaseEnum.PurchaseOrder Then
-                    cnt = DataCommon.db.ExecuteScalar("Proc_InsertPurchaseOrder", parames)
+                    key = DataCommon.db.ExecuteScalar("Proc_InsertPurchaseOrder", params)
                 End If
                 ' If the insert returns no ID, return 0 and save no item or charge lines.
-                If cnt Is Nothing Then
+                If key Is Nothing Then
                     Return 0
                 Else
-                    bill.PIPOID = CType(cnt, Integer)
+                    bill.PIPOID = CType(key, Integer)
                     MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
                 End If
 
             ElseIf Mode = FormAction.Modify Then
-                ReDim Preserve parames(7)
-                parames(7) = bill.PIPOID
-                If PType = PurchaseEnum.PurchaseInvoice Then DataCommon.db.ExecuteNonQuery("Proc_UpdatePurchaseMaster", parames)
-                If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_UpdatePurchaseOrder", parames)
+                ReDim Preserve params(7)
+                params(7) = bill.PIPOID
+                If PType = PurchaseEnum.PurchaseInvoice Then DataCommon.db.ExecuteNonQuery("Proc_UpdatePurchaseMaster", params)
+                If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_UpdatePurchaseOrder", params)
                 MsgBox("Record Updated sucessfully!", MsgBoxStyle.Information, "HMS")
             End If
             ' Lines are saved after the header because they are keyed by PIPOID, which an add sets
@@ -75,59 +75,59 @@ Public Class PurchaseDataLayer
         Catch ex As Exception
             Throw ex
         End Try
-        Return (bill.PIPOID)
+        Return bill.PIPOID
     End Function
     Private Sub SaveItemDetails(ByVal BillID As Integer, ByVal FormMode As FormAction, ByVal billItems As ObservableCollection(Of BillItems), ByVal PType As PurchaseEnum)
-        Dim parames(0) As Object
+        Dim params(0) As Object
         Dim sno As Integer
-        parames(0) = BillID
+        params(0) = BillID
         ' On modify, all existing lines are deleted and the current set is reinserted, so lines
         ' are replaced rather than merged.
         If FormMode = FormAction.Modify Then
-            If PType = PurchaseEnum.PurchaseInvoice Then DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseDetails", parames)
-            If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseOrderDtl", parames)
+            If PType = PurchaseEnum.PurchaseInvoice Then DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseDetails", params)
+            If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseOrderDtl", params)
         End If
-        ReDim Preserve parames(7)
+        ReDim Preserve params(7)
         sno = 1
         For Each itm As BillItems In billItems
             ' Blank item names are skipped and do not consume a serial number. For example, items
             ' A, blank, B get sno 1 and 2.
             If itm.ItemName.Trim = "" Then Continue For
-            parames(1) = itm.ItemID
-            parames(2) = itm.Qty
-            parames(3) = itm.UOMID
-            parames(4) = itm.Rate
-            parames(5) = itm.Amount
-            parames(6) = itm.Description
-            parames(7) = sno
-            If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseOrderDtl", parames)
+            params(1) = itm.ItemID
+            params(2) = itm.Qty
+            params(3) = itm.UOMID
+            params(4) = itm.Rate
+            params(5) = itm.Amount
+            params(6) = itm.Description
+            params(7) = sno
+            If PType = PurchaseEnum.PurchaseOrder Then DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseOrderDtl", params)
             If PType = PurchaseEnum.PurchaseInvoice Then
                 ' Invoice details take two extra values, so sno moves from slot 7 to slot 9. Slot
                 ' 7 becomes "" and slot 8 becomes 0.
-                ReDim Preserve parames(9)
-                parames(7) = ""
-                parames(8) = 0
-                parames(9) = sno
-                DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseDetails", parames)
+                ReDim Preserve params(9)
+                params(7) = ""
+                params(8) = 0
+                params(9) = sno
+                DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseDetails", params)
             End If
             sno += 1
 
         Next
     End Sub
     Private Sub SaveChargesDetails(ByVal BillID As Integer, ByVal FormMode As FormAction, ByVal DisTax As ObservableCollection(Of BillDiscountTax))
-        Dim parames(0) As Object
-        parames(0) = BillID
+        Dim params(0) As Object
+        params(0) = BillID
         If FormMode = FormAction.Modify Then
-            DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseTaxDiscDtl", parames)
+            DataCommon.db.ExecuteNonQuery("Proc_Delete_PurchaseTaxDiscDtl", params)
         End If
-        ReDim Preserve parames(3)
+        ReDim Preserve params(3)
         For Each itm As BillDiscountTax In DisTax
             If itm.TaxDiscName.Trim = "" Then Continue For
-            parames(1) = itm.TaxDiscID
-            parames(2) = itm.Rate
-            parames(3) = itm.Amount
+            params(1) = itm.TaxDiscID
+            params(2) = itm.Rate
+            params(3) = itm.Amount
             ' An insert affecting no rows stops the remaining lines from being saved.
-            If DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseTaxDiscDtl", parames) = 0 Then
+            If DataCommon.db.ExecuteNonQuery("Proc_InsertPurchaseTaxDiscDtl", params) = 0 Then
                 Exit Sub
             End If
         Next
