@@ -3,7 +3,7 @@ Public Class IconsAndPaths
     ''' Entries build up across calls on one instance. The callers shown create a new IconsAndPaths
     ''' for each call, and the returned list is this same field.
     ''' </summary>
-    Public IconsPathsDi As New List(Of ModuleInfo)
+    Public IconsPathsList As New List(Of ModuleInfo)
 
     ''' <summary>
     ''' Tile order follows the order of the checks below, not the order of _ModulesList. Names must
@@ -14,111 +14,111 @@ Public Class IconsAndPaths
         Dim ModPem As ModulePermissions
         ModPem = (From ml In _ModulesList Where ml.Name = "Patient Visit" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Patient Visit", "Images/PatientVisit.png")
+            AddToList("Patient Visit", "Images/PatientVisit.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Patient Registration" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
             ' Several icon paths here differ from the super-user list, so an icon change must be
             ' made in both functions.
-            AddToDictionary("Patient Registration", "Images/kuzer.png")
+            AddToList("Patient Registration", "Images/kuzer.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Patient Admission" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Patient Admission", "Images/Admission.png")
+            AddToList("Patient Admission", "Images/Admission.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Patient Discharge" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Patient Discharge", "Images/Discharge.png")
+            AddToList("Patient Discharge", "Images/Discharge.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Billing" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Billing", "Images/business.png")
+            AddToList("Billing", "Images/business.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Purchase" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Purchase", "Images/kaddressbook.png")
+            AddToList("Purchase", "Images/kaddressbook.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Purchase Order" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Purchase Order", "Images/parallels.png")
+            AddToList("Purchase Order", "Images/parallels.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Alerts" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Alerts", "Images/alert.png")
+            AddToList("Alerts", "Images/alert.png")
         End If
 
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Items & Services" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Items & Services", "Images/warehause.png")
+            AddToList("Items & Services", "Images/warehause.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Employee" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Employee", "Images/personal.png")
+            AddToList("Employee", "Images/personal.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Vendors" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Vendors", "Images/gvim.png")
+            AddToList("Vendors", "Images/gvim.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Look-ups" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Look-ups", "Images/starthere.png")
+            AddToList("Look-ups", "Images/starthere.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Doctors" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Doctors", "Images/assistant.png")
+            AddToList("Doctors", "Images/assistant.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Departments" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Departments", "Images/katomic.png")
+            AddToList("Departments", "Images/katomic.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Rooms" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Rooms", "Images/kbounce.png")
+            AddToList("Rooms", "Images/kbounce.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Wards" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
             ' Purchase Order and Wards share an icon file. Duplicates are found by title, not
             ' path, so both tiles appear.
-            AddToDictionary("Wards", "Images/parallels.png")
+            AddToList("Wards", "Images/parallels.png")
         End If
 
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Banks" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Banks", "Images/ksirtet.png")
+            AddToList("Banks", "Images/ksirtet.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Users List" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Users List", "Images/personal.png")
+            AddToList("Users List", "Images/personal.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "User Profile" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("User Profile", "Images/Community Help.png")
+            AddToList("User Profile", "Images/Community Help.png")
         End If
 
         ModPem = (From ml In _ModulesList Where ml.Name = "Bill Templates" Select ml).FirstOrDefault
         If ModPem IsNot Nothing AndAlso ModPem.View Then
-            AddToDictionary("Bill Templates", "Images/kate.png")
+            AddToList("Bill Templates", "Images/kate.png")
         End If
 
-        Return IconsPathsDi
+        Return IconsPathsList
     End Function
 
 
@@ -129,43 +129,43 @@ Public Class IconsAndPaths
     ''' users.
     ''' </summary>
     Public Function GetIconsAndPaths() As List(Of ModuleInfo)
-        AddToDictionary("Patient Visit", "Images/PatientVisit.png")
-        AddToDictionary("Patient Registration", "Images/PatientRegistration.png")
-        AddToDictionary("Appointments", "Images/schedule.png")
-        AddToDictionary("Patient Admission", "Images/Admission.png")
-        AddToDictionary("Patient Discharge", "Images/Discharge.png")
-        AddToDictionary("Billing", "Images/Billing.png")
-        AddToDictionary("Purchase", "Images/Purchase.png")
-        AddToDictionary("Purchase Order", "Images/PurchaseOrder.png")
-        AddToDictionary("Medicines", "Images/Medicines.png")
-        AddToDictionary("Items & Services", "Images/ItemsServices.png")
-        AddToDictionary("Diagnosis", "Images/Diagnosis.png")
-        AddToDictionary("Alerts", "Images/alert.png")
-        AddToDictionary("Employee", "Images/Employee.png")
-        AddToDictionary("Vendors", "Images/Vendors.png")
-        AddToDictionary("Look-ups", "Images/Lookups.png")
-        AddToDictionary("Doctors", "Images/Doctors.png")
-        AddToDictionary("Departments", "Images/Departments.png")
-        AddToDictionary("Rooms", "Images/Rooms.png")
-        AddToDictionary("Wards", "Images/Wards.png")
-        AddToDictionary("Banks", "Images/Banks.png")
-        AddToDictionary("Bill Templates", "Images/billTemplates.png")
-        AddToDictionary("Investigations", "Images/Investigations.png")
-        AddToDictionary("Findings", "Images/Findings.png")
-        AddToDictionary("Problems & Complaints", "Images/Problems.png")
-        AddToDictionary("Prescription Template", "Images/PrescriptionTemplate.png")
-        AddToDictionary("Users List", "Images/UsersList.png")
-        AddToDictionary("User Profile", "Images/UserProfile.png")
-        AddToDictionary("Company Info", "Images/CompanyInfo.png")
-        Return IconsPathsDi
+        AddToList("Patient Visit", "Images/PatientVisit.png")
+        AddToList("Patient Registration", "Images/PatientRegistration.png")
+        AddToList("Appointments", "Images/schedule.png")
+        AddToList("Patient Admission", "Images/Admission.png")
+        AddToList("Patient Discharge", "Images/Discharge.png")
+        AddToList("Billing", "Images/Billing.png")
+        AddToList("Purchase", "Images/Purchase.png")
+        AddToList("Purchase Order", "Images/PurchaseOrder.png")
+        AddToList("Medicines", "Images/Medicines.png")
+        AddToList("Items & Services", "Images/ItemsServices.png")
+        AddToList("Diagnosis", "Images/Diagnosis.png")
+        AddToList("Alerts", "Images/alert.png")
+        AddToList("Employee", "Images/Employee.png")
+        AddToList("Vendors", "Images/Vendors.png")
+        AddToList("Look-ups", "Images/Lookups.png")
+        AddToList("Doctors", "Images/Doctors.png")
+        AddToList("Departments", "Images/Departments.png")
+        AddToList("Rooms", "Images/Rooms.png")
+        AddToList("Wards", "Images/Wards.png")
+        AddToList("Banks", "Images/Banks.png")
+        AddToList("Bill Templates", "Images/billTemplates.png")
+        AddToList("Investigations", "Images/Investigations.png")
+        AddToList("Findings", "Images/Findings.png")
+        AddToList("Problems & Complaints", "Images/Problems.png")
+        AddToList("Prescription Template", "Images/PrescriptionTemplate.png")
+        AddToList("Users List", "Images/UsersList.png")
+        AddToList("User Profile", "Images/UserProfile.png")
+        AddToList("Company Info", "Images/CompanyInfo.png")
+        Return IconsPathsList
     End Function
 
-    Private Sub AddToDictionary(displayName As String, tileIconPath As String)
+    Private Sub AddToList(displayName As String, tileIconPath As String)
         ' Titles are compared trimmed and lower-cased in the current culture, so "Billing " and
         ' "billing" count as one. The first entry added wins, and its untrimmed title is kept.
-        Dim ml = (From icon In IconsPathsDi Where icon.ModuleTitle.Trim.ToLower = displayName.Trim.ToLower Select icon).FirstOrDefault
+        Dim ml = (From icon In IconsPathsList Where icon.ModuleTitle.Trim.ToLower = displayName.Trim.ToLower Select icon).FirstOrDefault
         If ml Is Nothing Then
-            IconsPathsDi.Add(New ModuleInfo With {
+            IconsPathsList.Add(New ModuleInfo With {
                 .ModuleTitle = displayName, .tileIconPath = tileIconPath})
         End If
     End Sub
