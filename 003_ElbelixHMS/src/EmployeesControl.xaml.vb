@@ -47,24 +47,24 @@ Public Class EmployeesControl
         ' Nothing converts to False for a Boolean, so failed validation skips the save.
         If DataValidation() = False Then Return Nothing
         Dim objmst As New MasterDataLayer
-        Dim objLabTest As New Employees
-        objLabTest.FirstName = FirstNameTextBox.Text
-        objLabTest.Address = AddressTextBox.Text
-        objLabTest.Age = Val(AgeTextBox.Text)
+        Dim employee As New Employees
+        employee.FirstName = FirstNameTextBox.Text
+        employee.Address = AddressTextBox.Text
+        employee.Age = Val(AgeTextBox.Text)
         ' With no type selected, SelectedValue is Nothing and CInt turns it into 0.
-        objLabTest.EmpType = CInt(EmpTypeComboBox.SelectedValue)
+        employee.EmpType = CInt(EmpTypeComboBox.SelectedValue)
         ' Any state but checked, including unchecked, saves as female.
         If MaleRadioButton.IsChecked = True Then
-            objLabTest.Gender = Genders.Male
+            employee.Gender = Genders.Male
         Else
-            objLabTest.Gender = Genders.FeMale
+            employee.Gender = Genders.Female
         End If
-        objLabTest.LastName = LastNameTextBox.Text
-        objLabTest.MobileNo = MobileNoTextBox.Text
-        objLabTest.SurName = SurNameTextBox.Text
-        objLabTest.TelephoneNo = TelNoTextBox.Text
-        objLabTest.EmpNo = EmpNoTextBox.Text
-        If objmst.SaveEmployees(objLabTest, Me.ActionMode) = True Then
+        employee.LastName = LastNameTextBox.Text
+        employee.MobileNo = MobileNoTextBox.Text
+        employee.SurName = SurNameTextBox.Text
+        employee.TelephoneNo = TelNoTextBox.Text
+        employee.EmpNo = EmpNoTextBox.Text
+        If objmst.SaveEmployees(employee, Me.ActionMode) = True Then
             Return True
         Else
             Return False
@@ -73,13 +73,13 @@ Public Class EmployeesControl
 
     Public Property ActionMode As FormAction Implements HMSLibrary.IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub EmployeesControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         ' The form opens in add mode, so the duplicate check applies until LoadData switches to
         ' Edit.
         Me.ActionMode = FormAction.AddNew
         Dim objmst As New MasterDataLayer
-        Dim lstdepartment As List(Of Lookups) = objmst.GetLookupList(7)
-        EmpTypeComboBox.ItemsSource = lstdepartment
+        Dim employeeTypes As List(Of Lookups) = objmst.GetLookupList(LookupTypes.EmployeeType)
+        EmpTypeComboBox.ItemsSource = employeeTypes
     End Sub
 
     Public Sub AddNew() Implements IHMSData.AddNew
@@ -100,10 +100,8 @@ Public Class EmployeesControl
         ' The search view replaces the entry grid until BackView swaps them back.
         MainGrid.Visibility = System.Windows.Visibility.Collapsed
         FindStackPanel.Visibility = System.Windows.Visibility.Visible
-        Dim objres As Object
         Dim objmst As New MasterDataLayer
-        objres = objmst.GetEmployeesList()
-        SearchDataGrid.ItemsSource = CType(objres, IEnumerable)
+        SearchDataGrid.ItemsSource = objmst.GetEmployeesList()
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
