@@ -62,12 +62,12 @@ Partial Public Class BanksControl
             Return False
         End If
         Dim datalayer As New HMSDataLayer.MasterDataLayer
-        Dim m As New HMSLibrary.Banks
-        m.Name = NameTextBox.Text
-        m.Address = AddressTextBox.Text
-        m.BranchName = BranchNameTextBox.Text
-        m.TelNo = TelNoTextBox.Text
-        If datalayer.SaveBanks(m, Me.ActionMode) Then
+        Dim bank As New HMSLibrary.Banks
+        bank.Name = NameTextBox.Text
+        bank.Address = AddressTextBox.Text
+        bank.BranchName = BranchNameTextBox.Text
+        bank.TelNo = TelNoTextBox.Text
+        If datalayer.SaveBanks(bank, Me.ActionMode) Then
             Return True
 
         Else
@@ -79,7 +79,7 @@ Partial Public Class BanksControl
     Public Property ActionMode As HMSLibrary.FormAction Implements HMSLibrary.IHMSData.ActionMode
 
 
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As RoutedEventArgs) Handles MyBase.Loaded
+    Private Sub BanksControl_Loaded(sender As Object, e As RoutedEventArgs) Handles MyBase.Loaded
         ActionMode = HMSLibrary.FormAction.AddNew
     End Sub
 
@@ -100,9 +100,7 @@ Partial Public Class BanksControl
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
         Dim datalayer As New HMSDataLayer.MasterDataLayer
-        Dim paymentModeList As Object
-        paymentModeList = datalayer.GetBanksList
-        SearchDataGrid.ItemsSource = paymentModeList
+        SearchDataGrid.ItemsSource = datalayer.GetBanksList
 
     End Sub
 
