@@ -77,7 +77,7 @@ Partial Public Class BillTemplatesControl
     ''' <summary>
     ''' Loaded can fire again when the control re-enters the visual tree, resetting the form.
     ''' </summary>
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub BillTemplatesControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         AddNew()
     End Sub
 
@@ -96,11 +96,8 @@ Partial Public Class BillTemplatesControl
         Me.MainGrid.Visibility = Visibility.Hidden
         Me.FindStackPanel.Visibility = Visibility.Visible
 
-        Dim dt As Object
-
         Dim DL As New MasterDataLayer
-        dt = DL.GetBillTemplate()
-        Me.SearchDataGrid.ItemsSource = dt
+        Me.SearchDataGrid.ItemsSource = DL.GetBillTemplate()
 
     End Sub
     Sub BackView() Implements IHMSData.BackView
@@ -130,7 +127,7 @@ Partial Public Class BillTemplatesControl
         Else
             ' Any key other than F1 wipes the typed text, so ItemName can only be filled from the
             ' lookup and stays matched to ItemID.
-            sender.text = ""
+            sender.Text = ""
         End If
     End Sub
 
