@@ -64,7 +64,7 @@ Partial Public Class ComplaintsControl
 
     Public Property ActionMode() As FormAction Implements IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub ComplaintsControl_Loaded(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         ' Every load starts in new-entry mode.
         ActionMode = FormAction.NewDataMode
     End Sub
