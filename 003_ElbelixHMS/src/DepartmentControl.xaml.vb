@@ -86,7 +86,7 @@ Public Class DepartmentControl
 
     Public Property ActionMode As HMSLibrary.FormAction Implements HMSLibrary.IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub DepartmentControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         AddNew()
 
     End Sub
@@ -117,10 +117,7 @@ Public Class DepartmentControl
 
 
         Dim dbLayer As New HMSDataLayer.MasterDataLayer
-        Dim list As Object = dbLayer.GetDepartmentsList()
-        ' Nothing passes the cast and empties the grid. A non-enumerable result throws
-        ' InvalidCastException.
-        Me.SearchDataGrid.ItemsSource = CType(list, IEnumerable)
+        Me.SearchDataGrid.ItemsSource = dbLayer.GetDepartmentsList()
     End Sub
 
     Public Sub BackView() Implements HMSLibrary.IHMSData.BackView
