@@ -44,9 +44,9 @@ Partial Public Class DiagnosisControl
 
                 ' No matching row gives Nothing and a NULL column gives DBNull. Either one counts
                 ' as no duplicate.
-                Dim DeptID = AppCommon.db.ExecuteScalar(sqlCommand)
-                If DeptID IsNot Nothing Then
-                    If Not IsDBNull(DeptID) Then
+                Dim DiagnosisID = AppCommon.db.ExecuteScalar(sqlCommand)
+                If DiagnosisID IsNot Nothing Then
+                    If Not IsDBNull(DiagnosisID) Then
                         CommonMessages.ShowValidationMsg("Diagnosis already exist!")
                         Exit Function
                     End If
@@ -71,15 +71,15 @@ Partial Public Class DiagnosisControl
             Return False
         Else
             Dim dataAcesslayer As New HMSDataLayer.MasterDataLayer
-            Dim DiagbaseInfo As New Diagnosis
-            DiagbaseInfo.Name = DiagnosisTextBox.Text.ToLower.Trim
+            Dim diagnosisInfo As New Diagnosis
+            diagnosisInfo.Name = DiagnosisTextBox.Text.ToLower.Trim
             ' With no node selected, parentID keeps its default value.
             If DiagnosisTreeView.SelectedValue IsNot Nothing Then
-                DiagbaseInfo.parentID = CType(DiagnosisTreeView.SelectedValue, Diagnosis).ID
+                diagnosisInfo.parentID = CType(DiagnosisTreeView.SelectedValue, Diagnosis).ID
             End If
 
-            DiagbaseInfo.Description = RemarksTextBox.Text.Trim
-            dataAcesslayer.SaveDiagnosis(DiagbaseInfo, Me.ActionMode)
+            diagnosisInfo.Description = RemarksTextBox.Text.Trim
+            dataAcesslayer.SaveDiagnosis(diagnosisInfo, Me.ActionMode)
             Return True
         End If
     End Function
