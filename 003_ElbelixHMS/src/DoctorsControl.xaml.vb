@@ -13,14 +13,14 @@ Partial Public Class DoctorsControl
         Dim b As Boolean = False
         Try
 
-            If Not Trim(DirectCast(FirstNameTextBox, TextBox).Text) = "" Then
+            If Not Trim(FirstNameTextBox.Text) = "" Then
             Else
                 CommonMessages.ShowValidationMsg("Please enter name!")
                 ' Leaving here returns False, so SaveData does not save.
                 Exit Function
             End If
 
-            If Not Trim(DirectCast(LicenseNoTextBox, TextBox).Text) = "" Then
+            If Not Trim(LicenseNoTextBox.Text) = "" Then
             Else
                 CommonMessages.ShowValidationMsg("Please enter registration no!")
                 Exit Function
@@ -30,7 +30,7 @@ Partial Public Class DoctorsControl
             If ActionMode = FormAction.Add Then
                 Dim sqlstr As String = "SELECT  [DrID] FROM dbo.DoctorMaster WHERE  ([LicenseNo] = @LicenseNo) "
                 Dim cmd As DbCommand = AppCommon.db.GetSqlStringCommand(sqlstr)
-                AppCommon.db.AddInParameter(cmd, "@LicenseNo", DbType.String, DirectCast(LicenseNoTextBox, TextBox).Text.Trim())
+                AppCommon.db.AddInParameter(cmd, "@LicenseNo", DbType.String, LicenseNoTextBox.Text.Trim())
                 Dim o As Object = Nothing
                 o = AppCommon.db.ExecuteScalar(cmd)
                 ' ExecuteScalar gives Nothing when no row matches and DBNull when the first column
@@ -65,28 +65,28 @@ Partial Public Class DoctorsControl
 
         Dim md As New MasterDataLayer()
 
-        Dim mdr As New Doctors()
-        mdr.FirstName = DirectCast(FirstNameTextBox, TextBox).Text
-        mdr.Address = DirectCast(AddressTextBox, TextBox).Text
+        Dim doctor As New Doctors()
+        doctor.FirstName = FirstNameTextBox.Text
+        doctor.Address = AddressTextBox.Text
         ' Val reads only the leading number and gives 0 for blank or non-numeric text, e.g. "42
         ' yrs" becomes 42.
-        mdr.Age = Val(DirectCast(AgeTextBox, TextBox).Text)
-        mdr.ConsultationCharge = Val(DirectCast(ConsultationChargeTextBox, TextBox).Text)
+        doctor.Age = Val(AgeTextBox.Text)
+        doctor.ConsultationCharge = Val(ConsultationChargeTextBox.Text)
         ' SelectedValue is the lookup ID (SelectedValuePath="ID") and is Nothing while no item is
         ' selected.
-        mdr.DrType = DrTypeComboBox.SelectedValue
+        doctor.DrType = DrTypeComboBox.SelectedValue
         ' CInt(True) is -1 in VB, so Male stores -1 and Female stores 0. An unset IsChecked
         ' converts to False and stores 0.
-        mdr.Gender = CType(CInt(CBool(MaleRadioButton.IsChecked)), Genders)
-        mdr.LastName = DirectCast(LastNameTextBox, TextBox).Text
-        mdr.LicenseNo = DirectCast(LicenseNoTextBox, TextBox).Text
-        mdr.MobileNo = DirectCast(MobileNoTextBox, TextBox).Text
-        mdr.Specialization = SpecializationComboBox.SelectedValue
-        mdr.SurName = DirectCast(SurNameTextBox, TextBox).Text
-        mdr.TelephoneNo = DirectCast(TelNoTextBox, TextBox).Text
+        doctor.Gender = CType(CInt(CBool(MaleRadioButton.IsChecked)), Genders)
+        doctor.LastName = LastNameTextBox.Text
+        doctor.LicenseNo = LicenseNoTextBox.Text
+        doctor.MobileNo = MobileNoTextBox.Text
+        doctor.Specialization = SpecializationComboBox.SelectedValue
+        doctor.SurName = SurNameTextBox.Text
+        doctor.TelephoneNo = TelNoTextBox.Text
 
         ' A failed save falls through and returns False.
-        If md.SaveDoctors(mdr, ActionMode) Then
+        If md.SaveDoctors(doctor, ActionMode) Then
             Return True
         Else
 
@@ -96,10 +96,10 @@ Partial Public Class DoctorsControl
 
     Property ActionMode As FormAction Implements IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub DoctorsControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         Me.ActionMode = HMSLibrary.FormAction.Add
         Dim md As New MasterDataLayer()
-        Dim lookup As List(Of Lookups) = md.GetLookupList(LookUpTypes.DoctorType)
+        Dim lookup As List(Of Lookups) = md.GetLookupList(LookupTypes.DoctorType)
         DrTypeComboBox.ItemsSource = lookup
 
         lookup = md.GetLookupList(HMSDataLayer.LookupTypes.Specialization)
@@ -110,20 +110,20 @@ Partial Public Class DoctorsControl
     Sub AddNew() Implements IHMSData.AddNew
         Me.ActionMode = HMSLibrary.FormAction.Add
 
-        DirectCast(FirstNameTextBox, TextBox).Text = String.Empty
-        DirectCast(AddressTextBox, TextBox).Text = String.Empty
-        DirectCast(AgeTextBox, TextBox).Text = String.Empty
+        FirstNameTextBox.Text = String.Empty
+        AddressTextBox.Text = String.Empty
+        AgeTextBox.Text = String.Empty
         ' The 0 becomes the text "0", matching the XAML default.
-        DirectCast(ConsultationChargeTextBox, TextBox).Text = 0
+        ConsultationChargeTextBox.Text = 0
         DrTypeComboBox.SelectedIndex = -1
         MaleRadioButton.IsChecked = True
-        DirectCast(LastNameTextBox, TextBox).Text = String.Empty
-        DirectCast(LicenseNoTextBox, TextBox).Text = String.Empty
-        DirectCast(MobileNoTextBox, TextBox).Text = String.Empty
+        LastNameTextBox.Text = String.Empty
+        LicenseNoTextBox.Text = String.Empty
+        MobileNoTextBox.Text = String.Empty
         SpecializationComboBox.SelectedIndex = -1
 
-        DirectCast(SurNameTextBox, TextBox).Text = String.Empty
-        DirectCast(TelNoTextBox, TextBox).Text = String.Empty
+        SurNameTextBox.Text = String.Empty
+        TelNoTextBox.Text = String.Empty
 
     End Sub
 
@@ -132,8 +132,7 @@ Partial Public Class DoctorsControl
         FindStackPanel.Visibility = Windows.Visibility.Visible
 
         Dim md As New MasterDataLayer()
-        Dim data As Object = md.GetDoctorsList()
-        DirectCast(SearchDataGrid, ItemsControl).ItemsSource = data
+        SearchDataGrid.ItemsSource = md.GetDoctorsList()
 
     End Sub
 
