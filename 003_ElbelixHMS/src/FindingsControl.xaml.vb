@@ -75,7 +75,7 @@ Public Class FindingsControl
 
     Public Property ActionMode As FormAction Implements IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles MyBase.Loaded
+    Private Sub FindingsControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles MyBase.Loaded
         ' Loaded can fire again when the control is re-attached, so the form resets each time.
         AddNew()
         Dim ds As HMSDataLayer.MasterDataLayer = New HMSDataLayer.MasterDataLayer
@@ -93,10 +93,8 @@ Public Class FindingsControl
         ' Both panels share one grid cell, so exactly one is visible.
         MainGrid.Visibility = Visibility.Collapsed
         FindStackPanel.Visibility = Visibility.Visible
-        Dim lst As Object
         Dim ds As HMSDataLayer.MasterDataLayer = New HMSDataLayer.MasterDataLayer
-        lst = ds.GetFindingsList
-        SearchDataGrid.ItemsSource = lst
+        SearchDataGrid.ItemsSource = ds.GetFindingsList
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
