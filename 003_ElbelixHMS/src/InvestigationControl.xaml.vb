@@ -11,7 +11,7 @@ Public Class InvestigationControl
 
     Public Property ID As Integer Implements IHMSData.ID
 
-    Private Sub LookupsUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles MyBase.Loaded
+    Private Sub InvestigationControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles MyBase.Loaded
         ' Loaded can fire again when the control is re-attached; this sets create mode without
         ' clearing the fields.
         ActionMode = FormAction.Create
@@ -94,10 +94,8 @@ Public Class InvestigationControl
         ' Both panels share one grid cell, so only one shows; the list is re-read on every switch.
         MainGrid.Visibility = Visibility.Collapsed
         FindStackPanel.Visibility = Visibility.Visible
-        Dim lst As Object
         Dim ds As HMSDataLayer.MasterDataLayer = New HMSDataLayer.MasterDataLayer
-        lst = ds.GetInvestigationList
-        SearchDataGrid.ItemsSource = lst
+        SearchDataGrid.ItemsSource = ds.GetInvestigationList
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
