@@ -100,8 +100,7 @@ Partial Public Class ItemsServiceControl
         Me.FindStackPanel.Visibility = Windows.Visibility.Visible
 
         Dim dbLayer = New MasterDataLayer
-        Dim stocks = dbLayer.GetItemServiceList()
-        Me.SearchDataGrid.ItemsSource = stocks
+        Me.SearchDataGrid.ItemsSource = dbLayer.GetItemServiceList()
     End Sub
 
     Sub BackView() Implements IHMSData.BackView
