@@ -17,10 +17,8 @@ Public Class LookupsControl
 
     Private Sub LookupsUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         ActionMode = FormAction.Save
-        Dim l As New MasterDataLayer
-        Dim dt As List(Of LookupInfo)
-        dt = l.GetLookupTypeList
-        TypeComboBox.ItemsSource = dt
+        Dim objDL As New MasterDataLayer
+        TypeComboBox.ItemsSource = objDL.GetLookupTypeList
     End Sub
 
     Public Function DataValidation() As Boolean Implements IHMSData.DataValidation
@@ -105,9 +103,8 @@ Public Class LookupsControl
         ' The form and the search list share one cell, so only one is visible at a time.
         MainGrid.Visibility = Windows.Visibility.Hidden
         FindStackPanel.Visibility = Windows.Visibility.Visible
-        Dim objKMD As New MasterDataLayer
-        Dim dt = objKMD.GetLookupList
-        SearchDataGrid.ItemsSource = dt
+        Dim objDL As New MasterDataLayer
+        SearchDataGrid.ItemsSource = objDL.GetLookupList
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
