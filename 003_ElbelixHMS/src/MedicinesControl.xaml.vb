@@ -30,16 +30,16 @@ Public Class MedicinesControl
             ' The duplicate-name check runs only on insert and compares the trimmed name exactly.
             If ActionMode = FormAction.INSERT Then
                 Dim query As String = "SELECT  [ItemNo] FROM dbo.ItemServiceMaster WHERE  (Name = @Name) "
-                Dim param As Object
+                Dim itemNo As Object
                 'Variable to collect the Returned Value
 
-                param = Nothing
+                itemNo = Nothing
                 Dim cmd As System.Data.Common.DbCommand = AppCommon.db.GetSqlStringCommand(query)
                 AppCommon.db.AddInParameter(cmd, "@Name", DbType.String, ItemNameTextBox.Text.Trim)
-                param = AppCommon.db.ExecuteScalar(cmd)
+                itemNo = AppCommon.db.ExecuteScalar(cmd)
                 ' Nothing means no row has this name; only a non-null ItemNo blocks the insert.
-                If param IsNot Nothing Then
-                    If IsDBNull(param) = False Then
+                If itemNo IsNot Nothing Then
+                    If IsDBNull(itemNo) = False Then
                         CommonMessages.ShowValidationMsg("Item already exist!")
                         Exit Function
                     End If
@@ -87,12 +87,12 @@ Public Class MedicinesControl
         mi.mfg = If(ManufacturerComboBox.SelectedValue Is Nothing, Nothing, CType(ManufacturerComboBox.SelectedValue, Integer?))
         mi.rackNo = RackNoComboBox.Text.Trim
         mi.shelfNo = ShelfNoComboBox.Text.Trim
-        mi.strenght = StrenghtCodeTextBox.Text.Trim
+        mi.strenght = StrengthTextBox.Text.Trim
         dl.SaveMedicine(mi, ActionMode)
         Return True
     End Function
 
-    Private Sub ItemsUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub MedicinesControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         Dim dl As New HMSDataLayer.MasterDataLayer
         Dim list As List(Of Lookups) = dl.GetLookupList(HMSDataLayer.LookupTypes.ItemCategory)
         CategoryComboBox.ItemsSource = list
@@ -136,8 +136,7 @@ Public Class MedicinesControl
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
         Dim dl As New HMSDataLayer.MasterDataLayer
-        Dim o As Object = dl.GetMedicineItemList
-        SearchDataGrid.ItemsSource = o
+        SearchDataGrid.ItemsSource = dl.GetMedicineItemList
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
