@@ -56,36 +56,36 @@ Partial Public Class PrescriptionTemplateControl
     End Sub
 
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
-        Dim obj As HMSDataLayer.MasterDataLayer
+        Dim dl As HMSDataLayer.MasterDataLayer
 
         ' Validation runs before the data layer is called, so a blank or taken name never reaches
         ' SavePrescriptionTemplate.
         If Not DataValidation() Then
             Return False
         End If
-        obj = New HMSDataLayer.MasterDataLayer
+        dl = New HMSDataLayer.MasterDataLayer
         PresTemp.prescription = NameTextBox.Text
         PresTemp.remarks = DescriptionTextBox.Text
 
-        If obj.SavePrescriptionTemplate(PresTemp, Me.ActionMode) Then
+        If dl.SavePrescriptionTemplate(PresTemp, Me.ActionMode) Then
             Return True
         Else
             Return False
         End If
     End Function
 
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
-        Dim obj As New HMSDataLayer.MasterDataLayer
+    Private Sub PrescriptionTemplateControl_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+        Dim dl As New HMSDataLayer.MasterDataLayer
         Dim lst As List(Of Lookups)
 
-        lst = obj.GetLookupList(38)
+        lst = dl.GetLookupList(LookupTypes.MedicineFrequency)
         FrequencyComboBox.ItemsSource = lst
 
-        lst = obj.GetLookupList(39)
+        lst = dl.GetLookupList(LookupTypes.Periods)
         PeriodComboBox.ItemsSource = lst
 
 
-        lst = obj.GetLookupList(37)
+        lst = dl.GetLookupList(LookupTypes.GenericDrug)
         ' The "All" entry uses ID 0, which MedicineFilter reads as no filter. That is why
         ' SelectedIndex 0 leaves the medicine list unfiltered.
         lst.Insert(0, New Lookups() With {.ID = 0, .Name = "All"})
@@ -94,17 +94,17 @@ Partial Public Class PrescriptionTemplateControl
         ' still empty. That is why MedicineComboBox gets the full list below.
         GenericDrugComboBox.SelectedIndex = 0
 
-        lst = obj.GetLookupList(36)
+        lst = dl.GetLookupList(LookupTypes.MedicineManufacturer)
         lst.Insert(0, New Lookups() With {.ID = 0, .Name = "All"})
         ManufacturerComboBox.ItemsSource = lst
         ManufacturerComboBox.SelectedIndex = 0
 
-        lst = obj.GetLookupList(35)
+        lst = dl.GetLookupList(LookupTypes.MedicineType)
         lst.Insert(0, New Lookups() With {.ID = 0, .Name = "All"})
         MedicineTypeComboBox.ItemsSource = lst
         MedicineTypeComboBox.SelectedIndex = 0
 
-        lstMed = obj.GetMedicineLookupItems
+        lstMed = dl.GetMedicineLookupItems
         MedicineComboBox.ItemsSource = lstMed
 
         ' This runs last so the screen opens in Create mode with an empty item list.
@@ -127,10 +127,8 @@ Partial Public Class PrescriptionTemplateControl
         ' FindData hides the editor and shows the search panel. BackView swaps them back.
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
-        Dim obj As New HMSDataLayer.MasterDataLayer
-        Dim lst
-        lst = obj.GetPrescriptionTemplate()
-        SearchDataGrid.ItemsSource = lst
+        Dim dl As New HMSDataLayer.MasterDataLayer
+        SearchDataGrid.ItemsSource = dl.GetPrescriptionTemplate()
     End Sub
 
     Sub BackView() Implements IHMSData.BackView
@@ -143,26 +141,26 @@ Partial Public Class PrescriptionTemplateControl
     End Sub
 
     Private Sub AddPrescriptionButton_Click(sender As Object, e As RoutedEventArgs) Handles AddPrescriptionButton.Click
-        Dim bean As PatientPrescription
+        Dim prescription As PatientPrescription
 
         If Trim(MedicineComboBox.Text) = "" Then
             CommonMessages.ShowValidationMsg("Please select medicine!")
             Exit Sub
         End If
 
-        bean = New PatientPrescription
+        prescription = New PatientPrescription
         ' MedicineComboBox is editable, so typed text may match no item and leave SelectedValue as
         ' Nothing.
-        bean.medicineItem = MedicineComboBox.Text
-        bean.medicineItemID = MedicineComboBox.SelectedValue
+        prescription.medicineItem = MedicineComboBox.Text
+        prescription.medicineItemID = MedicineComboBox.SelectedValue
         ' Val reads leading digits only. For example, "2 tabs" gives 2 and "abc" gives 0.
-        bean.dosage = Val(DosageTextBox.Text)
-        bean.duaration = Val(DurationTextBox.Text)
-        bean.frequency = FrequencyComboBox.SelectedValue
-        bean.frequencyName = FrequencyComboBox.Text
-        bean.periods = PeriodComboBox.Text
+        prescription.dosage = Val(DosageTextBox.Text)
+        prescription.duaration = Val(DurationTextBox.Text)
+        prescription.frequency = FrequencyComboBox.SelectedValue
+        prescription.frequencyName = FrequencyComboBox.Text
+        prescription.periods = PeriodComboBox.Text
 
-        PresTemp.ItemsList.Add(bean)
+        PresTemp.ItemsList.Add(prescription)
     End Sub
 
     Private Sub GenericDrugComboBox_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles GenericDrugComboBox.SelectionChanged
