@@ -12,14 +12,13 @@ Public Class ProblemsControl
 
     Public Property ID As Integer Implements IHMSData.ID
 
-    Private Sub LookupsUserControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub ProblemsControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         ' The control starts in Add mode, so the first save is checked for duplicates.
-        ActionMode = FormAction.Add
+        ActionMode = FormAction.ADD
 
         Dim DL As New MasterDataLayer
-        Dim probs = DL.GetLookupList(HMSDataLayer.LookupTypes.ProblemCategory)
 
-        problemCategoryComboBox.ItemsSource = probs
+        problemCategoryComboBox.ItemsSource = DL.GetLookupList(HMSDataLayer.LookupTypes.ProblemCategory)
 
     End Sub
 
@@ -42,7 +41,7 @@ Public Class ProblemsControl
 
             ' The duplicate check runs only when adding, so an edited record is not rejected for
             ' matching itself.
-            If ActionMode = FormAction.Add Then
+            If ActionMode = FormAction.ADD Then
                 Dim sqlQry As String = "SELECT  ProblemID FROM dbo.Problems WHERE  ([Problem] = @Problem) AND [ProblemCategory] = @ProblemCategory"
                 Dim cmd = db.GetSqlStringCommand(sqlQry)
                 ' The text is trimmed here just as in SaveData, so the check compares the same
@@ -74,7 +73,7 @@ Public Class ProblemsControl
     End Function
 
     Public Sub LoadData(ByVal ID As Integer) Implements HMSLibrary.IHMSData.LoadData
-        Me.ActionMode = FormAction.Edit
+        Me.ActionMode = FormAction.EDIT
 
 
     End Sub
@@ -88,21 +87,21 @@ Public Class ProblemsControl
         End If
 
         Dim DL As New MasterDataLayer
-        Dim cm As New HMSLibrary.Problems
+        Dim problem As New HMSLibrary.Problems
 
-        cm.Name = problemTextBox.Text.Trim
-        cm.problemCategory = problemCategoryComboBox.SelectedValue
-        cm.Description = RemarksTextBox.Text.Trim
-        cm.ChiefComplaint = ChiefComplaintCheckBox.IsChecked
+        problem.Name = problemTextBox.Text.Trim
+        problem.problemCategory = problemCategoryComboBox.SelectedValue
+        problem.Description = RemarksTextBox.Text.Trim
+        problem.ChiefComplaint = ChiefComplaintCheckBox.IsChecked
 
 
-        DL.SaveProblem(cm, Me.ActionMode)
+        DL.SaveProblem(problem, Me.ActionMode)
 
         Return True
     End Function
 
     Public Sub AddNew() Implements HMSLibrary.IHMSData.AddNew
-        ActionMode = FormAction.Add
+        ActionMode = FormAction.ADD
         problemTextBox.Text = String.Empty
         problemCategoryComboBox.SelectedIndex = -1
     End Sub
@@ -116,11 +115,10 @@ Public Class ProblemsControl
 
 
         'Get data
-        Dim CL As New MasterDataLayer
-        Dim list = CL.GetProblemsList
+        Dim DL As New MasterDataLayer
 
         'Show result in data grid
-        SearchDataGrid.ItemsSource = list
+        SearchDataGrid.ItemsSource = DL.GetProblemsList
     End Sub
 
 
