@@ -19,7 +19,7 @@ Partial Public Class RoomsControl
             
             ' The duplicate check runs only when adding, so a room in Edit mode can be saved under
             ' its own number.
-            If ActionMode = FormAction.Add Then
+            If ActionMode = FormAction.ADD Then
                 Dim SqlStr As String = "SELECT  [RoomID] FROM dbo.RoomMaster WHERE  ([RoomNo] = @RoomNo) "
                 ' Each optional filter narrows the check, so the same room number may exist in
                 ' other departments or wards. With neither selected, any room with this number is
@@ -62,7 +62,7 @@ Partial Public Class RoomsControl
     ''' Switching to Edit mode makes DataValidation skip the duplicate check.
     ''' </summary>
     Public Sub LoadData(ID As Integer) Implements HMSLibrary.IHMSData.LoadData
-        ActionMode = FormAction.Edit
+        ActionMode = FormAction.EDIT
         Me.ID = ID
     End Sub
 
@@ -94,13 +94,13 @@ Partial Public Class RoomsControl
    End Function
 
 
-    Private Sub ClientEntryUserControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub RoomsControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         ' Every load starts the form in Add mode with cleared fields and fresh lists.
         AddNew()
     End Sub
 
     Public Sub AddNew() Implements HMSLibrary.IHMSData.AddNew
-        ActionMode = FormAction.Add
+        ActionMode = FormAction.ADD
         RoomNoTextBox.Text = String.Empty
         BedChargesTextBox.Text = 0
         DrVisitTextBox.Text = 0
@@ -108,22 +108,16 @@ Partial Public Class RoomsControl
         IVChargesTextBox.Text = 0
         DepartmentComboBox.SelectedIndex = -1
         Dim dal As New MasterDataLayer
-        Dim SelectList As List(Of HMSLibrary.Lookups)
-        Dim WardList As List(Of Wards)
         DepartmentComboBox.ItemsSource = dal.GetDepartmentsList
-        WardList = dal.GetWardsList
-        WardComboBox.ItemsSource = WardList
-        SelectList = dal.GetLookupList(15)
-        RoomTypeComboBox.ItemsSource = SelectList
+        WardComboBox.ItemsSource = dal.GetWardsList
+        RoomTypeComboBox.ItemsSource = dal.GetLookupList(LookupTypes.RoomType)
     End Sub
 
     Public Sub FindData() Implements HMSLibrary.IHMSData.FindData
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
-        Dim List As Object
         Dim dAL As New MasterDataLayer
-        List = dAL.GetRoomsList
-        SearchDataGrid.ItemsSource = List
+        SearchDataGrid.ItemsSource = dAL.GetRoomsList
     End Sub
 
     Public Sub BackView() Implements HMSLibrary.IHMSData.BackView
