@@ -19,14 +19,12 @@ Public Class TreatmentProceduresControl
     ''' Sets the mode to Saving and fills the category list. Through SelectedValuePath,
     ''' SelectedValue is the category's ID.
     ''' </summary>
-    Private Sub LookupsUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub TreatmentProceduresControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         Me.ActionMode = FormAction.Saving
 
-        Dim db As New HMSDataLayer.MasterDataLayer
+        Dim dl As New HMSDataLayer.MasterDataLayer
 
-        Dim Lookups As List(Of HMSLibrary.Lookups) = db.GetLookupList(HMSDataLayer.LookupTypes.ProcedureCategory)
-
-        Me.procedureCategoryComboBox.ItemsSource = Lookups
+        Me.procedureCategoryComboBox.ItemsSource = dl.GetLookupList(HMSDataLayer.LookupTypes.ProcedureCategory)
 
     End Sub
 
@@ -88,14 +86,14 @@ Public Class TreatmentProceduresControl
         If DataValidation() = False Then
             Return False
         End If
-        Dim db As New HMSDataLayer.MasterDataLayer
+        Dim dl As New HMSDataLayer.MasterDataLayer
 
         Dim treatmentProcedure As New HMSLibrary.TreatmentProcedure
         treatmentProcedure.Name = Me.procedureDescTextBox.Text.Trim
         treatmentProcedure.procedureCategory = Me.procedureCategoryComboBox.SelectedValue
         treatmentProcedure.Description = Me.RemarksTextBox.Text.Trim
 
-        db.SaveTreatmentProcedures(treatmentProcedure, Me.ActionMode)
+        dl.SaveTreatmentProcedures(treatmentProcedure, Me.ActionMode)
 
         Return True
     End Function
@@ -116,11 +114,10 @@ Public Class TreatmentProceduresControl
         Me.FindStackPanel.Visibility = Windows.Visibility.Visible
 
 
-        Dim db As New HMSDataLayer.MasterDataLayer
+        Dim dl As New HMSDataLayer.MasterDataLayer
 
-        Dim treatmentProcedureInfo = db.GetTreatmentProceduresList()
         'get data for finding
-        Me.SearchDataGrid.ItemsSource = treatmentProcedureInfo
+        Me.SearchDataGrid.ItemsSource = dl.GetTreatmentProceduresList()
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
