@@ -56,12 +56,12 @@ Public Class UserProfileControl
         If DataValidation() = False Then
             Return False
         End If
-        Dim db As New HMSDataLayer.MasterDataLayer
+        Dim dl As New HMSDataLayer.MasterDataLayer
 
 
         Me.UPro.Name = Me.NameTextBox.Text.Trim
         ' Passes on the data layer's result, so a failed save returns False to the caller.
-        If db.SaveUserProfile(Me.UPro, Me.ActionMode) Then
+        If dl.SaveUserProfile(Me.UPro, Me.ActionMode) Then
             Return True
         Else
             Return False
@@ -75,7 +75,7 @@ Public Class UserProfileControl
     ''' Calling AddNew on load makes sure UPro and its module list exist before the grid, the select
     ''' buttons or SaveData use them.
     ''' </summary>
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub UserProfileControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         Me.AddNew()
     End Sub
 
@@ -83,8 +83,8 @@ Public Class UserProfileControl
         Me.NameTextBox.Text = String.Empty
         Me.UPro = New HMSLibrary.UserProfile
         Me.ActionMode = FormAction.Saving
-        Dim db As New HMSDataLayer.MasterDataLayer
-        UPro.ModulesList = db.GetModuleList(0)
+        Dim dl As New HMSDataLayer.MasterDataLayer
+        UPro.ModulesList = dl.GetModuleList(0)
         ' The grid is bound to the same list, so checkbox edits write straight into
         ' UPro.ModulesList.
         Me.UserProfileDataGrid.ItemsSource = Me.UPro.ModulesList
@@ -146,11 +146,10 @@ Public Class UserProfileControl
         Me.FindStackPanel.Visibility = Windows.Visibility.Visible
 
 
-        Dim db As New HMSDataLayer.MasterDataLayer
+        Dim dl As New HMSDataLayer.MasterDataLayer
 
-        Dim ClientInfo = db.GetUserProfile()
         'get data for finding
-        Me.SearchDataGrid.ItemsSource = ClientInfo
+        Me.SearchDataGrid.ItemsSource = dl.GetUserProfile()
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
