@@ -23,7 +23,7 @@ Public Class UsersControl
                 CommonMessages.ShowValidationMsg("Please enter password!")
                 Exit Try
             End If
-            If ActionMode = FormAction.Add Then
+            If ActionMode = FormAction.ADD Then
                 Dim SQL As String = "SELECT  [UserId] FROM dbo.SecurityMaster WHERE  ([UserName] = @UserName) "
                 Dim cmd = db.GetSqlStringCommand(SQL)
                 db.AddInParameter(cmd, "@UserName", DbType.String, NameTextBox.Text.Trim)
@@ -44,7 +44,7 @@ Public Class UsersControl
     End Function
 
     Public Sub LoadData(ByVal ID As Integer) Implements IHMSData.LoadData
-        Me.ActionMode = FormAction.Edit
+        Me.ActionMode = FormAction.EDIT
     End Sub
 
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
@@ -67,15 +67,14 @@ Public Class UsersControl
 
     Public Property ActionMode As FormAction Implements IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub UsersControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         AddNew()
         Dim MasterDataLayer As New MasterDataLayer
-        Dim userProfile = MasterDataLayer.GetUserProfile()
-        UserProfileComboBox.ItemsSource = userProfile
+        UserProfileComboBox.ItemsSource = MasterDataLayer.GetUserProfile()
     End Sub
 
     Public Sub AddNew() Implements IHMSData.AddNew
-        Me.ActionMode = ActionMode.Add
+        Me.ActionMode = FormAction.ADD
         NameTextBox.Text = String.Empty
         PasswordTextBox.Password = String.Empty
         UserProfileComboBox.SelectedIndex = -1
@@ -87,8 +86,7 @@ Public Class UsersControl
         FindStackPanel.Visibility = Visibility.Visible
 
         Dim MasterDataLayer As New MasterDataLayer
-        Dim activityTemplateList = MasterDataLayer.GetUsersList()
-        SearchDataGrid.ItemsSource = activityTemplateList
+        SearchDataGrid.ItemsSource = MasterDataLayer.GetUsersList()
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
