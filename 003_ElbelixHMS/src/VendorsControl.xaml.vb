@@ -96,8 +96,7 @@ Public Class VendorsControl
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
         Dim dl As New MasterDataLayer()
-        Dim Vendorlist = dl.GetVendorList
-        SearchDataGrid.ItemsSource = Vendorlist
+        SearchDataGrid.ItemsSource = dl.GetVendorList
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
