@@ -10,9 +10,9 @@ Public Class WardsControl
     Implements IHMSData
     Public Property ID As Integer Implements IHMSData.ID
     Public Function DataValidation() As Boolean Implements IHMSData.DataValidation
-        Dim val As Boolean = False
+        Dim isValid As Boolean = False
         Dim sqlS As String
-        Dim cnt
+        Dim wardID
         Try
             ' Whitespace-only input counts as empty.
             If Trim(WardNoTextBox.Text) = "" Then
@@ -32,22 +32,22 @@ Public Class WardsControl
                 ' The trimmed number is compared, so "12 " and "12" match the same existing ward.
                 db.AddInParameter(cmd, "@WardNo", DbType.String, WardNoTextBox.Text.Trim)
                 db.AddInParameter(cmd, "@DeptID", DbType.Int32, DepartmentComboBox.SelectedValue)
-                cnt = Nothing
-                cnt = db.ExecuteScalar(cmd)
+                wardID = Nothing
+                wardID = db.ExecuteScalar(cmd)
                 ' ExecuteScalar returns Nothing when no ward matches and DBNull when the first
                 ' column is null, so only a real WardID counts as a duplicate.
-                If cnt IsNot Nothing Then
-                    If Not IsDBNull(cnt) Then
+                If wardID IsNot Nothing Then
+                    If Not IsDBNull(wardID) Then
                         CommonMessages.ShowValidationMsg("Ward already exist!")
                         Exit Try
                     End If
                 End If
             End If
-            val = True
+            isValid = True
         Catch ex As Exception
             LogError(ex)
         End Try
-        Return val
+        Return isValid
     End Function
 
     Public Sub LoadData(ID As Integer) Implements IHMSData.LoadData
@@ -56,7 +56,7 @@ Public Class WardsControl
     End Sub
 
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
-        Dim db As New MasterDataLayer
+        Dim dl As New MasterDataLayer
         Dim wd As Wards
         If DataValidation() = False Then
             ' Nothing converts to False in a Boolean function, so callers see a failed save.
@@ -67,7 +67,7 @@ Public Class WardsControl
         wd.WardNo = WardNoTextBox.Text.Trim
         wd.DeptID = DepartmentComboBox.SelectedValue
         wd.Description = RemarksTextBox.Text
-        If db.SaveWards(wd, ActionMode) Then
+        If dl.SaveWards(wd, ActionMode) Then
             Return True
         Else
             Return Nothing
@@ -79,7 +79,7 @@ Public Class WardsControl
     ''' <summary>
     ''' The control opens ready for a new ward.
     ''' </summary>
-    Private Sub ClientEntryUserControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub WardsControl_Loaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         AddNew()
     End Sub
 
@@ -90,20 +90,16 @@ Public Class WardsControl
 
         RemarksTextBox.Text = String.Empty
         ' Departments are reloaded on every reset so the list reflects current data.
-        Dim db As New MasterDataLayer
-        Dim lst As List(Of Departments)
-        lst = db.GetDepartmentsList
-        DepartmentComboBox.ItemsSource = lst
+        Dim dl As New MasterDataLayer
+        DepartmentComboBox.ItemsSource = dl.GetDepartmentsList
 
     End Sub
 
     Public Sub FindData() Implements IHMSData.FindData
-        Dim db As New MasterDataLayer
-        Dim lst As Object
+        Dim dl As New MasterDataLayer
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
-        lst = db.GetWardsList
-        SearchDataGrid.ItemsSource = lst
+        SearchDataGrid.ItemsSource = dl.GetWardsList
     End Sub
 
     Public Sub BackView() Implements IHMSData.BackView
