@@ -47,13 +47,13 @@ Partial Public Class AlertsEntryControl
             Return False
         End If
         Dim datalayer As New HMSDataLayer.MasterDataLayer
-        Dim m As New HMSLibrary.Alerts
+        Dim alert As New HMSLibrary.Alerts
         ' DataValidation has already rejected an empty date, so SelectedDate holds a value here.
-        m.AlertDate = AlertDatePicker.SelectedDate
-        m.Subject = SubjectTextBox.Text.Trim
-        m.Note = NoteTextBox.Text.Trim
-        m.ID = ID
-        If datalayer.SaveAlert(m, Me.ActionMode) Then
+        alert.AlertDate = AlertDatePicker.SelectedDate
+        alert.Subject = SubjectTextBox.Text.Trim
+        alert.Note = NoteTextBox.Text.Trim
+        alert.ID = ID
+        If datalayer.SaveAlert(alert, Me.ActionMode) Then
             Return True
 
         Else
@@ -69,7 +69,7 @@ Partial Public Class AlertsEntryControl
     ''' Loaded can fire again whenever the control re-enters the visual tree, and each time it
     ''' resets the mode to AddNew.
     ''' </summary>
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As RoutedEventArgs) Handles MyBase.Loaded
+    Private Sub AlertsEntryControl_Loaded(sender As Object, e As RoutedEventArgs) Handles MyBase.Loaded
         ActionMode = HMSLibrary.FormAction.AddNew
     End Sub
 
@@ -89,9 +89,7 @@ Partial Public Class AlertsEntryControl
         MainGrid.Visibility = Windows.Visibility.Collapsed
         FindStackPanel.Visibility = Windows.Visibility.Visible
         Dim datalayer As New HMSDataLayer.MasterDataLayer
-        Dim paymentModeList As Object
-        paymentModeList = datalayer.GetAlertsList
-        SearchDataGrid.ItemsSource = paymentModeList
+        SearchDataGrid.ItemsSource = datalayer.GetAlertsList
 
     End Sub
 
