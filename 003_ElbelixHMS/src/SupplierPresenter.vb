@@ -1,4 +1,4 @@
-Imports HMS.Library
+Imports HMSLibrary
 Partial Public Class SupplierPresenter
 
 End Class
