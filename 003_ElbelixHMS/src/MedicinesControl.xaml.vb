@@ -59,7 +59,7 @@ Public Class MedicinesControl
 
     Public Sub LoadData(ByVal ID As Integer) Implements IHMSData.LoadData
 
-        ActionMode = FormAction.UPDATE
+        ActionMode = FormAction.Update
 
 
     End Sub
