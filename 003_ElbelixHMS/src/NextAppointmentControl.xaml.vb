@@ -51,7 +51,6 @@ Partial Public Class NextAppointmentControl
     End Sub
 
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
-        Dim IsSaved As Boolean
         If DataValidation() = False Then
             Return False
         End If
@@ -75,7 +74,7 @@ Partial Public Class NextAppointmentControl
 
     Public Property ActionMode() As FormAction Implements IHMSData.ActionMode
 
-    Private Sub ClientEntryUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub NextAppointmentControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         PatientControl.LoadData(False)
         AddNew()
     End Sub
@@ -85,14 +84,12 @@ Partial Public Class NextAppointmentControl
         ' doctor is chosen.
         AppointmentCalendar.SelectedDate = Date.Now
         AppointDateDatePicker.Value = Date.Now
-        PatientControl.LoadData(0)
+        PatientControl.LoadData(False)
 
         Me.ActionMode = FormAction.Add
         Dim controller As New MasterDataLayer
-        Dim _appointmentTypes As List(Of Lookups) = controller.GetLookupList(LookUpTypes.AppointmentType)
-        AppointmentTypeComboBox.ItemsSource = _appointmentTypes
-        _appointmentTypes = controller.GetDoctorsLookList
-        AssignedDrComboBox.ItemsSource = _appointmentTypes
+        AppointmentTypeComboBox.ItemsSource = controller.GetLookupList(LookupTypes.AppointmentType)
+        AssignedDrComboBox.ItemsSource = controller.GetDoctorsLookList
     End Sub
 
     Public Sub FindData() Implements IHMSData.FindData
