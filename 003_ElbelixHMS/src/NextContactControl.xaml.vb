@@ -47,7 +47,6 @@ Partial Public Class NextContactControl
     End Sub
 
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
-        Dim IsSaved As Boolean
         If DataValidation() = False Then
             Return False
         End If
@@ -70,7 +69,7 @@ Partial Public Class NextContactControl
     ''' Loaded can fire again when the control is re-added, resetting mode to Add and the time to
     ''' now.
     ''' </summary>
-    Private Sub ClientEntryUserControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub NextContactControl_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         AddNew()
     End Sub
 
@@ -82,8 +81,8 @@ Partial Public Class NextContactControl
 
         AppointmentTime.Value = Date.Now
         Dim controller As New MasterDataLayer
-        Dim _alertTypes As List(Of Lookups) = controller.GetLookupList(HMSDataLayer.LookupTypes.ContactType)
-        ContactTypeComboBox.ItemsSource = _alertTypes
+        Dim _contactTypes As List(Of Lookups) = controller.GetLookupList(HMSDataLayer.LookupTypes.ContactType)
+        ContactTypeComboBox.ItemsSource = _contactTypes
     End Sub
 
     Public Sub FindData() Implements IHMSData.FindData
