@@ -39,10 +39,10 @@ Partial Public Class NextRecallControl
 
         If DataValidation() = False Then Return False
         Dim mdl As New MasterDataLayer
-        Dim l As New Alerts With {.Subject = RecallTypeComboBox.Text, .CreatedBy = AppCommon.loginInfo.UserID,
+        Dim alert As New Alerts With {.Subject = RecallTypeComboBox.Text, .CreatedBy = AppCommon.loginInfo.UserID,
             .Note = String.Join(", ", AssignedDrComboBox.Text, If(ProcedureRadioButton.IsChecked, ProcedureComboBox.Text, InvestigationComboBox.Text), RecallStatusComboBox.Text),
             .AlertDate = RecallDateDatePicker.SelectedDate.Value.Date + RecallTime.Value.GetValueOrDefault.TimeOfDay}
-        If mdl.SaveAlert(l, ActionMode) Then
+        If mdl.SaveAlert(alert, ActionMode) Then
             Return True
         Else
 
@@ -54,7 +54,7 @@ Partial Public Class NextRecallControl
     ''' Loaded can fire again whenever the control is re-added to the visual tree, and each time the
     ''' form resets to Add mode and reloads the lists.
     ''' </summary>
-    Private Sub ClientEntryUserControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub NextRecallControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         AddNew()
     End Sub
     Public Sub AddNew() Implements IHMSData.AddNew
@@ -65,16 +65,12 @@ Partial Public Class NextRecallControl
 
         Dim mdl As New MasterDataLayer
 
-        Dim l As List(Of Lookups) = mdl.GetLookupList(HMSDataLayer.LookupTypes.RecallType)
-        RecallTypeComboBox.ItemsSource = l
+        RecallTypeComboBox.ItemsSource = mdl.GetLookupList(HMSDataLayer.LookupTypes.RecallType)
 
-        l = mdl.GetLookupList(HMSDataLayer.LookupTypes.RecallStatus)
-
-        RecallStatusComboBox.ItemsSource = l
+        RecallStatusComboBox.ItemsSource = mdl.GetLookupList(HMSDataLayer.LookupTypes.RecallStatus)
 
 
-        l = mdl.GetDoctorsLookList()
-        AssignedDrComboBox.ItemsSource = l
+        AssignedDrComboBox.ItemsSource = mdl.GetDoctorsLookList()
         ProcedureComboBox.ItemsSource = mdl.GetTreatmentProceduresList()
         InvestigationComboBox.ItemsSource = mdl.GetInvestigationList()
     End Sub
@@ -85,8 +81,7 @@ Partial Public Class NextRecallControl
         MainGrid.Visibility = Windows.Visibility.Collapsed
 
         Dim mdl As New MasterDataLayer
-        Dim l
-        l = mdl.GetAlertsList()
+        mdl.GetAlertsList()
 
 
     End Sub
