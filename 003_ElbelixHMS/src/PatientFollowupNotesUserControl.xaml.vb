@@ -22,10 +22,8 @@ Partial Public Class PatientFollowupNotesUserControl
         VisitDateDatePicker.DisplayDateEnd = Date.Now
         ActionMode = FormAction.AddNew
         Dim mas As New MasterDataLayer
-        Dim items As List(Of Lookups) = mas.GetLookupList(HMSDataLayer.LookupTypes.VisitStatus)
-        VisitStatusComboBox.ItemsSource = items
-        items = mas.GetDoctorsLookList()
-        ConsultingDocComboBox.ItemsSource = items
+        VisitStatusComboBox.ItemsSource = mas.GetLookupList(HMSDataLayer.LookupTypes.VisitStatus)
+        ConsultingDocComboBox.ItemsSource = mas.GetDoctorsLookList()
 
         Dim rooms As List(Of Rooms) = mas.GetRoomsList()
         RoomComboBox.ItemsSource = rooms
