@@ -16,8 +16,7 @@ Public Class PatientTestUserControl
         Dim dl As New HMSDataLayer.MasterDataLayer
         ' The health status choices are fetched from the lookup list every time AddNew runs, so
         ' each new entry sees the current list.
-        Dim lst As List(Of HMSLibrary.Lookups) = dl.GetLookupList(HMSDataLayer.LookupTypes.HealthStatus)
-        Me.HealthStatusComboBox.ItemsSource = lst
+        Me.HealthStatusComboBox.ItemsSource = dl.GetLookupList(HMSDataLayer.LookupTypes.HealthStatus)
     End Sub
 
     Public Sub BackView() Implements HMSLibrary.IHMSData.BackView
