@@ -81,7 +81,7 @@ Public Class PatientVisitUserControl
             Dim patientVisit As New PatientVisit
 
             'gather data
-            patientVisit.patientID = CInt(Me.ID)
+            patientVisit.patientID = Me.ID
             ' Val reads the leading digits of the shown visit ID and yields 0 when there are none.
             patientVisit.visitID = Val(Me.IDTextBlock.Text)
             patientVisit.visitNote = Me.NotesTextBox.Text.Trim
@@ -113,15 +113,15 @@ Public Class PatientVisitUserControl
     End Sub
 
     Private Sub AddDiagnosisButton_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles AddDiagnosisButton.Click
-        Dim itm As New PatientDiagnosisWindow
-        itm.ShowDialog()
+        Dim window As New PatientDiagnosisWindow
+        window.ShowDialog()
 
         ' A dialog that returns no list leaves the visit unchanged. Items are always appended, so
         ' adding the same item twice keeps both.
-        If itm.DiagnosisList Is Nothing Then Exit Sub
+        If window.DiagnosisList Is Nothing Then Exit Sub
 
         'add to collection
-        For Each dgnItem As PatientDiagnosis In itm.DiagnosisList
+        For Each dgnItem As PatientDiagnosis In window.DiagnosisList
             ' The lists are created only by AddNew or by opening a past visit, so one of those
             ' must run before any Add button is used.
             DiagnosisList.Add(dgnItem)
@@ -130,37 +130,37 @@ Public Class PatientVisitUserControl
     End Sub
 
     Private Sub AddFindingsButton_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles AddFindingsButton.Click
-        Dim itm As New PatientFindingsWindow
-        itm.ShowDialog()
+        Dim window As New PatientFindingsWindow
+        window.ShowDialog()
 
-        If itm.findingList Is Nothing Then Exit Sub
+        If window.findingList Is Nothing Then Exit Sub
 
         'add to collection
-        For Each finditem As PatientExamFinding In itm.findingList
+        For Each finditem As PatientExamFinding In window.findingList
             findingList.Add(finditem)
         Next
     End Sub
 
     Private Sub AddProblemsButton_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles AddProblemsButton.Click
-        Dim itm As New PatientProblemsWindow
-        itm.ShowDialog()
+        Dim window As New PatientProblemsWindow
+        window.ShowDialog()
 
-        If itm.ProblemList Is Nothing Then Exit Sub
+        If window.ProblemList Is Nothing Then Exit Sub
 
         'add to collection
-        For Each problemitem As PatientProblem In itm.ProblemList
+        For Each problemitem As PatientProblem In window.ProblemList
             ProblemList.Add(problemitem)
         Next
     End Sub
 
     Private Sub AddTreatmentButton_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles AddTreatmentButton.Click
-        Dim itm As New PatientTreatmentWindow
-        itm.ShowDialog()
+        Dim window As New PatientTreatmentWindow
+        window.ShowDialog()
 
-        If itm.PatientPrescriptionList Is Nothing Then Exit Sub
+        If window.PatientPrescriptionList Is Nothing Then Exit Sub
 
         'add to collection
-        For Each treatmentitem As PatientPrescription In itm.PatientPrescriptionList
+        For Each treatmentitem As PatientPrescription In window.PatientPrescriptionList
             TreatmentList.Add(treatmentitem)
         Next
     End Sub
@@ -169,7 +169,7 @@ Public Class PatientVisitUserControl
         Dim RptViewWin As New ReportViewerWindow()
 
         RptViewWin.VisitID = Val(Me.IDTextBlock.Text)
-        RptViewWin.PatientID = CInt(Me.ID)
+        RptViewWin.PatientID = Me.ID
         RptViewWin.DrID = CInt(Me.ConsultingDocComboBox.SelectedValue)
         RptViewWin.ReportType = ReportsList.PrescriptionReport
 
@@ -190,7 +190,7 @@ Public Class PatientVisitUserControl
 
     Private Sub VisitIDTextBlock_MouseLeftButtonDown(sender As System.Object, e As System.Windows.Input.MouseButtonEventArgs)
         ' The sender is the clicked TextBlock, and its text is the visit ID.
-        Dim visitID As Integer = Val(sender.text)
+        Dim visitID As Integer = Val(sender.Text)
 
         Dim dl As New PatientDataLayer
         Dim Visit As PatientVisit = dl.GetPatientVisitCompleteInfo(Me.ID, visitID)
