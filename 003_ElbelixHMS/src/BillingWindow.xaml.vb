@@ -94,7 +94,7 @@ Public Class BillingWindow
     Private Sub ShowEntryButtons()
         Dim r = AppCommon.RightsOf(Title)
         Toolbar.AddVisibility = r.Add
-        Toolbar.SaveVisibility = If(ActionMode = FormAction.Add, r.Add, r.Edit)
+        Toolbar.SaveVisibility = If(ActionMode = FormAction.ADD, r.Add, r.Edit)
         Toolbar.FindVisibility = r.View
         Toolbar.PrintVisibility = r.Print AndAlso Not IsPurchase
         Toolbar.BackVisibility = False
@@ -104,7 +104,7 @@ Public Class BillingWindow
     ''' A new, empty bill or purchase dated today.
     ''' </summary>
     Public Sub AddNew()
-        ActionMode = FormAction.Add
+        ActionMode = FormAction.ADD
         ID = 0
         If IsPurchase Then
             purchase = New Purchase With {.PIPODate = Today}
@@ -135,7 +135,7 @@ Public Class BillingWindow
             PayModeComboBox.SelectedValue = If(pay.PayMode = 0, Nothing, CType(pay.PayMode, Object))
             ChequeNoTextBox.Text = pay.Cheque_CC_No
             ChequeDatePicker.SelectedDate = pay.ChequeDate
-            BankComboBox.SelectedValue = If(pay.BankID, Nothing)
+            BankComboBox.SelectedValue = pay.BankID
             PayAmountTextBox.Text = Format(bill.NetAmt, "0.00")
             ShowTotals(bill.SubTotal, bill.OtherCharges, bill.AdvReceived, bill.NetAmt)
         End If
@@ -217,7 +217,7 @@ Public Class BillingWindow
 
     Private Sub PartyComboBox_SelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs) Handles PartyComboBox.SelectionChanged
         Try
-            If Not IsPurchase AndAlso bill IsNot Nothing AndAlso ActionMode = FormAction.Add Then ShowAdvance()
+            If Not IsPurchase AndAlso bill IsNot Nothing AndAlso ActionMode = FormAction.ADD Then ShowAdvance()
         Catch ex As Exception
             LogError(ex)
         End Try
@@ -315,7 +315,7 @@ Public Class BillingWindow
                 ID = New BillingDataLayer().PatientBill(bill, ActionMode)
             End If
             If ID = 0 Then Return False
-            ActionMode = FormAction.Edit
+            ActionMode = FormAction.EDIT
             ShowEntryButtons()
             Return True
         Catch ex As Exception
@@ -378,7 +378,7 @@ Public Class BillingWindow
                 bill = found
                 ID = bill.BillID
             End If
-            ActionMode = FormAction.Edit
+            ActionMode = FormAction.EDIT
             ShowRecord()
             BackView()
         Catch ex As Exception
