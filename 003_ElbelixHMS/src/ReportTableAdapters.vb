@@ -164,7 +164,7 @@ Namespace ItemsServicesDataSrcTableAdapters
             Return FillFrom(dataTable, "SELECT ItemNo, Name, Category, Rate, UOM, Remarks, IsInventoryItem, SubCategory, ROL FROM ViewItemsServices WHERE IsInventoryItem = 1")
         End Function
 
-        Public Function FillServicesBy(ByVal dataTable As DataTable) As Integer
+        Public Function FillServices(ByVal dataTable As DataTable) As Integer
             Return FillFrom(dataTable, "SELECT ItemNo, Name, Category, Rate, UOM, Remarks, IsInventoryItem, SubCategory, ROL FROM ViewItemsServices WHERE IFNULL(IsInventoryItem, 0) = 0")
         End Function
     End Class

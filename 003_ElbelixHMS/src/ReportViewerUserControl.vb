@@ -104,7 +104,7 @@ Public Class ReportViewerUserControl
         Dim ds As New PrescriptionDataSet
         Dim bsPres As New BindingSource(components)
         Dim taPrescription As New PrescriptionDataSetTableAdapters.Proc_GetPatienVisitInfoTableAdapter
-        Dim bsP As New BindingSource(components)
+        Dim bsPatient As New BindingSource(components)
         Dim taPatient As New PrescriptionDataSetTableAdapters.PatientInfoTableAdapter
         Dim bsCom As New BindingSource(components)
         Dim taCom As New PrescriptionDataSetTableAdapters.CompanyMasterTableAdapter
@@ -119,7 +119,7 @@ Public Class ReportViewerUserControl
         ' DataSource without resolving a table that is not yet linked.
         CType(ds, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(bsPres, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(bsP, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(bsPatient, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(bsCom, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(bsDr, System.ComponentModel.ISupportInitialize).BeginInit()
 
@@ -128,7 +128,7 @@ Public Class ReportViewerUserControl
         RVD1.Name = "PrescriptionDS"
         RVD1.Value = bsPres
         RVD2.Name = "DSPatientInfo"
-        RVD2.Value = bsP
+        RVD2.Value = bsPatient
         RVD3.Name = "ComInfoDataSet"
         RVD3.Value = bsCom
         RVD4.Name = "DrInfoDataSet"
@@ -151,8 +151,8 @@ Public Class ReportViewerUserControl
         ' are not kept alongside the new ones.
         taPrescription.ClearBeforeFill = True
         'PatInfo
-        bsP.DataMember = "PatientInfo"
-        bsP.DataSource = ds
+        bsPatient.DataMember = "PatientInfo"
+        bsPatient.DataSource = ds
         taPatient.ClearBeforeFill = True
 
         bsCom.DataMember = "CompanyMaster"
@@ -167,7 +167,7 @@ Public Class ReportViewerUserControl
         ' to its named table in one step.
         CType(ds, System.ComponentModel.ISupportInitialize).EndInit()
         CType(bsPres, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(bsP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(bsPatient, System.ComponentModel.ISupportInitialize).EndInit()
         CType(bsCom, System.ComponentModel.ISupportInitialize).EndInit()
         CType(bsDr, System.ComponentModel.ISupportInitialize).EndInit()
 
@@ -337,7 +337,7 @@ Public Class ReportViewerUserControl
         ' The two queries fill the same ViewItemsServices table. Whichever runs decides whether
         ' items or services are listed.
         If IsSrv Then
-            taItemsSrv.FillServicesBy(ds.ViewItemsServices)
+            taItemsSrv.FillServices(ds.ViewItemsServices)
 
         Else
             taItemsSrv.FillItems(ds.ViewItemsServices)
