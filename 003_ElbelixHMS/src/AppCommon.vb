@@ -23,8 +23,8 @@ Public Class AppCommon
     Public Shared IsRegsiter As Boolean = False
 
     Public Shared Sub LogError(ByVal e As Exception)
-        Dim l As Logger = LogManager.GetCurrentClassLogger()
-        l.Error(e.Message & "Stack Trace :" & e.StackTrace)
+        Dim logger As Logger = LogManager.GetCurrentClassLogger()
+        logger.Error(e.Message & "Stack Trace :" & e.StackTrace)
 
     End Sub
 

@@ -12,11 +12,11 @@ Partial Public Class Application
     Private Sub Application_Startup(ByVal sender As Object, ByVal e As System.Windows.StartupEventArgs) Handles Me.Startup
 
         My.Settings("HMSIndiaConnectionString") = AppCommon.db.ConnectionString
-        CultureInfo()
+        SetCulture()
 
     End Sub
 
-    Private Sub CultureInfo()
+    Private Sub SetCulture()
         Dim ci As New Globalization.CultureInfo("en-us")
         Dim dateNewFormat As New System.Globalization.DateTimeFormatInfo
         dateNewFormat.ShortDatePattern = "dd-MMM-yyyy"
