@@ -40,7 +40,7 @@ Public Class BillingDataLayer
             ParamArr(9) = bill.IsDischargedBill
             ParamArr(10) = bill.DischargeDate
 
-            If Mode = HMSLibrary.FormAction.Add Then
+            If Mode = HMSLibrary.FormAction.ADD Then
 
                 ' The value returned by the insert becomes the bill's ID, and the detail saves
                 ' below use it.
@@ -54,7 +54,7 @@ Public Class BillingDataLayer
 
                 End If
 
-            ElseIf Mode = HMSLibrary.FormAction.Edit Then
+            ElseIf Mode = HMSLibrary.FormAction.EDIT Then
                 ReDim Preserve ParamArr(11)
                 ParamArr(11) = bill.BillID
                 DataCommon.db.ExecuteNonQuery("update_tbl_MyBill", ParamArr)
@@ -89,7 +89,7 @@ Public Class BillingDataLayer
 
         Dim ParamArr(0) As Object
         ParamArr(0) = BillID
-        If FormMode = HMSLibrary.FormAction.Edit Then
+        If FormMode = HMSLibrary.FormAction.EDIT Then
             DataCommon.db.ExecuteNonQuery("Proc_Delete_BillItemsDetails", ParamArr)
         End If
 
@@ -136,7 +136,7 @@ Public Class BillingDataLayer
 
         Dim ParamArr(0) As Object
         ParamArr(0) = BillID
-        If FormMode = HMSLibrary.FormAction.Edit Then
+        If FormMode = HMSLibrary.FormAction.EDIT Then
             DataCommon.db.ExecuteNonQuery("Proc_Delete_BillChargesDetails", ParamArr)
         End If
 
@@ -186,14 +186,14 @@ Public Class BillingDataLayer
         ParamArr(6) = PatientId
 
 
-        If FormMode = HMSLibrary.FormAction.Add Then
+        If FormMode = HMSLibrary.FormAction.ADD Then
             Dim key As Object = DataCommon.db.ExecuteScalar("Proc_Insert_BillPaymentDetails", ParamArr)
             If key Is Nothing Then
                 Return 0
             Else
                 Return key
             End If
-        ElseIf FormMode = HMSLibrary.FormAction.Edit Then
+        ElseIf FormMode = HMSLibrary.FormAction.EDIT Then
 
         End If
     End Function

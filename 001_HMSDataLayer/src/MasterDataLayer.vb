@@ -143,7 +143,7 @@ Public Class MasterDataLayer
         If ItemObject.isItemNoAuto = False Then
             listParams(0) = ItemObject.ItemCode
         Else
-            If Mode = FormAction.Add Then
+            If Mode = FormAction.ADD Then
                 listParams(0) = GenerateItemNo()
             Else
                 listParams(0) = ItemObject.ItemCode
@@ -157,7 +157,7 @@ Public Class MasterDataLayer
         listParams(6) = ItemObject.IsInventoryItem
         listParams(7) = ItemObject.SubCategory
         listParams(8) = ItemObject.ROL
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             Dim id = db.ExecuteScalar("Proc_Insert_ItemServiceMaster", listParams)
             If id Is Nothing Then Return 0
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
@@ -181,7 +181,7 @@ Public Class MasterDataLayer
         listParams(6) = MedicineObject.shelfNo
         listParams(7) = MedicineObject.rackNo
         listParams(8) = MedicineObject.boxNo
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_MedicineItemsDtl", listParams) = 0 Then Return False
         ElseIf Mode = FormAction.Modify Then
 
@@ -209,7 +209,7 @@ Public Class MasterDataLayer
         listParams(1) = LookupObject.LookupType
         listParams(2) = LookupObject.Rate
         listParams(3) = LookupObject.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_LookupsMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -232,7 +232,7 @@ Public Class MasterDataLayer
         listParams(6) = VendorObject.Email
         listParams(7) = Val(VendorObject.Creditlimit)
         listParams(8) = 0
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_SupplierMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -515,7 +515,7 @@ Public Class MasterDataLayer
         listParams(1) = BankObject.BranchName
         listParams(2) = BankObject.Address
         listParams(3) = BankObject.TelNo
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_Banks", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -532,7 +532,7 @@ Public Class MasterDataLayer
         listParams(1) = DepartmentObject.Charges
         listParams(2) = DepartmentObject.Incharge
         listParams(3) = DepartmentObject.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_DepartmentMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -547,7 +547,7 @@ Public Class MasterDataLayer
     Public Overrides Function SaveComplaints(ComplaintObject As Complaints, Mode As FormAction) As Boolean
         Dim listParams(0) As Object
         listParams(0) = ComplaintObject.Name
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_DiseasesMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -573,7 +573,7 @@ Public Class MasterDataLayer
         listParams(9) = DoctorObject.Specialization
         listParams(10) = DoctorObject.DrType
         listParams(11) = DoctorObject.ConsultationCharge
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_DoctorMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -596,7 +596,7 @@ Public Class MasterDataLayer
         listParams(7) = EmployeeObject.EmpType
         listParams(8) = EmployeeObject.Gender
         listParams(9) = EmployeeObject.Age
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_EmpMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -618,7 +618,7 @@ Public Class MasterDataLayer
         listParams(6) = RoomObject.NurseCharges
         listParams(7) = RoomObject.IVCharges
         listParams(8) = RoomObject.RoomType
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_RoomMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -640,7 +640,7 @@ Public Class MasterDataLayer
         listParams(5) = ""
         listParams(6) = UserObject.ProfileID
 
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_SecurityMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -657,7 +657,7 @@ Public Class MasterDataLayer
         listParams(0) = WardObject.WardNo
         listParams(1) = WardObject.DeptID
         listParams(2) = WardObject.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_WardMaster", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -732,7 +732,7 @@ Public Class MasterDataLayer
     Public Overrides Function SaveUserProfile(sender As UserProfile, Mode As FormAction) As Boolean
         Dim listParams(0) As Object
         listParams(0) = sender.Name
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             Dim id = db.ExecuteScalar("Proc_InsertUserProfile", listParams)
             If id Is Nothing Then Return False
             sender.ID = id
@@ -806,7 +806,7 @@ Public Class MasterDataLayer
         listParams(1) = sender.Description
         listParams(2) = sender.CreatedBy
         Dim id As Object
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             id = db.ExecuteScalar("Proc_Insert_BillTemplates", listParams)
             If id Is Nothing Then Return False
             sender.ID = id
@@ -886,7 +886,7 @@ Public Class MasterDataLayer
         listParams(1) = sender.Note
         listParams(2) = sender.AlertDate
         listParams(3) = sender.CreatedBy
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_AlertsReminder", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -1018,7 +1018,7 @@ Public Class MasterDataLayer
         Dim listParams(1) As Object
         listParams(0) = sender.findingCategory
         listParams(1) = sender.Name
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_Findings", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -1035,7 +1035,7 @@ Public Class MasterDataLayer
         listParams(0) = sender.Name
         listParams(1) = sender.investigationCategory
         listParams(2) = sender.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_Investigation", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -1053,7 +1053,7 @@ Public Class MasterDataLayer
         listParams(1) = sender.problemCategory
         listParams(2) = sender.ChiefComplaint
         listParams(3) = sender.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_Problem", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -1070,7 +1070,7 @@ Public Class MasterDataLayer
         listParams(0) = sender.Name
         listParams(1) = sender.procedureCategory
         listParams(2) = sender.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_TreatmentProcedures", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -1153,7 +1153,7 @@ Public Class MasterDataLayer
         listParams(0) = sender.Name
         listParams(1) = sender.parentID
         listParams(2) = sender.Description
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             If db.ExecuteNonQuery("Proc_Insert_Diagnosis", listParams) = 0 Then Return False
             MsgBox("New Record added sucessfully!", MsgBoxStyle.Information, "HMS")
         ElseIf Mode = FormAction.Modify Then
@@ -1300,7 +1300,7 @@ Public Class MasterDataLayer
         listParams(0) = sender.prescription
         listParams(1) = sender.remarks
         Dim id As Object
-        If Mode = FormAction.Add Then
+        If Mode = FormAction.ADD Then
             id = db.ExecuteScalar("Proc_Insert_PrescriptionTemplate", listParams)
             If id Is Nothing Then Return False
             sender.prescriptionTempID = id

@@ -40,7 +40,7 @@ Public Class PurchaseDataLayer
             params(4) = bill.OtherCharges
             params(5) = bill.NetAmt
             params(6) = bill.CreatedBy
-            If Mode = FormAction.Add Then
+            If Mode = FormAction.ADD Then
                 key = Nothing
                 If PType = PurchaseEnum.PurchaseInvoice Then
                     ReDim Preserve params(7)
