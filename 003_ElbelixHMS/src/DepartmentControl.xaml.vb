@@ -24,7 +24,7 @@ Public Class DepartmentControl
                 Return DataValidation
             End If
 
-            If Me.ActionMode = FormAction.Add Then
+            If Me.ActionMode = FormAction.ADD Then
                 ' The duplicate check runs only in Add mode and compares the trimmed name.
                 ' ExecuteScalar returns Nothing when no row matches, and a null DeptID is also
                 ' treated as no match.
@@ -98,7 +98,7 @@ Public Class DepartmentControl
         Me.InchargeComboBox.SelectedIndex = -1
 
         Me.RemarksTextBox.Text = String.Empty
-        Me.ActionMode = FormAction.Add
+        Me.ActionMode = FormAction.ADD
 
 
         Dim dbLayer As New HMSDataLayer.MasterDataLayer

@@ -27,7 +27,7 @@ Partial Public Class DoctorsControl
             End If
 
             'Check for duplicate
-            If ActionMode = FormAction.Add Then
+            If ActionMode = FormAction.ADD Then
                 Dim sqlstr As String = "SELECT  [DrID] FROM dbo.DoctorMaster WHERE  ([LicenseNo] = @LicenseNo) "
                 Dim cmd As DbCommand = AppCommon.db.GetSqlStringCommand(sqlstr)
                 AppCommon.db.AddInParameter(cmd, "@LicenseNo", DbType.String, LicenseNoTextBox.Text.Trim())
@@ -97,7 +97,7 @@ Partial Public Class DoctorsControl
     Property ActionMode As FormAction Implements IHMSData.ActionMode
 
     Private Sub DoctorsControl_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
-        Me.ActionMode = HMSLibrary.FormAction.Add
+        Me.ActionMode = HMSLibrary.FormAction.ADD
         Dim md As New MasterDataLayer()
         Dim lookup As List(Of Lookups) = md.GetLookupList(LookupTypes.DoctorType)
         DrTypeComboBox.ItemsSource = lookup
@@ -108,7 +108,7 @@ Partial Public Class DoctorsControl
     End Sub
 
     Sub AddNew() Implements IHMSData.AddNew
-        Me.ActionMode = HMSLibrary.FormAction.Add
+        Me.ActionMode = HMSLibrary.FormAction.ADD
 
         FirstNameTextBox.Text = String.Empty
         AddressTextBox.Text = String.Empty

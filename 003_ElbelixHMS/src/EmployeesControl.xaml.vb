@@ -40,7 +40,7 @@ Public Class EmployeesControl
     End Function
 
     Public Sub LoadData(ByVal ID As Integer) Implements HMSLibrary.IHMSData.LoadData
-        Me.ActionMode = FormAction.Edit
+        Me.ActionMode = FormAction.EDIT
     End Sub
 
     Public Function SaveData() As Boolean Implements HMSLibrary.IHMSData.SaveData

@@ -86,7 +86,7 @@ Partial Public Class NextAppointmentControl
         AppointDateDatePicker.Value = Date.Now
         PatientControl.LoadData(False)
 
-        Me.ActionMode = FormAction.Add
+        Me.ActionMode = FormAction.ADD
         Dim controller As New MasterDataLayer
         AppointmentTypeComboBox.ItemsSource = controller.GetLookupList(LookupTypes.AppointmentType)
         AssignedDrComboBox.ItemsSource = controller.GetDoctorsLookList

@@ -42,7 +42,7 @@ Partial Public Class NextContactControl
 
     Public Sub LoadData(ByVal ID As Integer) Implements IHMSData.LoadData
         ' Only switches to Edit mode; the given ID is not read here.
-        ActionMode = FormAction.Edit
+        ActionMode = FormAction.EDIT
 
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class NextContactControl
     Public Sub AddNew() Implements IHMSData.AddNew
 
 
-        Me.ActionMode = FormAction.Add
+        Me.ActionMode = FormAction.ADD
 
 
         AppointmentTime.Value = Date.Now

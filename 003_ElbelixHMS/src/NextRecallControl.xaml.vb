@@ -33,7 +33,7 @@ Partial Public Class NextRecallControl
 
     Public Sub LoadData(ID As Integer) Implements IHMSData.LoadData
         ' Later saves pass Edit to SaveAlert instead of Add.
-        Me.ActionMode = FormAction.Edit
+        Me.ActionMode = FormAction.EDIT
     End Sub
     Public Function SaveData() As Boolean Implements IHMSData.SaveData
 
@@ -61,7 +61,7 @@ Partial Public Class NextRecallControl
 
         RecallDateDatePicker.SelectedDate = DateTime.Now
         RecallTime.Value = DateTime.Now
-        ActionMode = FormAction.Add
+        ActionMode = FormAction.ADD
 
         Dim mdl As New MasterDataLayer
 

@@ -36,7 +36,7 @@ Public Class PatientDischargeWindow
                 .SubTotal = amount, .NetAmt = amount, .CreatedBy = AppCommon.loginInfo.UserID, .AdvReceived = Math.Min(advance, amount),
                 .IsDischargedBill = True, .DischargeDate = If(DischargeDatePicker.SelectedDate, Today),
                 .BillPaymentDetails = New BillPayDetails With {.PayMode = If(PayModeComboBox.SelectedValue, 0), .Amount = Math.Max(amount - advance, 0)}}
-            billID = New BillingDataLayer().PatientBill(bill, FormAction.Add)
+            billID = New BillingDataLayer().PatientBill(bill, FormAction.ADD)
             PrintButton.IsEnabled = billID > 0
             AdmittedDataGrid.ItemsSource = New PatientDataLayer().GetIPDPatientList()
         Catch ex As Exception
