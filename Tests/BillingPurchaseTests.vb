@@ -25,7 +25,7 @@ Public Class BillingPurchaseTests
         Dim id = NewPatient()
         Dim bill = NewBill(id, "X-Ray", "Dressing")
         bill.billItems(0).Qty = 3
-        Dim billID = Save(bill, FormAction.Add)
+        Dim billID = Save(bill, FormAction.ADD)
         Assert.True(billID > 0)
 
         Dim listed = billing.GetPatientBill().Single(Function(b) b.BillID = billID)
@@ -48,13 +48,13 @@ Public Class BillingPurchaseTests
     <Fact>
     Public Sub EditingABillUpdatesItsHeaderAndReplacesItsLines()
         Dim id = NewPatient()
-        Dim otherID = Save(NewBill(id, "Other"), FormAction.Add)
+        Dim otherID = Save(NewBill(id, "Other"), FormAction.ADD)
         Dim bill = NewBill(id, "Bed", "Food")
-        Dim billID = Save(bill, FormAction.Add)
+        Dim billID = Save(bill, FormAction.ADD)
         bill.Remarks = "edited"
         bill.NetAmt = 44
         bill.billItems.RemoveAt(0)
-        Assert.Equal(billID, Save(bill, FormAction.Edit))
+        Assert.Equal(billID, Save(bill, FormAction.EDIT))
         Dim found = billing.GetPatientBillByID(billID)
         Assert.Equal("edited", found.Remarks)
         Assert.Equal({"Food"}, found.billItems.Select(Function(i) i.ItemName))
@@ -66,8 +66,8 @@ Public Class BillingPurchaseTests
         Dim bare = NewBill(id)
         bare.billDisTax.Clear()
         Dim lined = NewBill(id, "Gown")
-        lined.BillID = Save(bare, FormAction.Add)
-        Save(lined, FormAction.Edit)
+        lined.BillID = Save(bare, FormAction.ADD)
+        Save(lined, FormAction.EDIT)
         found = billing.GetPatientBillByID(lined.BillID)
         Assert.Equal({"Gown"}, found.billItems.Select(Function(i) i.ItemName))
         Assert.Single(found.billDisTax)
@@ -84,7 +84,7 @@ Public Class BillingPurchaseTests
     Public Sub BlankItemLinesAreSkippedAndThePaymentKeepsItsOwnAmount()
         Dim bill = NewBill(NewPatient(), "A", "", "B")
         bill.BillPaymentDetails.Amount = 20
-        Dim billID = Save(bill, FormAction.Add)
+        Dim billID = Save(bill, FormAction.ADD)
         Dim found = billing.GetPatientBillByID(billID)
         Assert.Equal({"A", "B"}, found.billItems.Select(Function(i) i.ItemName))
         Assert.Equal("1,2", Scalar("SELECT GROUP_CONCAT(ItemNo ORDER BY ItemNo) FROM BillServiceDetails WHERE BillID = @v0", billID))
@@ -111,9 +111,9 @@ Public Class BillingPurchaseTests
         Dim vendorName = Unique("V")
         Dim vendor = Insert("INSERT INTO SupplierMaster (Name) VALUES (@v0)", vendorName)
         Dim order = NewPurchase(vendor)
-        Dim poID = SavePurchase(order, FormAction.Add, PurchaseEnum.PurchaseOrder)
+        Dim poID = SavePurchase(order, FormAction.ADD, PurchaseEnum.PurchaseOrder)
         Dim invoice = NewPurchase(vendor)
-        Dim invID = SavePurchase(invoice, FormAction.Add, PurchaseEnum.PurchaseInvoice)
+        Dim invID = SavePurchase(invoice, FormAction.ADD, PurchaseEnum.PurchaseInvoice)
 
         Dim po = purchases.GetSavePOPI(PurchaseEnum.PurchaseOrder).Single(Function(p) p.PIPOID = poID)
         Assert.Equal(vendorName, po.VendorName)
@@ -135,7 +135,7 @@ Public Class BillingPurchaseTests
             Dim p = NewPurchase(vendor)
             Dim charge = p.PIPODisTax.Single()
             p.PIPODisTax.Clear()
-            Dim id = SavePurchase(p, FormAction.Add, type)
+            Dim id = SavePurchase(p, FormAction.ADD, type)
             p.Remarks = "changed"
             p.PIPOItems(0).Qty = 7
             p.PIPODisTax.Add(charge)

@@ -8,7 +8,7 @@ Public Class LoginAndCompanyTests
     Private Function NewUser(password As String, superUser As Boolean, profileID As Integer) As String
         Dim name = Unique("login")
         Dim user As New Users With {.Name = name, .Password = New HMS_Security().setEncrypt(password), .IsSuperUser = superUser, .ProfileID = profileID}
-        Quietly(Function() dl.SaveUsers(user, FormAction.Add))
+        Quietly(Function() dl.SaveUsers(user, FormAction.ADD))
         Return name
     End Function
 

@@ -14,7 +14,7 @@ Public Class MasterDataTests
     <Fact>
     Public Sub DepartmentIsAddedWithItsInchargeListedAndUpdated()
         Dim name = Unique("Dept")
-        Assert.True(Quietly(Function() dl.SaveDepartments(New Departments With {.Name = name, .Charges = 0, .Incharge = 7, .Description = "first floor"}, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveDepartments(New Departments With {.Name = name, .Charges = 0, .Incharge = 7, .Description = "first floor"}, FormAction.ADD)))
         Dim dept = dl.GetDepartmentsList().Single(Function(d) d.Name = name)
         Assert.Equal(7, dept.Incharge)
         Assert.Equal("first floor", dept.Description)
@@ -41,7 +41,7 @@ Public Class MasterDataTests
         Dim doctor As New Doctors With {.FirstName = first, .LastName = "Rao", .SurName = "K", .Gender = CType(CInt(True), Genders),
             .Age = 45, .LicenseNo = "LIC-" & first, .ConsultationCharge = 300, .Specialization = NewLookup(LookupTypes.Specialization),
             .DrType = NewLookup(LookupTypes.DoctorType), .MobileNo = "98200"}
-        Assert.True(Quietly(Function() dl.SaveDoctors(doctor, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveDoctors(doctor, FormAction.ADD)))
         Dim saved = dl.GetDoctorsList().Single(Function(d) d.FirstName = first)
         Assert.Equal({"Rao", "LIC-" & first, "98200"}, {saved.LastName, saved.LicenseNo, saved.MobileNo})
         Assert.Equal(45.0, saved.Age)
@@ -66,7 +66,7 @@ Public Class MasterDataTests
         Dim roomNo = Unique("R")
         Dim room As New Rooms With {.RoomNo = roomNo, .DeptID = 1, .WardID = 1, .RoomCost = 1500, .DrVisit = 200, .NurseCharges = 100,
             .IVCharges = 50, .RoomType = NewLookup(LookupTypes.RoomType), .Description = "AC"}
-        Assert.True(Quietly(Function() dl.SaveRooms(room, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveRooms(room, FormAction.ADD)))
         room.ID = dl.GetRoomsList().Single(Function(r) r.RoomNo = roomNo).ID
         Assert.Contains(dl.GetRoomsLookupList(), Function(l) l.ID = room.ID AndAlso l.Name = roomNo)
         room.RoomNo = Unique("R")
@@ -79,7 +79,7 @@ Public Class MasterDataTests
     <Fact>
     Public Sub WardIsAddedListedAndUpdated()
         Dim wardNo = Unique("W")
-        Assert.True(Quietly(Function() dl.SaveWards(New Wards With {.WardNo = wardNo, .DeptID = 1, .Description = "general"}, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveWards(New Wards With {.WardNo = wardNo, .DeptID = 1, .Description = "general"}, FormAction.ADD)))
         Dim ward = dl.GetWardsList().Single(Function(w) w.WardNo = wardNo AndAlso w.Description = "general")
         ward.WardNo = Unique("W")
         ward.Description = "private"
@@ -93,7 +93,7 @@ Public Class MasterDataTests
         Dim name = Unique("Vendor")
         Dim vendor As New Vendor With {.Name = name & "  ", .Address = " Pune ", .Description = "Bldg 4", .TelNo = "020", .MobileNo = "98",
             .ContactPerson = "Ravi", .Email = "v@x.in", .Creditlimit = 5000}
-        Assert.True(Quietly(Function() dl.SaveVendor(vendor, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveVendor(vendor, FormAction.ADD)))
         Dim saved = dl.GetVendorList().Single(Function(v) v.Name = name)
         Assert.Equal({"Pune", "Bldg 4", "020", "98", "Ravi", "v@x.in"}, {saved.Address, saved.Description, saved.TelNo, saved.MobileNo, saved.ContactPerson, saved.Email})
         Assert.Equal(5000.0, saved.Creditlimit)
@@ -203,7 +203,7 @@ Public Class MasterDataTests
     Public Sub UserIsAddedWithEncryptedPasswordAndListed()
         Dim name = Unique("user")
         Dim user As New Users With {.Name = name, .Password = New HMS_Security().setEncrypt("pw"), .IsSuperUser = True}
-        Assert.True(Quietly(Function() dl.SaveUsers(user, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveUsers(user, FormAction.ADD)))
         Dim saved = dl.GetUsersList().Single(Function(u) u.Name = name)
         Assert.True(saved.IsSuperUser)
         Assert.False(saved.IsLocked)
@@ -212,8 +212,8 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub BillTemplateIsSavedWithItsItemsInOrder()
-        Dim first = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Unique("T"), .Name = Unique("Dressing"), .Rate = 50}, FormAction.Add))
-        Dim second = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Unique("T"), .Name = Unique("Injection"), .Rate = 80}, FormAction.Add))
+        Dim first = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Unique("T"), .Name = Unique("Dressing"), .Rate = 50}, FormAction.ADD))
+        Dim second = Quietly(Function() dl.SaveItem(New ItemsService With {.ItemCode = Unique("T"), .Name = Unique("Injection"), .Rate = 80}, FormAction.ADD))
         Dim template As New BillTemplate With {.Name = Unique("OPD"), .Description = "opd visit", .CreatedBy = 1,
             .ItemsList = New List(Of BillTemplateItems) From {New BillTemplateItems With {.ItemID = second, .ItemOrder = 1},
                                                                New BillTemplateItems With {.ItemID = first, .ItemOrder = 2}}}
@@ -258,8 +258,8 @@ Public Class MasterDataTests
         Dim category = NewLookup(LookupTypes.ProblemCategory, categoryName)
         Dim chief As New Problems With {.Name = Unique("Chest pain"), .problemCategory = category, .ChiefComplaint = True, .Description = "acute"}
         Dim other As New Problems With {.Name = Unique("Wheeze"), .problemCategory = category}
-        Assert.True(Quietly(Function() dl.SaveProblem(chief, FormAction.Add)))
-        Assert.True(Quietly(Function() dl.SaveProblem(other, FormAction.Add)))
+        Assert.True(Quietly(Function() dl.SaveProblem(chief, FormAction.ADD)))
+        Assert.True(Quietly(Function() dl.SaveProblem(other, FormAction.ADD)))
         Dim saved = dl.GetProblemsList().Single(Function(p) p.Name = chief.Name)
         Assert.Equal({categoryName, "acute"}, {saved.problemCategoryName, saved.Description})
         Assert.True(saved.ChiefComplaint)
@@ -270,7 +270,7 @@ Public Class MasterDataTests
 
         chief.ID = saved.ID
         chief.ChiefComplaint = False
-        Assert.True(Quietly(Function() dl.SaveProblem(chief, FormAction.Edit)))
+        Assert.True(Quietly(Function() dl.SaveProblem(chief, FormAction.EDIT)))
         Assert.DoesNotContain(dl.GetComplaintLookList(), Function(l) l.ID = saved.ID)
     End Sub
 

@@ -80,7 +80,7 @@ Public Class PatientDataTests
             .BillPaymentDetails = New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode), .Amount = 100}}
         Dim billID As Integer
         Using New DialogCloser
-            billID = billing.PatientBill(bill, FormAction.Add)
+            billID = billing.PatientBill(bill, FormAction.ADD)
         End Using
         Dim admission = patients.GetIPDPatientByID(id)
         Assert.True(admission.IsDischarged)
@@ -161,7 +161,7 @@ Public Class PatientDataTests
         Assert.Equal({500.0, 250.0}, patients.GetIPDPatientByID(id).PayHistory.Select(Function(p) p.Amount))
         Using New DialogCloser
             billing.PatientBill(New Billing With {.BillDate = Today, .PatientID = id, .SubTotal = 100, .NetAmt = 0, .CreatedBy = 1, .AdvReceived = 100,
-                .BillPaymentDetails = New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode)}}, FormAction.Add)
+                .BillPaymentDetails = New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode)}}, FormAction.ADD)
         End Using
         Assert.Equal(650.0, billing.GetPatientAdvAmt(id))
     End Sub

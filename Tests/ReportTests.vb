@@ -105,7 +105,7 @@ Public Class ReportTests
     <Fact>
     Public Sub VendorRegisterListsTheSavedVendor()
         Dim name = Unique("V")
-        Quietly(Function() New MasterDataLayer().SaveVendor(New Vendor With {.Name = name, .Address = "Pune", .TelNo = "020"}, FormAction.Add))
+        Quietly(Function() New MasterDataLayer().SaveVendor(New Vendor With {.Name = name, .Address = "Pune", .TelNo = "020"}, FormAction.ADD))
         Assert.Equal("020", RowOf(Report(ReportsList.RegisterVendors)("VendorDataSet"), "Name", name)("TelephoneNo"))
     End Sub
 
@@ -130,7 +130,7 @@ Public Class ReportTests
             .BillPaymentDetails = New BillPayDetails With {.PayMode = NewLookup(LookupTypes.PaymentMode), .Amount = 23}}
         bill.billItems.Add(New BillItems With {.ItemName = "Bed", .ItemID = NewItem("Bed"), .Qty = 2, .Rate = 10, .Amount = 20})
         bill.billDisTax.Add(New BillDiscountTax With {.TaxDiscName = "VAT", .TaxDiscID = NewLookup(LookupTypes.BillCharges), .Rate = 15, .Amount = 3})
-        Dim billID = Quietly(Function() New BillingDataLayer().PatientBill(bill, FormAction.Add))
+        Dim billID = Quietly(Function() New BillingDataLayer().PatientBill(bill, FormAction.ADD))
         Dim sources = Report(ReportsList.BillCumReceipt, id:=billID)
         Assert.All(sources.Values, Sub(rows) Assert.Single(rows))
         Assert.Equal(name, sources("DSBillingMaster").Single()("FirstName"))
